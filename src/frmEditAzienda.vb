@@ -178,7 +178,7 @@ Public Class frmEditAzienda
                 ' This delete runs as soon as the reset dialog returns "E", before and regardless
                 ' of Conferma or Annulla here, so cancelling this form does not bring the
                 ' template's rows back.
-                EseguiSql("DELETE FROM RIGHE_TEMPLATE WHERE ID_TEMPLATE=" & cIdTemplate)
+                EseguiSql("DELETE FROM TEMPLATE_RIGHE WHERE ID_TEMPLATE=" & cIdTemplate)
                 MsgBox("Tutta le riclassificazioni presenti nel template sono state eliminate", vbOKOnly, cApplicationName)
             Case "C"
             Case "A"

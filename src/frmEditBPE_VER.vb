@@ -425,7 +425,7 @@ FROM            dbo.BPE_PC LEFT OUTER JOIN
             End If
             ' Template rows pointing at the account are removed before the account itself, so none
             ' is left referencing a deleted ID.
-            EseguiSql("DELETE FROM TEMPLATE_RIGHE WHERE ID_BPE_PCEXCEL=" & xid.ToString)
+            EseguiSql("DELETE FROM TEMPLATE_RIGHE WHERE ID_PC_BPEXCEL=" & xid.ToString)
             oClass.Elimina(xid)
             AggiornaDatiPC()
         End If

@@ -48,13 +48,13 @@ Public Class frmGestioneDati
     End Sub
 
     Private Sub BarButtonItem13_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem13.ItemClick
-        Dim f As New frmSelezionaPrevFinanziamentoBanca
+        Dim f As New frmSelezionaFINANZIAMENTO_BANCA
         f.ID_AZIENDA = xIdAzienda
         f.ShowDialog()
     End Sub
 
     Private Sub BarButtonItem25_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem25.ItemClick
-        Dim f As New frmSelezionaPrevTributario
+        Dim f As New frmSelezionaTRIBUTARIO
         f.ID_AZIENDA = xIdAzienda
         f.ShowDialog()
     End Sub

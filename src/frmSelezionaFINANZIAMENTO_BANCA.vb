@@ -129,6 +129,7 @@ Public Class frmSelezionaFINANZIAMENTO_BANCA
         ' A positive ID means the new record was saved. The grid is reloaded and focus moves to
         ' that row.
         If vID > 0 Then
+            cRecord.NuoviAnni(cIdAzienda, vID)
             AggiornaDati()
             PuntaRecord(vID)
 
@@ -140,6 +141,12 @@ Public Class frmSelezionaFINANZIAMENTO_BANCA
         Dim vId As Long = Id()
         If vId <> 0 Then
             cRecord.Edit(vId)
+            Dim cAnno As New clsPREVISIONALI_FIN_BANCA_ANNI
+            Dim tAnni As New DataTable
+            RiempiDataTable(tAnni, "SELECT ID FROM PREVISIONALI_FIN_BANCA_ANNI WHERE ID_PREVISIONALI_FIN_BANCA=" & vId.ToString & " ORDER BY ANNO")
+            For Each rAnno As DataRow In tAnni.Rows
+                If Not cAnno.Edit(rAnno("ID")) Then Exit For
+            Next
             AggiornaDati()
             PuntaRecord(vId)
 

@@ -124,6 +124,7 @@ Public Class frmSelezionaTRIBUTARIO
         Dim clsT As New clsPREVISIONALI_TRIB
         Dim nId As Long = clsT.Nuovo(cIdAzienda, Variabili.xAppIDCODE)
         If nId > 0 Then
+            clsT.NuoviAnni(cIdAzienda, nId)
             AggiornaDati()
             PuntaRecord(nId)
         End If
@@ -137,6 +138,12 @@ Public Class frmSelezionaTRIBUTARIO
         Dim nId As Long = Id()
         If nId <> 0 Then
             clsT.Edit(nId)
+            Dim cAnno As New clsPREVISIONALI_TRIB_ANNI
+            Dim tAnni As New DataTable
+            RiempiDataTable(tAnni, "SELECT ID FROM PREVISIONALI_TRIB_ANNI WHERE ID_PREVISIONALI_TRIB=" & nId.ToString & " ORDER BY ANNO")
+            For Each rAnno As DataRow In tAnni.Rows
+                If Not cAnno.Edit(rAnno("ID")) Then Exit For
+            Next
             ' The list is reloaded before PuntaRecord so the lookup searches the refreshed rows.
             AggiornaDati()
             PuntaRecord(nId)

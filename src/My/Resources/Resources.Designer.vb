@@ -736,6 +736,16 @@ Namespace My.Resources
         '''<summary>
         '''  Cerca una risorsa localizzata di tipo System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property logobpexcel300x80() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("logobpexcel300x80", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Cerca una risorsa localizzata di tipo System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property logotelradex300x80() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("logotelradex300x80", resourceCulture)
