@@ -3,6 +3,7 @@
 Imports System.IO
 
 Public Class Forms10Tests
+    Implements IDisposable
 
     Public Sub New()
         Connetti()
@@ -11,21 +12,36 @@ Public Class Forms10Tests
         xAppPianoConti = True
     End Sub
 
+    Public Sub Dispose() Implements IDisposable.Dispose
+        xAppPianoConti = False
+        opzPianoOro = False
+    End Sub
+
     ' --- helpers -------------------------------------------------------------------------------
 
-    Private Shared Sub Clic(b As Button)
-        b.PerformClick()
+    ''' <summary>
+    ''' Handles each dialog from the message loop rather than inside the ConDialoghi timer tick, so
+    ''' the dialogs a click opens are answered too.
+    ''' </summary>
+    Private Shared Function Differito(g As Action(Of Form)) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() g(f)))
+    End Function
+
+    ''' <summary>Runs the button's Click handler (PerformClick does nothing while a dialog it opened
+    ''' has just closed and the form is not enabled again yet).</summary>
+    Private Shared Sub Clic(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Presses the button of a ButtonEdit, as the user does to open its picker.</summary>
     Private Shared Sub ClicPulsante(e As DevExpress.XtraEditors.ButtonEdit)
-        e.Controls.OfType(Of Button)().First().PerformClick()
+        Clic(e.Controls.OfType(Of Button)().First())
     End Sub
 
     ''' <summary>Answers a message box with the button whose text starts with testo.</summary>
     Private Shared Sub Rispondi(f As Form, testo As String)
         Dim b = f.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "").StartsWith(testo))
-        If b Is Nothing Then f.Close() Else b.PerformClick()
+        If b Is Nothing Then f.Close() Else Clic(b)
     End Sub
 
     Private Shared Sub Punta(v As DevExpress.XtraGrid.Views.Grid.GridView, campo As String, valore As Object)
@@ -76,7 +92,7 @@ Public Class Forms10Tests
         Dim righe As Integer = 0
 
         ConDialoghi(Sub() pc.Seleziona(idVer, False, True),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmSelezionaPC Then
                     Dim s = DirectCast(f, frmSelezionaPC)
                     righe = s.GridView1.RowCount
@@ -89,7 +105,7 @@ Public Class Forms10Tests
                 Else
                     f.Close()
                 End If
-            End Sub)
+            End Sub))
 
         Assert.Equal(2, righe)
         Assert.True(pc.SELEZIONATO)
@@ -104,7 +120,7 @@ Public Class Forms10Tests
         Dim nConti As Integer = 0
 
         ConDialoghi(Sub() ver.Seleziona(False),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmBPEVersioni Then
                     Clic(DirectCast(f, frmBPEVersioni).SimpleButton7)
                     Clic(DirectCast(f, frmBPEVersioni).SimpleButton10)
@@ -119,13 +135,13 @@ Public Class Forms10Tests
                     Clic(e.SimpleButton3)
                 ElseIf TypeOf f Is frmEditCat Then
                     Dim c = DirectCast(f, frmEditCat)
-                    c.CATEGORIA = "Ricavi"
+                    c.CATEGORIA = "Ricavi F10"
                     c.CE = True
                     Clic(c.SimpleButton3)
                 ElseIf TypeOf f Is frmEditPC Then
                     Dim p = DirectCast(f, frmEditPC)
                     Dim dt As New DataTable
-                    FunzionidiBase.RiempiDataTable(dt, "SELECT ID FROM BPE_CAT WHERE CATEGORIA=N'Ricavi'")
+                    FunzionidiBase.RiempiDataTable(dt, "SELECT ID FROM BPE_CAT WHERE CATEGORIA=N'Ricavi F10'")
                     nConti += 1
                     p.CONTO = "070" & nConti
                     p.DESCRIZIONE = "Ricavo " & nConti
@@ -134,7 +150,7 @@ Public Class Forms10Tests
                 Else
                     f.Close()
                 End If
-            End Sub)
+            End Sub))
 
         Assert.True(ver.SELEZIONATO)
         Assert.Equal("PdC prova", ver.DESCRIZIONE)
@@ -153,12 +169,13 @@ Public Class Forms10Tests
         fE.txtIDCODE.Text = "ALTROCODE1"
         Dim gestione As Boolean = True
 
-        ConDialoghi(Sub()
-                        ClicPulsante(fE.ButtonEdit1)
-                        Clic(fE.SimpleButton1)
-                    End Sub,
-            Sub(f)
-                If TypeOf f Is frmBPEVersioni Then
+        ConDialoghi(Sub() fE.ShowDialog(),
+            Differito(Sub(f)
+                If TypeOf f Is frmEsportaPC Then
+                    ClicPulsante(fE.ButtonEdit1)
+                    Clic(fE.SimpleButton1)
+                    Clic(fE.SimpleButton3)
+                ElseIf TypeOf f Is frmBPEVersioni Then
                     Dim v = DirectCast(f, frmBPEVersioni)
                     gestione = v.SimpleButton7.Visible
                     Punta(v.GridView1, "ID", idVer)
@@ -166,7 +183,7 @@ Public Class Forms10Tests
                 Else
                     f.Close()
                 End If
-            End Sub)
+            End Sub))
 
         Assert.False(gestione)
         Dim dt As New DataTable
@@ -184,7 +201,7 @@ Public Class Forms10Tests
         Dim righeImportate As Integer = 0
 
         ConDialoghi(Sub() tpl.Seleziona(False, False, 0),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmSelezionaTemplate Then
                     Dim s = DirectCast(f, frmSelezionaTemplate)
                     nElenchi += 1
@@ -214,7 +231,7 @@ Public Class Forms10Tests
                 Else
                     Rispondi(f, "Yes")
                 End If
-            End Sub)
+            End Sub))
 
         Assert.Equal(2, righeImportate)
         Assert.True(tpl.SELEZIONATO)
@@ -232,7 +249,7 @@ Public Class Forms10Tests
         Dim m As New clsMODELLI
 
         ConDialoghi(Sub() m.Seleziona(),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmSelezionaModelli Then
                     Clic(DirectCast(f, frmSelezionaModelli).SimpleButton7)
                     Clic(DirectCast(f, frmSelezionaModelli).SimpleButton10)
@@ -251,7 +268,7 @@ Public Class Forms10Tests
                 Else
                     f.Close()
                 End If
-            End Sub)
+            End Sub))
 
         Assert.True(m.SELEZIONATO)
         Assert.Equal("TST48", m.ID)
@@ -278,7 +295,7 @@ Public Class Forms10Tests
         d.SOLO_ALIMENTABILI = True
         d.Timer1.Enabled = True
         ConDialoghi(Sub() d.ShowDialog(),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmDownloadModelliAV Then
                     Do While d.Timer1.Enabled
                         Application.DoEvents()
@@ -288,7 +305,7 @@ Public Class Forms10Tests
                 Else
                     f.Close()
                 End If
-            End Sub)
+            End Sub))
 
         Assert.Equal("C", CStr(d.Tag))
         Assert.Equal(Path.Combine(cartella, "checkup.xlsx"), d.NomeCompleto)
@@ -310,16 +327,21 @@ Public Class Forms10Tests
         vis.Inizializza(elenco, 1, "Prova")
         Dim celle As New List(Of String)
 
-        ConDialoghi(Sub() Clic(vis.SimpleButton9),
-            Sub(f)
-                If TypeOf f Is frmExcel Then
+        ConDialoghi(Sub() vis.ShowDialog(),
+            Differito(Sub(f)
+                If TypeOf f Is frmVisualizzaReport Then
+                    Clic(vis.SimpleButton9)
+                    Clic(vis.SimpleButton1)
+                ElseIf TypeOf f Is frmExcel Then
                     Dim g = DirectCast(f, frmExcel).DataGridView1
                     celle.Add(g.RowCount & "x" & g.ColumnCount)
                     celle.Add(CStr(g.Rows(0).Cells(0).Value))
                     celle.Add(CStr(g.Rows(2).Cells(1).Value))
+                    Clic(DirectCast(f, frmExcel).SimpleButton1)
+                Else
+                    f.Close()
                 End If
-                f.Close()
-            End Sub)
+            End Sub))
 
         Assert.Equal({"3x2", "Ricavi", "2"}, celle.ToArray())
     End Sub
@@ -332,9 +354,9 @@ Public Class Forms10Tests
         tpl.Locate(id)
 
         ConDialoghi(Sub() tpl.Seleziona(),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmSelezionaTemplate Then Clic(DirectCast(f, frmSelezionaTemplate).SimpleButton8) Else f.Close()
-            End Sub)
+            End Sub))
 
         Assert.False(tpl.SELEZIONATO)
         Assert.Equal(id, tpl.ID)

@@ -21,8 +21,18 @@ Public Class Forms11Tests
         xIdAzienda = idAzienda
     End Sub
 
-    Private Shared Sub Clic(b As Button)
-        b.PerformClick()
+    ''' <summary>
+    ''' Handles each dialog from the message loop rather than inside the ConDialoghi timer tick, so
+    ''' the dialogs a click opens are answered too.
+    ''' </summary>
+    Private Shared Function Differito(g As Action(Of Form)) As Action(Of Form)
+        Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() g(f)))
+    End Function
+
+    ''' <summary>Runs the button's Click handler (PerformClick does nothing while a dialog it opened
+    ''' has just closed and the form is not enabled again yet).</summary>
+    Private Shared Sub Clic(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
 
     Private Shared Function Conta(sql As String) As Integer
@@ -32,7 +42,7 @@ Public Class Forms11Tests
     ''' <summary>frmGestioneDati with one of its ribbon buttons clicked.</summary>
     Private Shared Sub GestioneDati(bottone As Func(Of frmGestioneDati, DevExpress.XtraBars.BarButtonItem), gestore As Action(Of Form))
         Using g As New frmGestioneDati
-            ConDialoghi(Sub() bottone(g).PerformClick(), gestore)
+            ConDialoghi(Sub() bottone(g).PerformClick(), Differito(gestore))
         End Using
     End Sub
 
@@ -41,7 +51,7 @@ Public Class Forms11Tests
     Public Sub Budget_NuovoModificaRigaERigenera()
         Dim b As New clsBUDGET
         ConDialoghi(Sub() b.Seleziona(idAzienda),
-            Sub(f)
+            Differito(Sub(f)
                 If TypeOf f Is frmSelezionaBudget Then
                     Dim s = DirectCast(f, frmSelezionaBudget)
                     Clic(s.SimpleButton7)
@@ -61,7 +71,7 @@ Public Class Forms11Tests
                     DirectCast(f, frmEditRigaBudget).vM12 = 50
                     Clic(DirectCast(f, frmEditRigaBudget).SimpleButton3)
                 End If
-            End Sub)
+            End Sub))
 
         Assert.True(b.SELEZIONATO)
         Assert.Equal(2025S, b.ANNO)

@@ -4,9 +4,9 @@ Friend Module TestDb
     Friend ReadOnly Catalogo As String = "TEST" & Now.ToString("yyyyMMddHHmmss")
 
     ''' <summary>Sets the globals as frmLogin does, connects and runs InizializzaProgramma.</summary>
-    Friend Sub Connetti()
+    Friend Sub Connetti(Optional catalogo As String = Nothing)
         xDatabaseName = If(Environment.GetEnvironmentVariable("TALVOVEX_SQL_SERVER"), "localhost")
-        xCatalog = Catalogo
+        xCatalog = If(catalogo, TestDb.Catalogo)
         xUsername = "sa"
         xUserPassword = If(Environment.GetEnvironmentVariable("TALVOVEX_SQL_PASSWORD"), "Password1")
         Dim db As New DbConnectionClass

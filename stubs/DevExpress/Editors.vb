@@ -82,6 +82,12 @@ Namespace DevExpress.XtraEditors
             IconOptions = New FormIconOptions(Me)
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
         End Sub
+
+        ' A form left undisposed (hidden dialogs) reaches here from its finalizer when the program
+        ' ends; Mono's X11 driver can't release windows from that thread, so only Dispose() frees them.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class LabelControl

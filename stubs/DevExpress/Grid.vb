@@ -176,8 +176,8 @@ Namespace DevExpress.XtraGrid
                 Next
             End If
             If mDataSource Is Nothing Then Return
-            Righe.DataMember = mDataMember
             Righe.DataSource = mDataSource
+            Righe.DataMember = mDataMember
         End Sub
 
         ''' <summary>Makes the DataGridView show the row at this handle as current.</summary>
