@@ -424,7 +424,7 @@ Module Moduli  'TALVOVEX.Moduli
         If Not Directory.Exists(p) Then
             Directory.CreateDirectory(p)
         End If
-        p = Application.StartupPath & "\update"
+        p = Application.StartupPath & "\UPDATE"
         If Not Directory.Exists(p) Then
             Directory.CreateDirectory(p)
         End If

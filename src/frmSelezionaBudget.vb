@@ -49,24 +49,6 @@ Public Class frmSelezionaBudget
         End If
     End Function
 
-    ''' <summary>
-    ''' Copies the budget model to vNomeFile and writes the budget lines into it (frmEsportaBudget).
-    ''' </summary>
-    Public Function EsportaBudget(ByVal vIdBudget As Long, ByVal vNomeFile As String) As Boolean
-        Try
-            FileSystem.FileCopy(Application.StartupPath & "\" & Variabili.xNomeFileModelloBudget, vNomeFile)
-        Catch ex As Exception
-            MsgBox("Errore nell'esportazione del file", vbCritical, Variabili.xApplicationName)
-            Return False
-        End Try
-
-        Dim frmExport As New frmEsportaBudget
-        frmExport.NOME_FILE = vNomeFile
-        frmExport.ID_BUDGET = vIdBudget
-        frmExport.ShowDialog()
-        Return frmExport.Tag Is "C"
-    End Function
-
     Private Sub SimpleButton7_Click(sender As Object, e As EventArgs) Handles SimpleButton7.Click
         Dim cBudget As New clsBUDGET
         Dim vId As Long = cBudget.Nuovo(cIdAzienda)
@@ -135,9 +117,20 @@ Public Class frmSelezionaBudget
         SaveFileDialog1.Title = "Esporta il budget"
 
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            If EsportaBudget(vId, SaveFileDialog1.FileName) Then
-                MsgBox("Esportazione completata", vbOKOnly, Variabili.cApplicationName)
-            End If
+            ' The budget model is copied over the chosen path, so frmEsportaBudget opens an existing file.
+            Try
+                FileSystem.FileCopy(Application.StartupPath & "\" & Variabili.xNomeFileModelloBudget, SaveFileDialog1.FileName)
+            Catch ex As Exception
+                MsgBox("Errore nell'esportazione del file", vbCritical, Variabili.xApplicationName)
+                Exit Sub
+            End Try
+
+            Dim frmExport As New frmEsportaBudget
+            frmExport.NOME_FILE = SaveFileDialog1.FileName
+            frmExport.ID_BUDGET = vId
+            frmExport.ShowDialog()
+
+            MsgBox("Esportazione completata", vbOKOnly, Variabili.cApplicationName)
         End If
     End Sub
 

@@ -276,22 +276,22 @@ Public Class frmVisConsuntivoMensile
         End If
 
         If chkM07.Checked = True And cIdM07 > 0 Then
-            InserisciBilancioN(cIdM07, 14, "Luglio", chkRettifiche.Checked)
+            InserisciBilancioN(cIdM07, 15, "Luglio", chkRettifiche.Checked)
         End If
         If chkM08.Checked = True And cIdM08 > 0 Then
-            InserisciBilancioN(cIdM08, 14, "Agosto", chkRettifiche.Checked)
+            InserisciBilancioN(cIdM08, 16, "Agosto", chkRettifiche.Checked)
         End If
         If chkM09.Checked = True And cIdM09 > 0 Then
-            InserisciBilancioN(cIdM09, 14, "Settembre", chkRettifiche.Checked)
+            InserisciBilancioN(cIdM09, 17, "Settembre", chkRettifiche.Checked)
         End If
         If chkM10.Checked = True And cIdM10 > 0 Then
-            InserisciBilancioN(cIdM10, 14, "Ottobre", chkRettifiche.Checked)
+            InserisciBilancioN(cIdM10, 18, "Ottobre", chkRettifiche.Checked)
         End If
         If chkM11.Checked = True And cIdM11 > 0 Then
-            InserisciBilancioN(cIdM11, 14, "Novembre", chkRettifiche.Checked)
+            InserisciBilancioN(cIdM11, 19, "Novembre", chkRettifiche.Checked)
         End If
         If chkM12.Checked = True And cIdM12 > 0 Then
-            InserisciBilancioN(cIdM12, 14, "Dicembre", chkRettifiche.Checked)
+            InserisciBilancioN(cIdM12, 20, "Dicembre", chkRettifiche.Checked)
         End If
 
 

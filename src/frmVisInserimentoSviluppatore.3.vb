@@ -2,7 +2,7 @@ Partial Public Class frmVisInserimentoSviluppatore
     Inherits DevExpress.XtraEditors.XtraForm
 
     ''' <summary>
-    ''' This writes one row per forecast account of plan version xIdPdC. Description goes in A,
+    ''' This writes one row per forecast account of plan version cIdPdC. Description goes in A,
     ''' category in B, and 60 monthly amounts start at the column from G22. Only cells of written
     ''' rows are cleared. Rows left over from a longer earlier run stay.
     ''' </summary>
@@ -49,7 +49,7 @@ Partial Public Class frmVisInserimentoSviluppatore
         RiempiDataTable(cDataAppoggio, "SELECT        TOP (100) PERCENT dbo.BPE_PC.ID, dbo.BPE_PC.CONTO, dbo.BPE_PC.DESCRIZIONE, dbo.BPE_CAT.CATEGORIA" & vbCrLf &
                             "FROM            dbo.BPE_PC INNER JOIN" & vbCrLf &
                             "                         dbo.BPE_CAT ON dbo.BPE_PC.ID_CAT = dbo.BPE_CAT.ID" & vbCrLf &
-                            "WHERE        (dbo.BPE_PC.ID_BPE_VER = " & xIdPdC.ToString & ") AND (dbo.BPE_PC.PREVISIONALE = 1)" & vbCrLf &
+                            "WHERE        (dbo.BPE_PC.ID_BPE_VER = " & cIdPdC.ToString & ") AND (dbo.BPE_PC.PREVISIONALE = 1)" & vbCrLf &
                             "ORDER BY dbo.BPE_PC.ORDINE")
 
         lblInserimento.Text = "Inserimento Previsionali Economici"

@@ -12,8 +12,10 @@ Public Class Forms11Tests
         xAppIDCODE = "FORMS11TST"
         Dim ver As New clsBPE_VER With {.DESCRIZIONE = "PdC 11", .IDCODE = xAppIDCODE}
         xIdPdC = ver.Inserisci(0)
+        Dim cat As New clsBPE_CAT With {.CATEGORIA = "Ricavi", .CE = True, .ID_BPE_VER = xIdPdC}
+        Dim idCat As Long = cat.Inserisci(0)
         For Each conto In {"0701", "0702"}
-            Dim pc As New clsBPE_PC With {.CONTO = conto, .DESCRIZIONE = "Conto " & conto, .CE = True, .BUDGET = True, .PREVISIONALE = True, .ID_BPE_VER = xIdPdC}
+            Dim pc As New clsBPE_PC With {.CONTO = conto, .DESCRIZIONE = "Conto " & conto, .CE = True, .BUDGET = True, .PREVISIONALE = True, .ID_CAT = idCat, .ID_BPE_VER = xIdPdC}
             idConto = pc.Inserisci(0)
         Next
         Dim az As New clsAZIENDE With {.AZIENDA = "Azienda 11", .IDCODE = xAppIDCODE, .ID_BPE_VER = xIdPdC}
@@ -86,17 +88,19 @@ Public Class Forms11Tests
         Dim idBudget As Long = b.Inserisci()
         Dim r As New clsBUDGET_RIGHE With {.ID_BUDGET = idBudget, .ID_BPE_PC = idConto, .M01 = 10, .M12 = 120, .IMPORTO = 130}
         r.Inserisci(0)
+        ' as frmSelezionaBudget "Esporta Excel" does once the file is chosen
         Dim file As String = Path.Combine(Path.GetTempPath(), "budget11.xlsx")
-        Dim esportato As Boolean
-        Using s As New frmSelezionaBudget
-            s.ID_AZIENDA = idAzienda
-            ConDialoghi(Sub() esportato = s.EsportaBudget(idBudget, file), Sub(f) Return)
-        End Using
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, xNomeFileModelloBudget), file, True)
+        Dim esporta As New frmEsportaBudget
+        esporta.NOME_FILE = file
+        esporta.ID_BUDGET = idBudget
+        ConDialoghi(Sub() esporta.ShowDialog(), Sub(f) Return)
 
-        Assert.True(esportato)
+        Assert.Equal("C", esporta.Tag)
         Assert.True(ApriWorkbook(file))
         Assert.Equal("Gen", xcl.LeggiTesto("D1"))
         Assert.Equal("0702", xcl.LeggiTesto("A2"))
+        Assert.Equal("Ricavi", xcl.LeggiTesto("C2"))
         Assert.Equal(10, xcl.LeggiNumero("D2"))
         Assert.Equal(120, xcl.LeggiNumero("O2"))
         xWorkBook.Dispose()

@@ -17,7 +17,6 @@ Public Class ModelliTests
     Public Sub New()
         TestDb.Connetti("M" & TestDb.Catalogo)
         xAppIDCODE = "MODELLI"
-        xIdPdC = 1
         Directory.CreateDirectory(cartella)
         If cAzienda = 0 Then Azienda()
     End Sub
@@ -42,7 +41,7 @@ Public Class ModelliTests
         Dim conti As Long() = {Conto("R01", "Ricavi", ce.ID, 1), Conto("C01", "Costi", ce.ID, 2), Conto("A01", "Cassa", sp.ID, 3), Conto("P01", "Capitale", sp.ID, 4)}
         EseguiSql("DELETE FROM [BPC-FC09001].[dbo].[BPE_PC] WHERE ID_BPE_VER=1")
         EseguiSql("INSERT INTO [BPC-FC09001].[dbo].[BPE_PC] SELECT * FROM BPE_PC WHERE ID_BPE_VER=1")
-        cAzienda = New clsAZIENDE With {.AZIENDA = "Modelli Srl", .IDCODE = xAppIDCODE, .ID_BPE_VER = 1}.Inserisci()
+        cAzienda = New clsAZIENDE With {.AZIENDA = "Modelli Srl", .CARTELLA_PREDEFINITA = Path.GetTempPath(), .IDCODE = xAppIDCODE, .ID_BPE_VER = 1}.Inserisci()
         cElab1 = Elaborazione(#12/31/2023#, conti, {1000, -400, 600, -600})
         cElab2 = Elaborazione(#12/31/2022#, conti, {800, -300, 500, -500})
 
@@ -139,7 +138,7 @@ Public Class ModelliTests
         Next
     End Sub
 
-    ''' <summary>Runs a control's Click handler (the forms are driven without being shown).</summary>
+    ''' <summary>Runs a control's Click handler, as a click does.</summary>
     Private Shared Sub Premi(c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
@@ -157,7 +156,7 @@ Public Class ModelliTests
         ConDialoghi(azione, Sub(f) f.BeginInvoke(
             Sub()
                 Dim g = TryCast(Campo(f, "GridView1"), GridView)
-                If g IsNot Nothing Then
+                If g IsNot Nothing AndAlso scelte.Count > 0 Then
                     Dim t As DataTable = CType(g.GridControl.DataSource, DataSet).Tables(0)
                     g.FocusedRowHandle = t.Rows.IndexOf(t.Select("ID=" & scelte.Dequeue())(0))
                     Premi(CType(Campo(f, "SimpleButton10"), Control))
@@ -197,10 +196,12 @@ Public Class ModelliTests
 
     ' --- the model jobs ---------------------------------------------------------------------------
 
-    ''' <summary>Job 36, Contabilità Semplificata (AFGUUIY): year, last CE, CE N-1, budget.</summary>
+    ''' <summary>Job 36, Contabilità Semplificata (AFGUUIY): year, last CE, CE N-1, budget; a formula on them is recalculated.</summary>
     <Fact>
     Public Sub Semplificata_AFGUUIY()
         Dim nome As String = Modello("AFGUUIY", "3=Dati!B2|4=CE!B2|9=CE!C2|19=Budget!B2")
+        xcl.VaiAFoglio("CE")
+        xcl.ScriviFormula("E2", "=B2+C2")
         Dim f As New frmVisSemplificata With {.NOMEFILE = nome, .NOMEMODELLO = "", .ID_AZIENDA = cAzienda}
         f.Show()
         Scegli(cElab1, Sub() f.chkUltimoCESP.Checked = True)
@@ -208,7 +209,7 @@ Public Class ModelliTests
         Scegli(cBudget, Sub() f.chkBudget.Checked = True)
         f.intAnno.Value = 2023
         Elabora(f.SimpleButton27)
-        Verifica(nome, "Dati!B2=2023|CE!B2=1000|CE!B3=-400|CE!C2=800|CE!C3=-300|Budget!B2=100|Budget!M2=1200|Budget!B3=-50|Budget!M3=-50")
+        Verifica(nome, "Dati!B2=2023|CE!B2=1000|CE!B3=-400|CE!C2=800|CE!C3=-300|CE!E2=1800|Budget!B2=100|Budget!M2=1200|Budget!B3=-50|Budget!M3=-50")
     End Sub
 
     ''' <summary>
@@ -362,6 +363,7 @@ Public Class ModelliTests
         s.Show()
         Dialoghi(Sub() Premi(s.SimpleButton1), Sub(f) ScegliFile(f, nome))
         Assert.Equal("[S] - Prova", s.lblTipologiaFile.Text)
+        s.chkApriFile.Checked = False
         scelte.Enqueue(cElab1)
         scelte.Enqueue(cElab2)
         Dialoghi(Sub() Premi(s.cmdConferma),
@@ -392,6 +394,7 @@ Public Class ModelliTests
     <Theory, InlineData("GMHTURK"), InlineData("Q378TYY")>
     Public Sub SviluppatoreBudgetEPrevisionali(codice As String)
         Dim nome As String = Modello(codice, Sviluppatore, "-01")
+        xIdPdC = 99 ' the chart of the company chosen earlier in the main window, not this one's
         Dim f As New frmVisInserimentoSviluppatore With {.NOMEFILE = nome, .NOMEMODELLO = "", .ID_AZIENDA = cAzienda}
         f.Show()
         Scegli(cElab1, Sub() f.chkUltimoCESP.Checked = True)

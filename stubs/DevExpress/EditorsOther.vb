@@ -94,6 +94,7 @@ Namespace DevExpress.XtraEditors
 
         Private Sub CreaVoci()
             Controls.Clear()
+            If mIndice < 0 Then mIndice = Properties.Items.ToList().FindIndex(Function(i) i.Value Is Nothing) ' EditValue Nothing picks the item whose Value is Nothing
             For i = 0 To Properties.Items.Count - 1
                 Dim indice = i
                 Dim rb As New RadioButton With {.Text = Properties.Items(i).Description, .AutoSize = True, .Checked = (i = mIndice)}

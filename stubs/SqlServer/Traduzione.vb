@@ -47,9 +47,10 @@ Module Traduzione
                 If j < 0 Then j = s.Length
                 t.Add(" ") : i = j : Continue While
             ElseIf Parola(c) Then
-                While j < s.Length AndAlso Parola(s(j))
+                While j < s.Length AndAlso Parola(s(j)) AndAlso Not (Char.IsDigit(c) AndAlso Char.IsLetter(s(j)))
                     j += 1
                 End While
+                If Char.IsDigit(c) AndAlso j < s.Length AndAlso Char.IsLetter(s(j)) Then t.Add(s.Substring(i, j - i) & " ") : i = j : Continue While
             ElseIf Char.IsWhiteSpace(c) Then
                 While j < s.Length AndAlso Char.IsWhiteSpace(s(j))
                     j += 1
