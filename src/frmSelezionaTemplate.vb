@@ -10,13 +10,12 @@ Public Class frmSelezionaTemplate
     Private cIdAzienda As Long = 0
 
     ''' <summary>
-    ''' Lists only the templates of this company (chkAzienda) and reloads at once.
+    ''' Lists only the templates of this company (chkAzienda); Load fills the grid.
     ''' </summary>
     Public WriteOnly Property ID_AZIENDA As Long
         Set(value As Long)
             cIdAzienda = value
             chkAzienda.Checked = True
-            AggiornaDati()
         End Set
     End Property
 
@@ -148,7 +147,8 @@ Public Class frmSelezionaTemplate
     End Sub
 
     Private Sub chkAzienda_CheckedChanged(sender As Object, e As EventArgs) Handles chkAzienda.CheckedChanged
-        AggiornaDati()
+        ' Before the form shows, Load fills the grid.
+        If Visible Then AggiornaDati()
     End Sub
 
     Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
