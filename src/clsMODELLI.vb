@@ -384,8 +384,8 @@ Public Class clsMODELLI
     Friend Function Nuovo() As String
 
         Using FRM As New frmEdit_Modelli
-            ' STATO and TIPOLOGIA_MODELLO are not taken from the form, and the fields are not
-            ' cleared here. Both keep whatever this instance held before.
+            ' STATO is not taken from the form, and the fields are not cleared here. It keeps
+            ' whatever this instance held before.
             FRM.NUOVO = True
             FRM.ShowDialog()
             If CType(FRM, Form).Tag Is "C" Then
@@ -399,6 +399,7 @@ Public Class clsMODELLI
                     mvarALIMENTABILE = .ALIMENTABILE
                     mvarEXCEL = .EXCEL
                     mvarOPZIONE = .OPZIONE
+                    mvarTIPOLOGIA_MODELLO = .ID_TIPOLOGIA
 
                     ' STATO turns True only for a non-blank file name. A name of "  " leaves it as
                     ' it was.

@@ -71,24 +71,15 @@ Public Class frmBPEVersioni
     End Function
 
     ''' <summary>
-    ''' A new version is named first (frmNuovoPdC), stored, and then opened for its categories and
-    ''' accounts.
+    ''' A new version is opened on a reserved id (clsBPE_VER.Nuovo) and stored only on confirm.
     ''' </summary>
     Private Sub SimpleButton7_Click(sender As Object, e As EventArgs) Handles SimpleButton7.Click
-        Dim fNome As New frmNuovoPdC
-        fNome.ShowDialog()
-        If fNome.Tag Is "C" Then
-            Dim cVersione As New clsBPE_VER
-            cVersione.DESCRIZIONE = Trim(fNome.txtPdC.Text)
-            cVersione.IDCODE = xAppIDCODE
-            Dim vId As Long = cVersione.Inserisci(0)
-            If vId > 0 Then
-                cVersione.Edit(vId)
-                AggiornaDati()
-                PuntaRecord(vId)
-            End If
+        Dim cVersione As New clsBPE_VER
+        Dim vId As Long = cVersione.Nuovo()
+        If vId > 0 Then
+            AggiornaDati()
+            PuntaRecord(vId)
         End If
-        fNome.Close()
     End Sub
 
     Private Sub SimpleButton9_Click(sender As Object, e As EventArgs) Handles SimpleButton9.Click

@@ -256,11 +256,9 @@ Public Class frmEsportaSuCloud
                     budgetRighe.ID02 = drBudgetRighe.Item("ID02")
                     budgetRighe.ID_BPE_PC = drBudgetRighe.Item("ID_BPE_PC")
                     budgetRighe.ID_BUDGET = drBudgetRighe.Item("ID_BUDGET")
-                    ' IMPORTO is divided by 100 in this path. For example, a stored 12345 becomes
-                    ' 123.45. EsportaDatiNuovissimo copies the same column unchanged.
-                    budgetRighe.IMPORTO = CDec(drBudgetRighe.Item("IMPORTO")) / 100
-                    ' Each monthly value has its decimal point turned into a comma before
-                    ' assignment. For example, "1500.75" becomes "1500,75".
+                    ' IMPORTO and each monthly value have the decimal point turned into a comma
+                    ' before assignment. For example, "1500.75" becomes "1500,75".
+                    budgetRighe.IMPORTO = Replace(drBudgetRighe.Item("IMPORTO"), ".", ",")
                     budgetRighe.M01 = Replace(drBudgetRighe.Item("M01"), ".", ",")
                     budgetRighe.M02 = Replace(drBudgetRighe.Item("M02"), ".", ",")
                     budgetRighe.M03 = Replace(drBudgetRighe.Item("M03"), ".", ",")
@@ -488,8 +486,8 @@ Public Class frmEsportaSuCloud
 
     ''' <summary>
     ''' Same sequence and remapping as EsportaDatiNuovo, with two differences. ID_BPE_VER is not set
-    ''' on companies. Budget rows take IMPORTO and M01 to M12 as they are, without the division by
-    ''' 100 or the point-to-comma rewrite. Import and processing rows still get the comma rewrite.
+    ''' on companies. Budget rows take IMPORTO and M01 to M12 as they are, without the
+    ''' point-to-comma rewrite. Import and processing rows still get the comma rewrite.
     ''' </summary>
     Sub EsportaDatiNuovissimo()
         Dim ds As New DataSet()
@@ -665,8 +663,6 @@ Public Class frmEsportaSuCloud
                     budgetRighe.ID02 = drBudgetRighe.Item("ID02")
                     budgetRighe.ID_BPE_PC = drBudgetRighe.Item("ID_BPE_PC")
                     budgetRighe.ID_BUDGET = drBudgetRighe.Item("ID_BUDGET")
-                    ' Copied without scaling, so the stored IMPORTO differs by a factor of 100
-                    ' from what EsportaDatiNuovo writes for the same file.
                     budgetRighe.IMPORTO = drBudgetRighe.Item("IMPORTO")
                     budgetRighe.M01 = drBudgetRighe.Item("M01")
                     budgetRighe.M02 = drBudgetRighe.Item("M02")

@@ -4,20 +4,15 @@ Imports DevExpress.Spreadsheet
 Module moduliExcel  'TALVOVEX.moduliExcel
 
     ''' <summary>
-    ''' Loads the file into xWorkBook and selects its first sheet. Returns False, leaving the
-    ''' previous workbook in place, when the file cannot be opened as .xlsx.
+    ''' Loads the file into xWorkBook and selects its first sheet. A file that cannot be opened as
+    ''' .xlsx raises its error to the caller and leaves a new, empty workbook in xWorkBook.
     ''' </summary>
     Public Function ApriWorkbook(ByVal vNomeFile As String) As Boolean
-        Dim wb As New Workbook
-        Try
-            Using stream As New FileStream(vNomeFile, FileMode.Open, FileAccess.Read)
-                wb.LoadDocument(stream, DocumentFormat.OpenXml)
-            End Using
-        Catch ex As Exception
-            wb.Dispose()
-            Return False
-        End Try
-        xWorkBook = wb
+        xWorkBook = New Workbook
+        xWorkSheet = xWorkBook.Worksheets(0)
+        Using stream As New FileStream(vNomeFile, FileMode.Open, FileAccess.Read)
+            xWorkBook.LoadDocument(stream, DocumentFormat.OpenXml)
+        End Using
         xWorkSheet = xWorkBook.Worksheets(0)
         Return True
     End Function

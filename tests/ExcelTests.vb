@@ -66,13 +66,13 @@ Public Class ExcelTests
     End Sub
 
     <Fact>
-    Public Sub ApriWorkbookDaFalseSeIlFileNonEUnaCartellaXlsx()
+    Public Sub ApriWorkbookDaErroreSeIlFileNonEUnaCartellaXlsx()
         Dim nome As String = Path.Combine(cartella, "vecchio.xls")
         File.WriteAllText(nome, "non è una cartella di lavoro")
         Dim aperta = xWorkBook
 
-        Assert.False(ApriWorkbook(nome))
-        Assert.Same(aperta, xWorkBook)
+        Assert.ThrowsAny(Of Exception)(Function() ApriWorkbook(nome))
+        Assert.NotSame(aperta, xWorkBook)
     End Sub
 
 End Class

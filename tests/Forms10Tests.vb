@@ -113,22 +113,31 @@ Public Class Forms10Tests
         Assert.Equal("Cassa contanti", pc.DESCRIZIONE)
     End Sub
 
-    ''' <summary>Job 50: a new version (frmNuovoPdC) with a category and two accounts, then picked.</summary>
+    ''' <summary>Job 50: a new version with a category and two accounts, then picked; one refused for its name leaves no row.</summary>
     <Fact>
     Public Sub GestionePianiDeiConti_NuovaVersioneConCategoriaEDueConti()
+        NuovaVersione("PdC doppio", False)
+        Dim versioni As Integer = Conta("SELECT ID FROM BPE_VER")
         Dim ver As New clsBPE_VER
         Dim nConti As Integer = 0
+        Dim nNuove As Integer = 0
 
+        ' The first new version takes a name already used, is refused and cancelled; the second is stored.
         ConDialoghi(Sub() ver.Seleziona(False),
             Differito(Sub(f)
                 If TypeOf f Is frmBPEVersioni Then
                     Clic(DirectCast(f, frmBPEVersioni).SimpleButton7)
+                    Clic(DirectCast(f, frmBPEVersioni).SimpleButton7)
                     Clic(DirectCast(f, frmBPEVersioni).SimpleButton10)
-                ElseIf TypeOf f Is frmNuovoPdC Then
-                    DirectCast(f, frmNuovoPdC).txtPdC.Text = "PdC prova"
-                    Clic(DirectCast(f, frmNuovoPdC).SimpleButton3)
+                ElseIf TypeOf f Is frmEditBPE_VER AndAlso nNuove = 0 Then
+                    nNuove += 1
+                    Dim e = DirectCast(f, frmEditBPE_VER)
+                    e.DESCRIZIONE = "PdC doppio"
+                    Clic(e.SimpleButton3)
+                    Clic(e.SimpleButton4)
                 ElseIf TypeOf f Is frmEditBPE_VER Then
                     Dim e = DirectCast(f, frmEditBPE_VER)
+                    e.DESCRIZIONE = "PdC prova"
                     Clic(e.SimpleButton7)
                     Clic(e.SimpleButton5)
                     Clic(e.SimpleButton5)
@@ -152,6 +161,8 @@ Public Class Forms10Tests
                 End If
             End Sub))
 
+        Assert.Contains(Messaggi, Function(m) m.EndsWith("Esiste già un Piano dei Conti con la stessa denominazione. Si prega di modificarne il nome"))
+        Assert.Equal(versioni + 1, Conta("SELECT ID FROM BPE_VER"))
         Assert.True(ver.SELEZIONATO)
         Assert.Equal("PdC prova", ver.DESCRIZIONE)
         Assert.Equal(1, Conta("SELECT ID FROM BPE_CAT WHERE ID_BPE_VER=" & ver.ID))
@@ -273,6 +284,7 @@ Public Class Forms10Tests
         Assert.True(m.SELEZIONATO)
         Assert.Equal("TST48", m.ID)
         Assert.Equal("EXCEL", m.TIPOLOGIA)
+        Assert.Equal(idTipo, m.TIPOLOGIA_MODELLO)
         Assert.Equal(1, Conta("SELECT ID FROM FILESTORAGE WHERE ID=N'TST48'"))
     End Sub
 

@@ -215,17 +215,20 @@ Public Class Forms12Tests
         Dim r As New clsTEMPLATE_RIGHE With {.ID_TEMPLATE = t.Inserisci(0), .CONTO = "0101", .DESCRIZIONE = "Cassa"}
         r.Inserisci(0)
         Dim az As New clsAZIENDE With {.AZIENDA = "Azienda archivio", .IDCODE = xAppIDCODE, .ID_BPE_VER = 1, .ID_TEMPLATE = r.ID_TEMPLATE}
-        az.Inserisci()
+        Dim idBudget = New clsBUDGET With {.ID_AZIENDA = az.Inserisci(), .ANNO = 2024, .IDCODE = xAppIDCODE}.Inserisci()
+        Call New clsBUDGET_RIGHE With {.ID_BUDGET = idBudget, .ID_BPE_PC = 5, .M01 = 1206, .IMPORTO = 1206}.Inserisci()
         Dim bpc = Path.Combine(cartella, "archivio.bpc")
         Dialoghi(Sub() Avvio().EsportaDati(), Function(f) ScegliFile(f, bpc))
         Assert.True(File.Exists(bpc))
 
         Dim caricate As Integer = -1
+        Dim importo As New DataTable
         Dim m As New frmManutenzione
         Dialoghi(Sub() m.ShowDialog(), Function(f)
                                           If f Is m Then
                                               Premi(m.SimpleButton1)
                                               caricate = Conta("SELECT ID FROM AZIENDE WHERE IDCODE='CLOUD00012'")
+                                              FunzionidiBase.RiempiDataTable(importo, "SELECT R.IMPORTO, R.M01 FROM BUDGET_RIGHE R INNER JOIN BUDGET B ON R.ID_BUDGET=B.ID WHERE B.IDCODE='CLOUD00012'")
                                               Premi(m.SimpleButton2)
                                               Premi(m.SimpleButton3)
                                           ElseIf TypeOf f Is frmEsportaSuCloud Then
@@ -245,6 +248,7 @@ Public Class Forms12Tests
                                       End Function)
 
         Assert.Equal(1, caricate)
+        Assert.Equal({1206D, 1206D}, {CDec(importo.Rows(0)("IMPORTO")), CDec(importo.Rows(0)("M01"))})
         Assert.Contains(Messaggi, Function(m1) m1.Contains("Esportazione completata"))
         Assert.Equal(0, Conta("SELECT ID FROM AZIENDE WHERE IDCODE='CLOUD00012'"))
         Assert.Contains(Messaggi, Function(m1) m1.Contains("Procedura completata"))

@@ -240,6 +240,36 @@ Public Class Forms9Tests
         Assert.Equal(id, t.ID_AZIENDA)
     End Sub
 
+    ''' <summary>On a new catalog, a company on "Piano base" (chart version 1) can be selected and its accounts picked.</summary>
+    <Fact>
+    Public Sub NuovoCatalogoAziendaSulPianoBase()
+        TestDb.Connetti("B" & TestDb.Catalogo)
+        Dim cAZ As New clsAZIENDE
+        Dim piano As String = Nothing
+        Dim id As Long
+        Dialoghi(Sub() id = cAZ.Nuovo(), Function(f) TypeOf f Is frmNuovaAzienda AndAlso Fatto(Sub()
+                                                                                                   Dim n = CType(f, frmNuovaAzienda)
+                                                                                                   piano = n.ButtonPDCStandard.Text
+                                                                                                   n.AZIENDA = "Base srl"
+                                                                                                   n.CARTELLA_PREDEFINITA = cartella
+                                                                                                   Clic(f, "Conferma")
+                                                                                               End Sub))
+        Dim cA As New clsAZIENDE
+        Dialoghi(Sub() cA.Seleziona(), Function(f) TypeOf f Is frmSelectAziende AndAlso Fatto(Sub()
+                                                                                                  Punta(CType(f, frmSelectAziende).GridView1, id)
+                                                                                                  Clic(f, "Conferma")
+                                                                                              End Sub))
+        Dim conti As Integer = 0
+        Dialoghi(Sub() Call New clsBPE_PC().Seleziona(cA.ID_BPE_VER), Function(f) TypeOf f Is frmSelezionaPC AndAlso Fatto(Sub()
+                                                                                                                              conti = CType(f, frmSelezionaPC).GridView1.RowCount
+                                                                                                                              f.Close()
+                                                                                                                          End Sub))
+        Assert.Equal("PIANO DEI CONTI BPEXCEL", piano)
+        Assert.True(cA.SELEZIONATO)
+        Assert.Equal(1L, cA.ID_BPE_VER)
+        Assert.Equal(4, conti)
+    End Sub
+
     <Fact>
     Public Sub SelezionaAziendaOAnnullaIlSelettore()
         Dim id As Long = NuovaAzienda("Beta")
@@ -254,16 +284,34 @@ Public Class Forms9Tests
         Assert.Equal(id, cA.ID)
     End Sub
 
+    ''' <summary>Edits the company and, through "Aggiorna template", copies another template's rows into its own.</summary>
     <Fact>
     Public Sub ModificaAziendaDalSelettore()
         Dim id As Long = NuovaAzienda("Gamma")
-        NelSelettoreAziende(id, Sub(s) Clic(s, "Modifica"), Function(f) TypeOf f Is frmEditAzienda AndAlso Fatto(Sub()
-                                                                                                                      CType(f, frmEditAzienda).AZIENDA = "Gamma srl"
-                                                                                                                      Clic(f, "Conferma")
-                                                                                                                  End Sub))
+        Dim origine As Long = New clsTEMPLATE With {.DESCRIZIONE = "Template origine", .IDCODE = xAppIDCODE}.Inserisci(0)
+        Call New clsTEMPLATE_RIGHE With {.ID_TEMPLATE = origine, .CONTO = "4010", .DESCRIZIONE = "Vendite", .ID_PC_BPEXCEL = cRicavi}.Inserisci(0)
+        NelSelettoreAziende(id, Sub(s) Clic(s, "Modifica"), Function(f)
+                                                                 If TypeOf f Is frmEditAzienda Then
+                                                                     CType(f, frmEditAzienda).AZIENDA = "Gamma srl"
+                                                                     Premi(CType(f, frmEditAzienda).SimpleButton21)
+                                                                     Clic(f, "Conferma")
+                                                                 ElseIf TypeOf f Is frmAggiornaTemplate Then
+                                                                     Premi(CType(f, frmAggiornaTemplate).btnTemplate.Controls.OfType(Of Button)().First())
+                                                                     Clic(f, "Conferma")
+                                                                 ElseIf TypeOf f Is frmSelezionaTemplate Then
+                                                                     Punta(CType(f, frmSelezionaTemplate).GridView1, origine)
+                                                                     Clic(f, "Conferma")
+                                                                 ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                                                     Clic(f, "Yes")
+                                                                 Else
+                                                                     Return False
+                                                                 End If
+                                                                 Return True
+                                                             End Function)
         Dim cA As New clsAZIENDE
         cA.Locate(id)
         Assert.Equal("Gamma srl", cA.AZIENDA)
+        Assert.Equal(1, FunzionidiBase.RowCountSqlGenerico("SELECT ID FROM TEMPLATE_RIGHE WHERE CONTO=N'4010' AND ID_TEMPLATE=" & cA.ID_TEMPLATE))
     End Sub
 
     <Fact>

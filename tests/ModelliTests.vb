@@ -32,8 +32,9 @@ Public Class ModelliTests
     ''' budget, and forecasts from January 2024 (economic, a bank loan, a tax instalment plan).
     ''' </summary>
     Private Shared Sub Azienda()
-        Dim v As New clsBPE_VER With {.DESCRIZIONE = "Standard", .IDCODE = xAppIDCODE, .STANDARD = True}
-        v.Inserisci(1)
+        ' A new catalog has the standard chart as version 1; its categories and accounts give way to these.
+        EseguiSql("DELETE FROM BPE_PC WHERE ID_BPE_VER=1")
+        EseguiSql("DELETE FROM BPE_CAT WHERE ID_BPE_VER=1")
         Dim ce As New clsBPE_CAT With {.CATEGORIA = "Economico", .CE = True, .ID_BPE_VER = 1}
         Dim sp As New clsBPE_CAT With {.CATEGORIA = "Patrimoniale", .SP = True, .ID_BPE_VER = 1}
         ce.Inserisci()
@@ -426,7 +427,8 @@ Public Class ModelliTests
 
     ''' <summary>
     ''' frmSelezionaFileOutput turns down a workbook with an unknown model code (red square, Conferma
-    ''' off, no message) and, with its message, one without the BCTool sheet; a model whose BCTool
+    ''' off, no message), a file that is not a workbook with the opening error, and, with its
+    ''' message, one without the BCTool sheet; a model whose BCTool
     ''' names a sheet the workbook lacks gets the form's own message.
     ''' </summary>
     <Fact>
@@ -439,6 +441,15 @@ Public Class ModelliTests
         Assert.DoesNotContain(Messaggi, Function(m) m.StartsWith(cApplicationName))
         Assert.False(s.cmdConferma.Enabled)
         Assert.Equal(Color.Red, s.quadrato.BackColor)
+
+        ' A file that is not a workbook, picked while a valid model is open: the opening error
+        ' reaches the form, and the model open before does not stand in for it.
+        Modello("DEVAJH1", "3=Dati!B2")
+        nome = Path.Combine(cartella, "corrotto.xlsx")
+        File.WriteAllText(nome, "non è una cartella di lavoro")
+        Dialoghi(Sub() Premi(s.SimpleButton1), Sub(f) ScegliFile(f, nome))
+        Assert.Contains(Messaggi, Function(m) m.EndsWith(": Errore nell'apertura del file"))
+        Assert.False(s.cmdConferma.Enabled)
 
         nome = Path.Combine(cartella, "senza.xlsx")
         xWorkBook = New DevExpress.Spreadsheet.Workbook

@@ -83,6 +83,35 @@ Namespace DevExpress.XtraEditors
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
         End Sub
 
+        ' Mono's ShowDialog disables the other open forms and enables them again only when the
+        ' dialog closes, so a dialog ended by Hide left them disabled. From the first XtraForm on,
+        ' every modal dialog (plain Forms too) gives them back when it is hidden, as on Windows.
+        Private Shared ReadOnly dialoghi As New HashSet(Of Form)
+        Private Shared ReadOnly disabilitate As Reflection.FieldInfo = GetType(Form).GetField("disabled_by_showdialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+        Shared Sub New()
+            AddHandler Application.Idle, AddressOf SeguiDialoghi
+        End Sub
+
+        Private Shared Sub SeguiDialoghi(sender As Object, e As EventArgs)
+            For Each f As Form In Application.OpenForms
+                If f.Modal AndAlso dialoghi.Add(f) Then AddHandler f.VisibleChanged, AddressOf DialogoNascosto
+            Next
+        End Sub
+
+        Private Shared Sub DialogoNascosto(sender As Object, e As EventArgs)
+            Dim f As Form = DirectCast(sender, Form)
+            If f.Visible Then Return
+            dialoghi.Remove(f)
+            RemoveHandler f.VisibleChanged, AddressOf DialogoNascosto
+            Dim lista As ArrayList = If(disabilitate Is Nothing, Nothing, DirectCast(disabilitate.GetValue(f), ArrayList))
+            If lista Is Nothing Then Return
+            For Each d As Form In lista
+                d.Enabled = True
+            Next
+            lista.Clear()
+        End Sub
+
         ' A form left undisposed (hidden dialogs) reaches here from its finalizer when the program
         ' ends; Mono's X11 driver can't release windows from that thread, so only Dispose() frees them.
         Protected Overrides Sub Dispose(disposing As Boolean)
