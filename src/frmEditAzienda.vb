@@ -181,16 +181,7 @@ Public Class frmEditAzienda
                 EseguiSql("DELETE FROM TEMPLATE_RIGHE WHERE ID_TEMPLATE=" & cIdTemplate)
                 MsgBox("Tutta le riclassificazioni presenti nel template sono state eliminate", vbOKOnly, cApplicationName)
             Case "C"
-                Dim dsRighe As New DataSet
-                Using da As New SqlClient.SqlDataAdapter("SELECT * FROM dbo.TEMPLATE_RIGHE WHERE ID_TEMPLATE=@id ORDER BY ID", FileConfig)
-                    da.SelectCommand.Parameters.AddWithValue("@id", mEdit.IdTemplateImportazione)
-                    da.Fill(dsRighe, "RIGHE")
-                End Using
-                Dim fElabora As New frmElaboraAggiornaTemplate
-                fElabora.DS = dsRighe
-                fElabora.ID_NUOVO = cIdTemplate
-                fElabora.ShowDialog()
-                fElabora.Close()
+                frmElaboraAggiornaTemplate.Copia(mEdit.IdTemplateImportazione, cIdTemplate)
             Case "A"
         End Select
     End Sub

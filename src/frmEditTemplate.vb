@@ -103,13 +103,7 @@ WHERE dbo.TEMPLATE_RIGHE.ID_TEMPLATE=" & cIdTemplate.ToString & " ORDER BY dbo.T
         fAggiorna.IdTemplate = cIdTemplate
         fAggiorna.ShowDialog()
         If fAggiorna.Tag Is "C" Then
-            Dim dsRighe As New DataSet
-            AggiungiTabella(dsRighe, "RIGHE", "SELECT * FROM dbo.TEMPLATE_RIGHE WHERE ID_TEMPLATE=" & fAggiorna.IdTemplateImportazione.ToString & " ORDER BY ID")
-            Dim fElabora As New frmElaboraAggiornaTemplate
-            fElabora.DS = dsRighe
-            fElabora.ID_NUOVO = cIdTemplate
-            fElabora.ShowDialog()
-            fElabora.Close()
+            frmElaboraAggiornaTemplate.Copia(fAggiorna.IdTemplateImportazione, cIdTemplate)
         ElseIf fAggiorna.Tag Is "E" Then
             EseguiSql("DELETE FROM TEMPLATE_RIGHE WHERE ID_TEMPLATE=" & cIdTemplate.ToString)
         End If

@@ -23,6 +23,21 @@ Public Class frmElaboraAggiornaTemplate
             cDS = value
         End Set
     End Property
+    ''' <summary>
+    ''' Copies the rows of template vIdOrigine into template vIdNuovo, showing the progress.
+    ''' </summary>
+    Friend Shared Sub Copia(ByVal vIdOrigine As Long, ByVal vIdNuovo As Long)
+        Dim dsRighe As New DataSet
+        Using da As New SqlDataAdapter("SELECT * FROM dbo.TEMPLATE_RIGHE WHERE ID_TEMPLATE=@id ORDER BY ID", FileConfig)
+            da.SelectCommand.Parameters.AddWithValue("@id", vIdOrigine)
+            da.Fill(dsRighe, "RIGHE")
+        End Using
+        Dim fElabora As New frmElaboraAggiornaTemplate
+        fElabora.DS = dsRighe
+        fElabora.ID_NUOVO = vIdNuovo
+        fElabora.ShowDialog()
+        fElabora.Close()
+    End Sub
     Private Sub pbAbbinamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub

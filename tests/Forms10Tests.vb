@@ -27,8 +27,7 @@ Public Class Forms10Tests
         Return Sub(f) f.BeginInvoke(New MethodInvoker(Sub() g(f)))
     End Function
 
-    ''' <summary>Runs the button's Click handler (PerformClick does nothing while a dialog it opened
-    ''' has just closed and the form is not enabled again yet).</summary>
+    ''' <summary>Runs the button's Click handler directly, as a click on it does.</summary>
     Private Shared Sub Clic(b As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub

@@ -31,8 +31,7 @@ Public Class Forms12Tests
             End Sub)))
     End Sub
 
-    ''' <summary>Runs the Click handler (PerformClick does nothing while the form is disabled by a
-    ''' dialog that has just closed).</summary>
+    ''' <summary>Runs the button's Click handler directly, as a click on it does.</summary>
     Private Shared Sub Premi(b As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
     End Sub
@@ -135,6 +134,55 @@ Public Class Forms12Tests
         Assert.True(l.Locate(idL) AndAlso l.ACC_Q)
         Dialoghi(Sub() a.BarButtonItem21.PerformClick(), Function(f) False)
         Assert.True(l.Locate(idL) AndAlso Not l.ACC_Q)
+    End Sub
+
+    ''' <summary>Past the licence, Timer1_Tick shows frmLogin over the shown main window, which takes clicks after the login.</summary>
+    <Fact>
+    Public Sub DopoIlLoginLaFinestraPrincipaleRiceveIClic()
+        Dim a = Avvio()
+        a.Show()
+        Dim frmL As New frmLogin
+        Dim server As String = xDatabaseName, catalogo As String = xCatalog, utente As String = xUsername, password As String = xUserPassword
+        Dialoghi(Sub() frmL.ShowDialog(), Function(f) f Is frmL AndAlso Fatto(Sub()
+                                                                                  frmL.txtDatabaseName.Text = server
+                                                                                  frmL.txtCatalog.Text = catalogo
+                                                                                  frmL.txtUserName.Text = utente
+                                                                                  frmL.txtPassword.Text = password
+                                                                                  frmL.SimpleButton30.PerformClick()
+                                                                              End Sub))
+        Assert.Equal("C", frmL.Tag)
+        frmL.Dispose()
+        Assert.True(a.Enabled)
+        a.Close()
+    End Sub
+
+    ''' <summary>frmLicenze → Aggiungi → frmEditLicenza → Conferma (a dialog ended by Hide), then Aggiungi again.</summary>
+    <Fact>
+    Public Sub DopoUnDialogoNascostoLaFinestraSottoRiceveIClic()
+        xAppLicenzaDeveloper = True
+        Dim lic As New frmLicenze
+        Dim abilitata As Boolean = False
+        Dim aperti As Integer = 0
+        Dialoghi(Sub() lic.ShowDialog(), Function(f)
+                                            If f Is lic Then
+                                                lic.SimpleButton5.PerformClick()
+                                                abilitata = lic.Enabled
+                                                lic.SimpleButton5.PerformClick()
+                                                lic.Hide()
+                                            ElseIf TypeOf f Is frmEditLicenza Then
+                                                Dim e = DirectCast(f, frmEditLicenza)
+                                                aperti += 1
+                                                e.IDCODE = "DIALOGHI01"
+                                                e.UTENZA = "Cliente dialoghi"
+                                                If aperti = 1 Then e.SimpleButton3.PerformClick() Else e.SimpleButton4.PerformClick()
+                                            Else
+                                                Return False
+                                            End If
+                                            Return True
+                                        End Function)
+        Assert.True(abilitata)
+        Assert.Equal(2, aperti)
+        Assert.Equal(1, Conta("SELECT ID FROM LICENZE WHERE IDCODE='DIALOGHI01'"))
     End Sub
 
     ''' <summary>Job 8: a licence imported from a .dlc, edited, expired and cleaned away with its HWIDs.</summary>
