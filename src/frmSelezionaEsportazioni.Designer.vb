@@ -24,6 +24,7 @@ Partial Class frmSelezionaEsportazioni
         Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton2 = New DevExpress.XtraEditors.SimpleButton()
+        Me.SimpleButton3 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton10 = New DevExpress.XtraEditors.SimpleButton()
         Me.SimpleButton8 = New DevExpress.XtraEditors.SimpleButton()
         CType(Me.btnAzienda.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -89,6 +90,11 @@ Partial Class frmSelezionaEsportazioni
         Me.SimpleButton2.Size = New System.Drawing.Size(104, 28)
         Me.SimpleButton2.TabIndex = 4
         Me.SimpleButton2.Text = "Esporta XLS"
+        Me.SimpleButton3.Location = New System.Drawing.Point(232, 317)
+        Me.SimpleButton3.Name = "SimpleButton3"
+        Me.SimpleButton3.Size = New System.Drawing.Size(104, 28)
+        Me.SimpleButton3.TabIndex = 7
+        Me.SimpleButton3.Text = "Rettifiche"
         Me.SimpleButton10.Location = New System.Drawing.Point(417, 317)
         Me.SimpleButton10.Name = "SimpleButton10"
         Me.SimpleButton10.Size = New System.Drawing.Size(104, 28)
@@ -108,6 +114,7 @@ Partial Class frmSelezionaEsportazioni
         Me.Controls.Add(Me.GridControl1)
         Me.Controls.Add(Me.SimpleButton1)
         Me.Controls.Add(Me.SimpleButton2)
+        Me.Controls.Add(Me.SimpleButton3)
         Me.Controls.Add(Me.SimpleButton10)
         Me.Controls.Add(Me.SimpleButton8)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
@@ -132,6 +139,7 @@ Partial Class frmSelezionaEsportazioni
     Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton3 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents SimpleButton10 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents SimpleButton8 As DevExpress.XtraEditors.SimpleButton
 End Class

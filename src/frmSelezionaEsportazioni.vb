@@ -2,7 +2,8 @@ Imports System.ComponentModel
 
 ''' <summary>
 ''' Imports of a company with their elaboration (ELABORAZIONI.ID is the import's ID). Elabora turns
-''' the focused import into an elaboration, Esporta sends it to Excel. SOLOPRONTE lists only the
+''' the focused import into an elaboration, Esporta sends it to Excel, Rettifiche enters DARE and
+''' AVERE on one of its accounts through frmEditRettifica. SOLOPRONTE lists only the
 ''' elaborated ones. Tag "C" on confirm, "A" on cancel, then Hide.
 ''' </summary>
 Public Class frmSelezionaEsportazioni
@@ -123,6 +124,49 @@ Public Class frmSelezionaEsportazioni
         frm.ID_ELABORAZIONE = vId
         frm.BLOCCA = True
         frm.ShowDialog()
+    End Sub
+
+    Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
+        Dim vId As Long = Id()
+        If vId = 0 Then Exit Sub
+        Dim cEla As New clsELABORAZIONI
+        If Not cEla.Locate(vId) Then
+            MsgBox("Elaborare prima l'importazione selezionata", MsgBoxStyle.Critical, cApplicationName)
+            Exit Sub
+        End If
+        Dim cAzienda As New clsAZIENDE
+        cAzienda.Locate(cIdAzienda)
+        Dim cConto As New clsBPE_PC
+        cConto.Seleziona(cAzienda.ID_BPE_VER)
+        If Not cConto.SELEZIONATO Then Exit Sub
+        ' The run holds one row per account of the chart, written by frmElaboraImportazione.
+        Dim vIdRiga As Object
+        Using conn As New SqlClient.SqlConnection(FileConfig)
+            Using cmd As New SqlClient.SqlCommand("SELECT ID FROM ELABORAZIONI_RIGHE WHERE ID_ELABORAZIONE=@idElaborazione AND ID_BPE_PC=@idConto", conn)
+                cmd.Parameters.AddWithValue("@idElaborazione", vId)
+                cmd.Parameters.AddWithValue("@idConto", cConto.ID)
+                conn.Open()
+                vIdRiga = cmd.ExecuteScalar()
+            End Using
+        End Using
+        If vIdRiga Is Nothing Then Exit Sub
+        Dim cRiga As New clsELABORAZIONI_RIGHE
+        cRiga.Locate(CLng(vIdRiga))
+        Using frm As New frmEditRettifica
+            frm.txtConto.Text = cConto.CONTO
+            frm.txtDescrizione.Text = cConto.DESCRIZIONE
+            frm.valValore.Value = cRiga.VALORE
+            frm.valIMPORTO.Value = cRiga.IMPORTO
+            frm.valDare.Value = cRiga.DARE
+            frm.valAvere.Value = cRiga.AVERE
+            frm.ShowDialog()
+            If frm.Tag Is "C" Then
+                cRiga.DARE = frm.valDare.Value
+                cRiga.AVERE = frm.valAvere.Value
+                cRiga.IMPORTO = frm.valIMPORTO.Value
+                cRiga.Registra()
+            End If
+        End Using
     End Sub
 
     Private Sub SimpleButton10_Click(sender As Object, e As EventArgs) Handles SimpleButton10.Click

@@ -502,6 +502,52 @@ Public Class Forms9Tests
         Assert.Equal({"C01", "400"}, {"A3", "D3"}.Select(Function(c) xcl.LeggiTesto(c)))
     End Sub
 
+    <Fact>
+    Public Sub RettificaDiUnContoEsportata()
+        Dim idAz As Long = NuovaAzienda("Omicron")
+        Dim id As Long = NuovaImportazione(idAz)
+        Dim rettifica = Function(f As Form)
+                            If TypeOf f Is frmSelezionaEsportazioni Then
+                                Clic(f, "Rettifiche")
+                                Clic(f, "Annulla")
+                            ElseIf TypeOf f Is frmSelezionaPC Then
+                                Punta(CType(f, frmSelezionaPC).GridView1, cRicavi)
+                                Clic(f, "Conferma")
+                            ElseIf TypeOf f Is frmEditRettifica Then
+                                CType(f, frmEditRettifica).valDare.Value = 100
+                                CType(f, frmEditRettifica).valAvere.Value = 30
+                                Clic(f, "Conferma")
+                            Else
+                                Return False
+                            End If
+                            Return True
+                        End Function
+        Dialoghi(Sub() Call New clsELABORAZIONI().Seleziona(0), rettifica)
+        Assert.Contains(Messaggi, Function(m) m.Contains("Elaborare prima"))
+
+        RendiElaborabile(id)
+        Elabora()
+        Dialoghi(Sub() Call New clsELABORAZIONI().Seleziona(0), rettifica)
+        Dim dt As New DataTable
+        RiempiDataTable(dt, "SELECT VALORE, DARE, AVERE, IMPORTO FROM ELABORAZIONI_RIGHE WHERE ID_ELABORAZIONE=" & id & " AND ID_BPE_PC=" & cRicavi)
+        Assert.Equal({-1000D, 100D, 30D, -930D}, dt.Rows(0).ItemArray.Select(Function(v) CDec(v)))
+
+        Dim nome As String = Path.Combine(cartella, "rettifiche.xlsx")
+        Dialoghi(Sub() Call New frmEsportaXLS With {.ID_AZIENDA = idAz, .ID_ELABORAZIONE = id}.ShowDialog(), Function(f)
+                                                                                                            If TypeOf f Is frmEsportaXLS Then
+                                                                                                                Clic(f, "Esp. Rettifiche")
+                                                                                                                Clic(f, "Chiudi")
+                                                                                                            ElseIf f.GetType().Name = "DialogForm" Then
+                                                                                                                ScegliFile(f, nome)
+                                                                                                            Else
+                                                                                                                Return False
+                                                                                                            End If
+                                                                                                            Return True
+                                                                                                        End Function)
+        Assert.True(ApriWorkbook(nome))
+        Assert.Equal({"R01", "-1000", "100", "30", "-930", Nothing}, {"C2", "F2", "G2", "H2", "I2", "C3"}.Select(Function(c) xcl.LeggiTesto(c)))
+    End Sub
+
     ' --- D. XBRL ---------------------------------------------------------------------------
 
     <Fact>
