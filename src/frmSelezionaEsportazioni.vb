@@ -111,14 +111,23 @@ Public Class frmSelezionaEsportazioni
         PuntaRecord(vId)
     End Sub
 
-    Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
+    ''' <summary>
+    ''' The focused import when it has been elaborated; otherwise 0, with a message when one is focused.
+    ''' </summary>
+    Private Function IdElaborato() As Long
         Dim vId As Long = Id()
-        If vId = 0 Then Exit Sub
+        If vId = 0 Then Return 0
         Dim cEla As New clsELABORAZIONI
         If Not cEla.Locate(vId) Then
             MsgBox("Elaborare prima l'importazione selezionata", MsgBoxStyle.Critical, cApplicationName)
-            Exit Sub
+            Return 0
         End If
+        Return vId
+    End Function
+
+    Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
+        Dim vId As Long = IdElaborato()
+        If vId = 0 Then Exit Sub
         Dim frm As New frmEsportaXLS
         frm.ID_AZIENDA = cIdAzienda
         frm.ID_ELABORAZIONE = vId
@@ -127,13 +136,8 @@ Public Class frmSelezionaEsportazioni
     End Sub
 
     Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
-        Dim vId As Long = Id()
+        Dim vId As Long = IdElaborato()
         If vId = 0 Then Exit Sub
-        Dim cEla As New clsELABORAZIONI
-        If Not cEla.Locate(vId) Then
-            MsgBox("Elaborare prima l'importazione selezionata", MsgBoxStyle.Critical, cApplicationName)
-            Exit Sub
-        End If
         Dim cAzienda As New clsAZIENDE
         cAzienda.Locate(cIdAzienda)
         Dim cConto As New clsBPE_PC

@@ -31,20 +31,6 @@ Public Class Forms12Tests
             End Sub)))
     End Sub
 
-    ''' <summary>Runs the button's Click handler directly, as a click on it does.</summary>
-    Private Shared Sub Premi(b As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Trova(c As Control, cond As Func(Of Control, Boolean)) As Control
-        For Each x As Control In c.Controls
-            If cond(x) Then Return x
-            Dim t = Trova(x, cond)
-            If t IsNot Nothing Then Return t
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>Clicks the button captioned testo, or closes the form when it has none.</summary>
     Private Shared Sub Clic(f As Form, testo As String)
         Dim b = Trova(f, Function(x) TypeOf x Is ButtonBase AndAlso x.Text.Replace("&", "") = testo)
@@ -56,11 +42,6 @@ Public Class Forms12Tests
         If f.GetType().Name <> "DialogForm" Then Return False
         Trova(f, Function(x) TypeOf x Is ComboBox AndAlso CType(x, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = percorso
         Clic(f, If(Trova(f, Function(x) x.Text = "Save") Is Nothing, "Open", "Save"))
-        Return True
-    End Function
-
-    Private Shared Function Fatto(a As Action) As Boolean
-        a()
         Return True
     End Function
 

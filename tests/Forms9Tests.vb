@@ -35,29 +35,10 @@ Public Class Forms9Tests
 
     ' --- answering dialogs ---------------------------------------------------------------------
 
-    ''' <summary>Runs the button's Click handler (also when its tab is not shown).</summary>
-    Private Shared Sub Premi(b As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Trova(c As Control, cond As Func(Of Control, Boolean)) As Control
-        For Each x As Control In c.Controls
-            If cond(x) Then Return x
-            Dim t = Trova(x, cond)
-            If t IsNot Nothing Then Return t
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>Clicks the button captioned testo: a message box answer or a form's button.</summary>
     Private Shared Sub Clic(f As Form, testo As String)
         Premi(Trova(f, Function(x) TypeOf x Is ButtonBase AndAlso x.Text.Replace("&", "") = testo))
     End Sub
-
-    Private Shared Function Fatto(a As Action) As Boolean
-        a()
-        Return True
-    End Function
 
     ''' <summary>Answers a file dialog with the full path of a file.</summary>
     Private Shared Sub ScegliFile(f As Form, percorso As String)

@@ -139,11 +139,6 @@ Public Class ModelliTests
         Next
     End Sub
 
-    ''' <summary>Runs a control's Click handler, as a click does.</summary>
-    Private Shared Sub Premi(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Campo(f As Form, nome As String) As Object
         Dim p As PropertyInfo = f.GetType().GetProperty(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
         Return If(p Is Nothing, Nothing, p.GetValue(f))
@@ -186,14 +181,6 @@ Public Class ModelliTests
         Trova(f, Function(c) TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown).Text = percorso
         Premi(Trova(f, Function(c) TypeOf c Is ButtonBase AndAlso c.Text.Replace("&", "") = "Open"))
     End Sub
-
-    Private Shared Function Trova(c As Control, cond As Func(Of Control, Boolean)) As Control
-        For Each x As Control In c.Controls
-            Dim t As Control = If(cond(x), x, Trova(x, cond))
-            If t IsNot Nothing Then Return t
-        Next
-        Return Nothing
-    End Function
 
     ' --- the model jobs ---------------------------------------------------------------------------
 

@@ -33,6 +33,27 @@ Friend Module TestUi
         End Try
     End Sub
 
+    ''' <summary>Runs the control's Click handler directly, as a click on it does (also when its tab is not shown).</summary>
+    Friend Sub Premi(b As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The first control under c, at any depth, for which cond holds.</summary>
+    Friend Function Trova(c As Control, cond As Func(Of Control, Boolean)) As Control
+        For Each x As Control In c.Controls
+            If cond(x) Then Return x
+            Dim t = Trova(x, cond)
+            If t IsNot Nothing Then Return t
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Runs a inside a condition, for answers written as one expression.</summary>
+    Friend Function Fatto(a As Action) As Boolean
+        a()
+        Return True
+    End Function
+
     ''' <summary>The caption and, for a message box, its text.</summary>
     Friend Function TestoDialogo(f As Form) As String
         Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
