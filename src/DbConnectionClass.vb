@@ -13,10 +13,10 @@ Public Class DbConnectionClass
             Dim comando As String
 
             comando = "SQLlocaldb create BPC"
-            Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus)
+            Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus, True)
 
             comando = "SQLlocaldb start BPC"
-            Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus)
+            Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus, True)
 
             '******************************************************
             '* Connessione al Database.
