@@ -97,6 +97,7 @@ Public Class DevExpressExcel
         End Get
         Set(ByVal sValue As Short)
             xWorkSheet = xWorkBook.Worksheets(sValue)
+            vFoglio = xWorkSheet.Index()
         End Set
     End Property
 
