@@ -19,7 +19,7 @@ Public Class DevExpressExcelExport
         Dim iRemainder As Integer
         Dim vRes As String = ""
 
-        iAlpha = Int(iCol / 27)
+        iAlpha = (iCol - 1) \ 26
         iRemainder = iCol - (iAlpha * 26)
 
         If iAlpha > 0 Then
@@ -97,6 +97,7 @@ Public Class DevExpressExcelExport
         End Get
         Set(ByVal sValue As Short)
             wrksht = wrkbk.Worksheets(sValue)
+            vFoglio = wrksht.Index
         End Set
     End Property
 
@@ -119,7 +120,6 @@ Public Class DevExpressExcelExport
     Public Function ScriviTesto(ByVal vdata As String, ByVal vvalue As String) As Boolean
         cell = wrksht.Cells(vdata)
         cell.Value = vvalue
-        MsgBox(cell.Value.TextValue)
         ScriviTesto = True
     End Function
 
