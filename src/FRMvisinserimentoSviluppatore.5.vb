@@ -279,6 +279,7 @@ Partial Public Class frmVisInserimentoSviluppatore
         ' ShowDialog blocks, so MESI_RESIDUI is read only after the dialog has been dismissed.
         cMesiResidui = frmS.MESI_RESIDUI
         frmS.Close()
+        frmS.Dispose()
     End Sub
 
     Private Sub dtData_EditValueChanged(sender As Object, e As EventArgs) Handles dtData.EditValueChanged
