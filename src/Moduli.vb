@@ -361,8 +361,8 @@ Module Moduli  'TALVOVEX.Moduli
         End If
     End Function
     ''' <summary>
-    ''' Each file is read as text and ASCII-encoded before hashing, so non-ASCII characters become
-    ''' '?' first. Any exception, including a missing file, leaves the result False.
+    ''' Each file's raw bytes are hashed, and the hashes are compared as Base64 text. Any exception,
+    ''' including a missing file, leaves the result False.
     ''' </summary>
     Public Function CompareFiles(ByVal FileFullPath1 As String, ByVal FileFullPath2 As String) As Boolean
         Dim cryptSvcPrvdr As New MD5CryptoServiceProvider
@@ -377,15 +377,15 @@ Module Moduli  'TALVOVEX.Moduli
         Try
             Dim fileStrm As New FileStream(FileFullPath1, FileMode.Open)
             Dim fileRdr As New StreamReader(fileStrm)
-            Dim fileData As Byte() = ascii.GetBytes(fileRdr.ReadToEnd)
-            Dim fileHash1 As String = ascii.GetString(cryptSvcPrvdr.ComputeHash(fileData))
+            Dim fileData As Byte() = cryptSvcPrvdr.ComputeHash(fileStrm)
+            Dim fileHash1 As String = Convert.ToBase64String(fileData)
             fileRdr.Close()
             fileStrm.Close()
             'open next file
             fileStrm = New FileStream(FileFullPath2, FileMode.Open)
             fileRdr = New StreamReader(fileStrm)
-            Dim fileData2 As Byte() = ascii.GetBytes(fileRdr.ReadToEnd)
-            Dim fileHash2 As String = ascii.GetString(cryptSvcPrvdr.ComputeHash(fileData2))
+            Dim fileData2 As Byte() = cryptSvcPrvdr.ComputeHash(fileStrm)
+            Dim fileHash2 As String = Convert.ToBase64String(fileData2)
             CompareFiles = (fileHash1 = fileHash2)
             fileRdr.Close()
             fileStrm.Close()
@@ -405,7 +405,7 @@ Module Moduli  'TALVOVEX.Moduli
             Dim comando As String
 
             comando = "SQLlocaldb STOP BPC"
-            Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus)
+            Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus, True)
 
             comando = "SQLlocaldb DELETE BPC"
             Shell("cmd.exe /c" & comando, AppWinStyle.NormalFocus)
@@ -588,9 +588,8 @@ Module Moduli  'TALVOVEX.Moduli
         Else
             xSQL = xSQL & " and dbo.AI_RICLASSIFICAZIONI.SP=1"
         End If
-        ' Single quotes are doubled so the text stays inside the literal. LIKE still treats % and
-        ' _ in vRicerca as wildcards.
-        xSQL = xSQL & " AND dbo.AI_RICLASSIFICAZIONI.DESCRIZIONE LIKE N'" & Replace(vRicerca, "'", "''") & "'"
+        ' Single quotes are doubled so the text stays inside the literal.
+        xSQL = xSQL & " AND dbo.AI_RICLASSIFICAZIONI.DESCRIZIONE = N'" & Replace(vRicerca, "'", "''") & "'"
         RiempiDataTable(xTB, xSQL)
         Try
             If xTB.Rows.Count > 0 Then
