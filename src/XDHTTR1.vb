@@ -206,6 +206,7 @@ Public Class XDHTTR1
             If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdBilancioN3 Or cIdBilancioN1 = cIdBilancioN4 Or cIdBilancioN1 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                 cIdBilancioN1 = 0
+                ButtonEdit2.Text = ""
             Else
                 ButtonEdit2.Text = cImportazioni.DESCRIZIONE
             End If
@@ -242,6 +243,7 @@ Public Class XDHTTR1
             If cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN4 Or cIdBilancioN3 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                 cIdBilancioN3 = 0
+                ButtonEdit4.Text = ""
             Else
                 ButtonEdit4.Text = cImportazioni.DESCRIZIONE
             End If
@@ -264,6 +266,7 @@ Public Class XDHTTR1
             If cIdBilancioN4 = cIdBilancioN1 Or cIdBilancioN4 = cIdBilancioN2 Or cIdBilancioN4 = cIdBilancioN3 Or cIdBilancioN4 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                 cIdBilancioN4 = 0
+                ButtonEdit5.Text = ""
             Else
                 ButtonEdit5.Text = cImportazioni.DESCRIZIONE
             End If
@@ -281,6 +284,7 @@ Public Class XDHTTR1
             If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN3 Or cIdUltimoCESP = cIdBilancioN4 Or cIdUltimoCESP = cIdBilancioN2 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit7.Text = ""
             Else
                 ButtonEdit7.Text = cImportazioni.DESCRIZIONE
             End If
@@ -300,6 +304,7 @@ Public Class XDHTTR1
             If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                 cIdBilancioN2 = 0
+                ButtonEdit3.Text = ""
             Else
                 ButtonEdit3.Text = cImportazioni.DESCRIZIONE
             End If
@@ -320,44 +325,51 @@ Public Class XDHTTR1
         panelCalcolo.Visible = True
 
 
-        If chkUltimoCESP.Checked = True Then
-            If cIdUltimoCESP > 0 Then
-                InserisciUltimoCESP(chkRettifiche.Checked)
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
+        Try
+            If chkUltimoCESP.Checked = True Then
+                If cIdUltimoCESP > 0 Then
+                    InserisciUltimoCESP(chkRettifiche.Checked)
+                End If
             End If
-        End If
-        If chkBilancioN1.Checked = True Then
-            If cIdBilancioN1 > 0 Then
-                InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+            If chkBilancioN1.Checked = True Then
+                If cIdBilancioN1 > 0 Then
+                    InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+                End If
             End If
-        End If
-        If chkBilancioN2.Checked = True Then
-            If cIdBilancioN2 > 0 Then
-                InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+            If chkBilancioN2.Checked = True Then
+                If cIdBilancioN2 > 0 Then
+                    InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+                End If
             End If
-        End If
-        If chkBilancioN3.Checked = True Then
-            If cIdBilancioN3 > 0 Then
-                InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
+            If chkBilancioN3.Checked = True Then
+                If cIdBilancioN3 > 0 Then
+                    InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
+                End If
             End If
-        End If
-        If chkBilancioN4.Checked = True Then
-            If cIdBilancioN4 > 0 Then
-                InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
+            If chkBilancioN4.Checked = True Then
+                If cIdBilancioN4 > 0 Then
+                    InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
+                End If
             End If
-        End If
-        If chkBudget.Checked = True Then
-            If cIdBudget > 0 Then
-                InserisciBudget(cIdBudget, "Budget")
+            If chkBudget.Checked = True Then
+                If cIdBudget > 0 Then
+                    InserisciBudget(cIdBudget, "Budget")
+                End If
             End If
-        End If
 
-        ' Formulas are recomputed after every write and before saving, so the saved file holds
-        ' results that reflect the new values.
-        xWorkBook.CalculateFullRebuild()
-        SalvaWorkbook(cNomeFile)
-        MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
-        Tag = "C"
-        Hide()
+            ' Formulas are recomputed after every write and before saving, so the saved file holds
+            ' results that reflect the new values.
+            xWorkBook.CalculateFullRebuild()
+            SalvaWorkbook(cNomeFile)
+            MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
+            Tag = "C"
+            Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
@@ -515,7 +527,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         ' Rows are held in a Short, so a start row plus a row count above 32767 overflows.
         Dim vRigaExcel As Short = vRiga
         Dim vCella As String = ""
@@ -555,7 +567,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         Dim vRigaExcel As Short = vRiga
         Dim vCella As String = ""
         Dim vColonnaLettera As String
