@@ -31,6 +31,7 @@ Public Class clsAI_RICLASSIFICAZIONI
         SvuotaCampi()
 
         connAI_RICLASSIFICAZIONI.Open()
+        Try
         Using rs As SqlDataReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
 
             Try
@@ -52,7 +53,9 @@ Public Class clsAI_RICLASSIFICAZIONI
                 mvarSelezionato = False
             End Try
         End Using
-        connAI_RICLASSIFICAZIONI.Close()
+        Finally
+            connAI_RICLASSIFICAZIONI.Close()
+        End Try
     End Sub
     ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -187,6 +190,8 @@ Public Class clsAI_RICLASSIFICAZIONI
             connAI_RICLASSIFICAZIONI.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connAI_RICLASSIFICAZIONI.Close()
         End Try
     End Sub
     Friend Function Locate(ByVal vId As Long) As Boolean
@@ -246,6 +251,8 @@ Public Class clsAI_RICLASSIFICAZIONI
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connAI_RICLASSIFICAZIONI.Close()
         End Try
     End Function
     Sub Elimina(xid As Long)
@@ -295,7 +302,7 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ABBINATO = 1) AND (dbo.AZIENDE.IDCODE = 'G6
             vEsisteGia = False
             ' An existing entry is the same description with the same ID_PDC. Only the first match
             ' found is examined.
-            vSql = "SELECT ID, VERIFICATO FROM dbo.AI_RICLASSIFICAZIONI WHERE DESCRIZIONE LIKE N'" & vR.Item("DESCRIZIONE").ToString.Replace("'", "''") & "' AND ID_PDC=" & vR.Item("ID_BPE_VER").ToString
+            vSql = "SELECT ID, VERIFICATO FROM dbo.AI_RICLASSIFICAZIONI WHERE DESCRIZIONE = N'" & vR.Item("DESCRIZIONE").ToString.Replace("'", "''") & "' AND ID_PDC=" & vR.Item("ID_BPE_VER").ToString
             RiempiDataTable(vRsVerifica, vSql)
             If vRsVerifica.Rows.Count > 0 Then
                 vPAS.Locate(vRsVerifica.Rows(0).Item("ID"))
@@ -339,7 +346,7 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ABBINATO = 1) AND (dbo.AZIENDE.IDCODE <> 'G
             vEsisteGia = False
             ' Here any existing entry, verified or not, blocks the insert. So entries written by
             ' the first pass are never overwritten by other companies.
-            vSql = "SELECT ID, VERIFICATO FROM dbo.AI_RICLASSIFICAZIONI WHERE DESCRIZIONE LIKE N'" & vR.Item("DESCRIZIONE").ToString.Replace("'", "''") & "' AND ID_PDC=" & vR.Item("ID_BPE_VER").ToString
+            vSql = "SELECT ID, VERIFICATO FROM dbo.AI_RICLASSIFICAZIONI WHERE DESCRIZIONE = N'" & vR.Item("DESCRIZIONE").ToString.Replace("'", "''") & "' AND ID_PDC=" & vR.Item("ID_BPE_VER").ToString
             RiempiDataTable(vRsVerifica, vSql)
             If vRsVerifica.Rows.Count > 0 Then
                 vEsisteGia = True
