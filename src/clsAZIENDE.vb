@@ -28,6 +28,7 @@ Public Class clsAZIENDE
         SvuotaCampi()
 
         connAZIENDE.Open()
+        Try
         Using REC As SqlDataReader = cmdTap01x.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While REC.Read
@@ -51,7 +52,9 @@ Public Class clsAZIENDE
                 mvarSelezionato = False
             End Try
         End Using
-        connAZIENDE.Close()
+        Finally
+            connAZIENDE.Close()
+        End Try
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -188,10 +191,11 @@ Public Class clsAZIENDE
             connAZIENDE.Open()
             'ESECUZIONE QUERY
             cmd.ExecuteNonQuery()
-            'CHIUSURA CONNESSIONE
-            connAZIENDE.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            'CHIUSURA CONNESSIONE
+            connAZIENDE.Close()
         End Try
     End Sub
     Friend Function Locate(ByVal vId As Long) As Boolean
@@ -238,14 +242,15 @@ Public Class clsAZIENDE
             connAZIENDE.Open()
             'ESECUZIONE QUERY
             cmd.ExecuteNonQuery()
-            'CHIUSURA CONNESSIONE
-            connAZIENDE.Close()
             'RENDO DISPONIBILE L'ID
             mvarID = Vid
             Inserisci = mvarID
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            'CHIUSURA CONNESSIONE
+            connAZIENDE.Close()
         End Try
     End Function
     Public Sub Elimina(ByVal xid As Long)
@@ -263,7 +268,7 @@ Public Class clsAZIENDE
     Friend Function Edit(Optional ByVal cId As Long = 0) As Boolean
         ' With an id the record is loaded. Without one, a record must already be selected.
         If cId > 0 Then
-            Locate(cId)
+            If Not Locate(cId) Then Return False
         Else
             If mvarSelezionato = False Then
                 Return False
@@ -310,6 +315,7 @@ Public Class clsAZIENDE
         Using f = New frmNuovaAzienda
             f.ShowDialog()
             If f.Tag Is "C" Then
+                SvuotaCampi()
                 With f
                     mvarAZIENDA = .AZIENDA
                     mvarCARTELLA_PREDEFINITA = .CARTELLA_PREDEFINITA
@@ -321,6 +327,7 @@ Public Class clsAZIENDE
                 ' The company row must exist first, because its id becomes ID_AZIENDA of the
                 ' default template.
                 Dim IdNuovo As Long = Inserisci()
+                If IdNuovo = 0 Then Return 0
                 Dim XTEMP As New clsTEMPLATE
                 XTEMP.SvuotaCampi()
                 XTEMP.DESCRIZIONE = mvarAZIENDA & " - Predefinito"
@@ -335,10 +342,11 @@ Public Class clsAZIENDE
                 'PER COMPLETEZZA PASSO IL TEMPLATE DA SCARICARE SE UTILIZZATO
                 If f.ID_TEMPLATE <> 0 Then
                     If f.chkCreaNuova.Checked Then
-                        Dim FE As New frmElaboraDuplicaTemplate
-                        FE.ID_NUOVO = IdTemNew
-                        FE.ID_ESISTENTE = f.ID_TEMPLATE
-                        FE.ShowDialog()
+                        Using FE As New frmElaboraDuplicaTemplate
+                            FE.ID_NUOVO = IdTemNew
+                            FE.ID_ESISTENTE = f.ID_TEMPLATE
+                            FE.ShowDialog()
+                        End Using
                     End If
                 End If
                 Return IdNuovo
@@ -352,6 +360,7 @@ Public Class clsAZIENDE
         X.ShowDialog()
         If X.Tag Is "C" Then
             Call ConnettiDati(X.Id)
+            X.Dispose()
             'SE LA VERSIONE DI BASE NON E' STANDARD E USER NON AMMETTE
             'ABORT
             Dim xV As New clsBPE_VER
@@ -366,6 +375,7 @@ Public Class clsAZIENDE
         Else
             ' Cancelling the picker unselects without clearing the fields loaded before.
             mvarSelezionato = False
+            X.Dispose()
         End If
     End Sub
 End Class
