@@ -16,6 +16,7 @@ Public Class clsBILANCI_SEMP
         SvuotaCampi()
 
         connBILANCI_SEMP.Open()
+        Try
         Using dr As SqlClient.SqlDataReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
             Try
 
@@ -35,7 +36,9 @@ Public Class clsBILANCI_SEMP
                 mvarSelezionato = False
             End Try
         End Using
-        connBILANCI_SEMP.Close()
+        Finally
+            connBILANCI_SEMP.Close()
+        End Try
     End Sub
     Public Sub Seleziona(Optional ByVal vIdAzienda As Long = 0)
         Dim frs As New frmSelezionaImportazioneXBRL
@@ -45,9 +48,11 @@ Public Class clsBILANCI_SEMP
         ' values but SELEZIONATO becomes False.
         If frs.Tag Is "C" Then
             ConnettiDati(frs.Id)
+            frs.Dispose()
             Exit Sub
         End If
         mvarSelezionato = False
+        frs.Dispose()
     End Sub
 
 
@@ -140,6 +145,8 @@ Public Class clsBILANCI_SEMP
                 connBILANCI_SEMP.Close()
             Catch e As Exception
                 MessageBox.Show(e.Message.ToString(), "Error Messag")
+            Finally
+                connBILANCI_SEMP.Close()
             End Try
         End With
     End Sub
@@ -190,6 +197,8 @@ Public Class clsBILANCI_SEMP
             Catch e As Exception
                 MessageBox.Show(e.Message.ToString(), "Error Message")
                 Inserisci = 0
+            Finally
+                connBILANCI_SEMP.Close()
             End Try
         End With
     End Function
@@ -223,7 +232,10 @@ Public Class clsBILANCI_SEMP
                 End With
 
 
-                Inserisci(vId)
+                If Inserisci(vId) = 0 Then
+                    EseguiSql("DELETE FROM BILANCI_SEMP_RIGHE WHERE ID_BILANCIO=" & vId.ToString)
+                    vId = 0
+                End If
             Else
                 ' On cancel no header is inserted, any rows saved under the reserved id are
                 ' removed, and the function returns 0.
@@ -236,8 +248,11 @@ Public Class clsBILANCI_SEMP
 
     Friend Function Edit(Optional ByVal cId As Long = 0) As Boolean
         If cId > 0 Then
-            ' The result of Locate is not checked. On a miss the fields are simply cleared.
-            Locate(cId)
+            ' On a miss Locate clears the fields and nothing is opened for editing.
+            If Not Locate(cId) Then
+                Edit = False
+                Exit Function
+            End If
         Else
             If mvarSelezionato = False Then
                 Edit = False
