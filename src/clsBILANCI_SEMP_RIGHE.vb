@@ -16,6 +16,7 @@ Public Class clsBILANCI_SEMP_RIGHE
         SvuotaCampi()
 
         connBILANCI_SEMP_RIGHE.Open()
+        Try
         Using dr As SqlClient.SqlDataReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
             Try
 
@@ -40,7 +41,9 @@ Public Class clsBILANCI_SEMP_RIGHE
                 mvarSelezionato = False
             End Try
         End Using
-        connBILANCI_SEMP_RIGHE.Close()
+        Finally
+            connBILANCI_SEMP_RIGHE.Close()
+        End Try
     End Sub
 
     Private mvarSelezionato As Boolean = False
@@ -171,6 +174,8 @@ Public Class clsBILANCI_SEMP_RIGHE
                 connBILANCI_SEMP_RIGHE.Close()
             Catch e As Exception
                 MessageBox.Show(e.Message.ToString(), "Error Messag")
+            Finally
+                connBILANCI_SEMP_RIGHE.Close()
             End Try
         End With
     End Sub
@@ -224,6 +229,8 @@ Public Class clsBILANCI_SEMP_RIGHE
             Catch e As Exception
                 MessageBox.Show(e.Message.ToString(), "Error Message")
                 Inserisci = 0
+            Finally
+                connBILANCI_SEMP_RIGHE.Close()
             End Try
         End With
     End Function
