@@ -18,6 +18,7 @@ Public Class clsBPE_CAT
         Dim cmdBPE_CAT As New SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connBPE_CAT)
         SvuotaCampi()
         connBPE_CAT.Open()
+        Try
 
         ' SingleRow together with the loop reads at most one record. SELEZIONATO becomes True only
         ' when a row is actually read, so a missing ID leaves every field cleared and ID at 0.
@@ -41,7 +42,9 @@ Public Class clsBPE_CAT
                 mvarSelezionato = False
             End Try
         End Using
-        connBPE_CAT.Close()
+        Finally
+            connBPE_CAT.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO As Boolean
@@ -148,6 +151,8 @@ Public Class clsBPE_CAT
             connBPE_CAT.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connBPE_CAT.Close()
         End Try
 
     End Sub
@@ -204,6 +209,7 @@ Public Class clsBPE_CAT
             Return mvarid
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
+            connBPE_CAT.Close()
             ' A return of 0 tells the caller the insert failed; the error has already been shown.
             Return 0
         End Try
@@ -240,6 +246,7 @@ Public Class clsBPE_CAT
         Else
             mvarSelezionato = False
         End If
+        frmS.Dispose()
 
     End Sub
 
