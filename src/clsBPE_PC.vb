@@ -14,10 +14,13 @@ Public Class clsBPE_PC
 
     Private mvarSelezionato As Boolean = False
 
+    Private mvarRegistrato As Boolean = False
+
     Public Sub ConnettiDati(vData As Long)
         Dim cmdBPE_PC As New SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connBPE_PC)
         SvuotaCampi()
         connBPE_PC.Open()
+        Try
 
         ' SingleRow together with the loop reads at most one record. SELEZIONATO becomes True only
         ' when a row is actually read, so a missing ID leaves every field cleared and ID at 0.
@@ -56,7 +59,9 @@ Public Class clsBPE_PC
                 mvarSelezionato = False
             End Try
         End Using
-        connBPE_PC.Close()
+        Finally
+            connBPE_PC.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO As Boolean
@@ -340,12 +345,16 @@ Public Class clsBPE_PC
             .Parameters.AddWithValue("@colRIC4DIR", mvarRIC4DIR)
         End With
 
+        mvarRegistrato = False
         Try
             connBPE_PC.Open()
             MyCommand.ExecuteNonQuery()
+            mvarRegistrato = True
             connBPE_PC.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connBPE_PC.Close()
         End Try
 
     End Sub
@@ -416,6 +425,7 @@ Public Class clsBPE_PC
             ConnettiDati(Vid)
             Return mvarid
         Catch ex As Exception
+            connBPE_PC.Close()
             MessageBox.Show(ex.Message.ToString, "Error Message")
             ' A return of 0 tells the caller the insert failed; the error has already been shown.
             Return 0
@@ -452,6 +462,7 @@ Public Class clsBPE_PC
         Else
             mvarSelezionato = False
         End If
+        frmS.Dispose()
 
     End Sub
 
@@ -459,7 +470,7 @@ Public Class clsBPE_PC
         ' A positive cId loads that record first. Otherwise editing needs a record already loaded
         ' by ConnettiDati, Locate or Seleziona.
         If cId > 0 Then
-            Locate(cid)
+            If Not Locate(cid) Then Return False
         ElseIf mvarSelezionato = False Then
             Return False
         End If
@@ -500,7 +511,7 @@ Public Class clsBPE_PC
                 'Registro le modifiche
                 Registra()
 
-                Return True
+                Return mvarRegistrato
             Else
                 Return False
             End If
