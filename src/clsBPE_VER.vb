@@ -17,6 +17,7 @@ Public Class clsBPE_VER
     Dim mvarORD_CE As Integer = 0 'dichiarazione variabile privata
     Dim mvarORD_SP As Integer = 0 'dichiarazione variabile privata
     Dim mvarSTANDARD As Boolean = False 'dichiarazione variabile privata
+    Dim mvarRegistrato As Boolean = False
 
 
     Public Sub ConnettiDati(vData As Long)
@@ -25,6 +26,7 @@ Public Class clsBPE_VER
         ' False. A NULL column keeps its default value.
         SvuotaCampi()
         connBPE_VER.Open()
+        Try
         Using drf As SqlDataReader = sqlc.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While drf.Read()
@@ -43,7 +45,9 @@ Public Class clsBPE_VER
                 mvarSelezionato = False
             End Try
         End Using
-        connBPE_VER.Close()
+        Finally
+            connBPE_VER.Close()
+        End Try
     End Sub
 
     ReadOnly Property SELEZIONATO() As Boolean
@@ -153,9 +157,12 @@ Public Class clsBPE_VER
         Try
             connBPE_VER.Open()
             comm.ExecuteNonQuery()
-            connBPE_VER.Close()
+            mvarRegistrato = True
         Catch ex As Exception
+            mvarRegistrato = False
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connBPE_VER.Close()
         End Try
     End Sub
     Friend Function Locate(vId As Long) As Boolean
@@ -200,12 +207,13 @@ Public Class clsBPE_VER
         Try
             connBPE_VER.Open()
             comm.ExecuteNonQuery()
-            connBPE_VER.Close()
             mvarID = Vid
             Inserisci = mvarID
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connBPE_VER.Close()
         End Try
     End Function
 
@@ -221,7 +229,7 @@ Public Class clsBPE_VER
     Friend Function Edit(Optional ByVal cId As Long = 0) As Boolean
         ' A positive cId loads that row. Otherwise an already selected row is required.
         If cId > 0 Then
-            Locate(cId)
+            If Not Locate(cId) Then Return False
         ElseIf Not mvarSelezionato Then
             Return False
         End If
@@ -271,7 +279,11 @@ Public Class clsBPE_VER
                         mvarPREDEFINITO = False
                         mvarSTANDARD = .STANDARD
                     End With
-                    vid = Inserisci(vid)
+                    If Inserisci(vid) = 0 Then
+                        EseguiSql("DELETE From BPE_PC WHERE ID_BPE_VER=" & vid.ToString)
+                        EseguiSql("DELETE From BPE_CAT WHERE ID_BPE_VER=" & vid.ToString)
+                        vid = 0
+                    End If
                     ' This is 0 when the insert fails, as well as when the dialog is cancelled.
                     Nuovo = vid
                 Else
@@ -300,6 +312,7 @@ Public Class clsBPE_VER
             ' On cancel only SELEZIONATO is cleared, and the previous field values remain.
             mvarSelezionato = False
         End If
+        frm.Dispose()
     End Sub
 
 
@@ -315,6 +328,7 @@ Public Class clsBPE_VER
         ord = mvarORD_CE + 10
         mvarORD_CE = ord
         Registra()
+        If Not mvarRegistrato Then ord = 0
         NEXT_CE = ord
     End Function
     ''' <summary>
@@ -326,6 +340,7 @@ Public Class clsBPE_VER
         ord = mvarORD_SP + 10
         mvarORD_SP = ord
         Registra()
+        If Not mvarRegistrato Then ord = 0
         NEXT_SP = ord
     End Function
 #End Region
