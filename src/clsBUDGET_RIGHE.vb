@@ -6,6 +6,7 @@
 Public Class clsBUDGET_RIGHE
     Dim mvarTableName As String = "BUDGET_RIGHE"
     Dim CurrentId As Long = 0
+    Dim mvarRegistrato As Boolean = False
 
     'inizio routines per gestione della connessione con il database
     Dim connBUDGET_RIGHE As New SqlClient.SqlConnection(Variabili.FileConfig)
@@ -20,6 +21,7 @@ Public Class clsBUDGET_RIGHE
 
         SvuotaCampi()
         connBUDGET_RIGHE.Open()
+        Try
         Using sdrDATI As SqlClient.SqlDataReader = sqlSELECT.ExecuteReader(CommandBehavior.SingleRow)
 
             Try
@@ -55,7 +57,9 @@ Public Class clsBUDGET_RIGHE
             End Try
 
         End Using
-        connBUDGET_RIGHE.Close()
+        Finally
+            connBUDGET_RIGHE.Close()
+        End Try
 
     End Sub
 
@@ -299,6 +303,7 @@ Public Class clsBUDGET_RIGHE
     ''' </summary>
     Public Sub Registra()
         Dim MyQuery As String = String.Empty
+        mvarRegistrato = False
 
         MyQuery &= "UPDATE  " & mvarTableName.ToString _
         & " SET ID_BUDGET=@colID_BUDGET, ID_BPE_PC=@colID_BPE_PC, M01=@colM01, M02=@colM02, M03=@colM03" _
@@ -335,9 +340,12 @@ Public Class clsBUDGET_RIGHE
         Try
             connBUDGET_RIGHE.Open()
             mySCRITTURA.ExecuteNonQuery()
+            mvarRegistrato = True
             connBUDGET_RIGHE.Close()
         Catch myEX As Exception
             MessageBox.Show(myEX.Message.ToString, "Error Messag")
+        Finally
+            connBUDGET_RIGHE.Close()
         End Try
     End Sub
 
@@ -406,6 +414,8 @@ Public Class clsBUDGET_RIGHE
         Catch myEX As Exception
             MessageBox.Show(myEX.Message.ToString, "Error Message")
             Return 0
+        Finally
+            connBUDGET_RIGHE.Close()
         End Try
     End Function
 
@@ -495,7 +505,7 @@ Public Class clsBUDGET_RIGHE
                     mvarFL01 = .ValoriInseriti
                 End With
                 Registra()
-                Return True
+                Return mvarRegistrato
             End If
         End Using
         Return False
