@@ -24,6 +24,7 @@ Public Class clsELABORAZIONI
     SvuotaCampi()
 
     connELABORAZIONI.Open()
+    Try
 
     ' SingleRow reads at most one row, so the loop body runs once at most.
     Using reader As SqlClient.SqlDataReader = comm.ExecuteReader(CommandBehavior.SingleRow)
@@ -51,7 +52,9 @@ Public Class clsELABORAZIONI
       End Try
 
     End Using
-    connELABORAZIONI.Close()
+    Finally
+      connELABORAZIONI.Close()
+    End Try
   End Sub
 
   Public ReadOnly Property SELEZIONATO() As Boolean
@@ -158,6 +161,8 @@ Public Class clsELABORAZIONI
       connELABORAZIONI.Close()
     Catch ex As Exception
       MessageBox.Show(ex.Message.ToString, "Error Messag")
+    Finally
+      connELABORAZIONI.Close()
     End Try
   End Sub
 
@@ -211,6 +216,8 @@ Public Class clsELABORAZIONI
     Catch ex As Exception
       MessageBox.Show(ex.Message.ToString, "Error Message")
       Return 0
+    Finally
+      connELABORAZIONI.Close()
     End Try
   End Function
 
@@ -241,6 +248,7 @@ Public Class clsELABORAZIONI
       ' The fields keep their earlier values; only SELEZIONATO is reset.
       mvarSelezionato = False
     End If
+    myFrom.Dispose()
   End Sub
 
   Public Sub SelezionaPronte(ByVal vIdAzienda As Long, Optional ByVal vBloccaAzienda As Boolean = False)
@@ -255,6 +263,7 @@ Public Class clsELABORAZIONI
       myFrom.btnAzienda.Enabled = False
     Else
       SvuotaCampi()
+      myFrom.Dispose()
       Exit Sub
     End If
 
@@ -265,5 +274,6 @@ Public Class clsELABORAZIONI
     Else
       mvarSelezionato = False
     End If
+    myFrom.Dispose()
   End Sub
 End Class
