@@ -31,6 +31,7 @@ Public Class clsELABORAZIONI_RIGHE
     SvuotaCampi()
 
     connELABORAZIONI_RIGHE.Open()
+    Try
 
     ' SingleRow reads at most one row, so the loop body runs once at most.
     Using reader As SqlClient.SqlDataReader = comm.ExecuteReader(CommandBehavior.SingleRow)
@@ -60,7 +61,9 @@ Public Class clsELABORAZIONI_RIGHE
       End Try
 
     End Using
-    connELABORAZIONI_RIGHE.Close()
+    Finally
+      connELABORAZIONI_RIGHE.Close()
+    End Try
   End Sub
 
   Public ReadOnly Property SELEZIONATO() As Boolean
@@ -178,6 +181,8 @@ Public Class clsELABORAZIONI_RIGHE
       connELABORAZIONI_RIGHE.Close()
     Catch ex As Exception
       MessageBox.Show(ex.Message.ToString, "Error Messag")
+    Finally
+      connELABORAZIONI_RIGHE.Close()
     End Try
   End Sub
 
@@ -230,6 +235,8 @@ Public Class clsELABORAZIONI_RIGHE
     Catch ex As Exception
       MessageBox.Show(ex.Message.ToString, "Error Message")
       Return 0
+    Finally
+      connELABORAZIONI_RIGHE.Close()
     End Try
   End Function
 
