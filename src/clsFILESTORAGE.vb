@@ -24,7 +24,12 @@ Public Class clsFILESTORAGE
         SvuotaCampi()
         connFILESTORAGE.Open()
 
-        myReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
+        Try
+            myReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
+        Catch
+            connFILESTORAGE.Close()
+            Throw
+        End Try
 
         Using (myReader)
             Try
@@ -167,9 +172,8 @@ Public Class clsFILESTORAGE
         ' the next line.
         Dim vNomeFile As String = v1 & v2
 
-        ' Drops the leading dot. With no extension v2 is empty, the length is -1, and Right throws
-        ' before anything is written.
-        v2 = Right(v2, Len(v2) - 1)
+        ' Drops the leading dot. With no extension v2 is empty and stays empty.
+        If Len(v2) > 0 Then v2 = Right(v2, Len(v2) - 1)
         ' This read is outside the Try, so a missing or unreadable file raises to the caller
         ' instead of returning False.
         Dim bytesname As Byte() = System.IO.File.ReadAllBytes(vFile)
