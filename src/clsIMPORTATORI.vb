@@ -25,6 +25,7 @@ Public Class clsIMPORTATORI
         SvuotaCampi()
         ' Open is outside the Try, so connection errors reach the caller.
         connIMPORTATORI.Open()
+        Try
         ' SingleRow means the loop body runs at most once.
         Using dr As SqlClient.SqlDataReader = SQL.ExecuteReader(CommandBehavior.SingleRow)
             Try
@@ -54,7 +55,9 @@ Public Class clsIMPORTATORI
                 mvarSelezionato = False
             End Try
         End Using
-        connIMPORTATORI.Close()
+        Finally
+            connIMPORTATORI.Close()
+        End Try
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -151,6 +154,8 @@ Public Class clsIMPORTATORI
             ' Errors are only shown to the user and are not rethrown, so the caller cannot tell
             ' that the update failed.
             MessageBox.Show(exc.Message.ToString, "Error Messag")
+        Finally
+            connIMPORTATORI.Close()
         End Try
     End Sub
     ''' <summary>
@@ -200,6 +205,8 @@ Public Class clsIMPORTATORI
         Catch exc As Exception
             MessageBox.Show(exc.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connIMPORTATORI.Close()
         End Try
     End Function
 
