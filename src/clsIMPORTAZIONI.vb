@@ -15,6 +15,7 @@ Public Class clsIMPORTAZIONI
     ''' </summary>
     Private connIMPORTAZIONI As New SqlClient.SqlConnection(Variabili.FileConfig)
     Private mvarSelezionato As Boolean = False
+    Private mvarRegistrato As Boolean = False
 
 #Region "Proprieta"
     Private mvarID As Long = 0
@@ -42,6 +43,7 @@ Public Class clsIMPORTAZIONI
         SvuotaCampi()
         ' Open is outside the Try, so connection errors reach the caller.
         connIMPORTAZIONI.Open()
+        Try
         Using rserver As SqlClient.SqlDataReader = cserver.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 While rserver.Read()
@@ -65,7 +67,9 @@ Public Class clsIMPORTAZIONI
                 mvarSelezionato = False
             End Try
         End Using
-        connIMPORTAZIONI.Close()
+        Finally
+            connIMPORTAZIONI.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO As Boolean
@@ -239,12 +243,15 @@ Public Class clsIMPORTAZIONI
             .Parameters.AddWithValue("@colSP_QUADRATO", mvarSP_QUADRATO)
             .Parameters.AddWithValue("@colIDCODE", mvarIDCODE)
         End With
+        mvarRegistrato = False
         Try
             connIMPORTAZIONI.Open()
             cmdToExecute.ExecuteNonQuery()
-            connIMPORTAZIONI.Close()
+            mvarRegistrato = True
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connIMPORTAZIONI.Close()
         End Try
     End Sub
 
@@ -306,6 +313,8 @@ Public Class clsIMPORTAZIONI
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connIMPORTAZIONI.Close()
         End Try
 
     End Function
@@ -324,7 +333,7 @@ Public Class clsIMPORTAZIONI
     End Sub
 
     Public Sub Seleziona(Optional vIdAzienda As Long = 0)
-        Dim fAl As New frmSelezionaImportazione
+        Using fAl As New frmSelezionaImportazione
         ' The company is passed to the selection form only when it is positive.
         If vIdAzienda > 0 Then
             fAl.ID_AZIENDA = vIdAzienda
@@ -337,6 +346,7 @@ Public Class clsIMPORTAZIONI
             ' On cancel the previously loaded field values stay, but SELEZIONATO reports False.
             mvarSelezionato = False
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -345,7 +355,7 @@ Public Class clsIMPORTAZIONI
     ''' </summary>
     Friend Function Edit(Optional cId As Long = 0) As Boolean
         If cId > 0 Then
-            Locate(cId)
+            If Not Locate(cId) Then Return False
         Else
             If mvarSelezionato = False Then
                 Return False
@@ -387,6 +397,7 @@ Public Class clsIMPORTAZIONI
                     mvarSP_QUADRATO = .SP_QUADRATO
                 End With
                 Registra()
+                If Not mvarRegistrato Then Return False
                 'CERCO LE ELABORAZIONI
                 Dim cEla As New clsELABORAZIONI
                 cEla.Locate(mvarID)
@@ -430,7 +441,11 @@ Public Class clsIMPORTAZIONI
                     ' application-wide xAppIDCODE.
                     mvarIDCODE = xAppIDCODE
                 End With
-                Inserisci(vId)
+                If Inserisci(vId) = 0 Then
+                    EseguiSql("DELETE FROM IMPORTAZIONI_RIGHE WHERE ID_IMPORTAZIONE=" & vId.ToString)
+                    EseguiSql("DELETE FROM TEMPLATE_RIGHE WHERE ID_IMPORTAZIONE=" & vId.ToString)
+                    vId = 0
+                End If
             Else
                 ' On cancel no IMPORTAZIONI row is written, so the draft rows keyed to the
                 ' reserved ID are deleted here.
