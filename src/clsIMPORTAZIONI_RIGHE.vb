@@ -10,6 +10,7 @@ Imports System.Math
 Public Class clsIMPORTAZIONI_RIGHE
     Private mvarTableName As String = "IMPORTAZIONI_RIGHE"
     Private CurrentId As Long = 0
+    Private mvarRegistrato As Boolean = False
     Dim connIMPORTAZIONI_RIGHE As New System.Data.SqlClient.SqlConnection(Variabili.FileConfig)
 
 
@@ -28,6 +29,7 @@ Public Class clsIMPORTAZIONI_RIGHE
         'Svuoto tutti i campi
         SvuotaCampi()
         connIMPORTAZIONI_RIGHE.Open()
+        Try
         Using myReader As SqlDataReader = cmdSelect.ExecuteReader(Data.CommandBehavior.SingleRow)
             Try
 
@@ -102,7 +104,9 @@ Public Class clsIMPORTAZIONI_RIGHE
 
 
         End Using
-        connIMPORTAZIONI_RIGHE.Close()
+        Finally
+            connIMPORTAZIONI_RIGHE.Close()
+        End Try
 
     End Sub
     Private mvarSelezionato As Boolean = False
@@ -319,7 +323,10 @@ Public Class clsIMPORTAZIONI_RIGHE
             cmd.ExecuteNonQuery()
 
             connIMPORTAZIONI_RIGHE.Close()
+            mvarRegistrato = True
         Catch ex As Exception
+            connIMPORTAZIONI_RIGHE.Close()
+            mvarRegistrato = False
             System.Windows.Forms.MessageBox.Show(ex.Message.ToString, "Error Messag")
         End Try
 
@@ -403,6 +410,7 @@ Public Class clsIMPORTAZIONI_RIGHE
             mvarID = Vid
             Inserisci = mvarID
         Catch ex As Exception
+            connIMPORTAZIONI_RIGHE.Close()
             System.Windows.Forms.MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
         End Try
@@ -491,6 +499,10 @@ Public Class clsIMPORTAZIONI_RIGHE
                 ' The row is saved before the template is touched, so the template only learns a
                 ' mapping already written to the row.
                 Registra()
+                If Not mvarRegistrato Then
+                    Edit = False
+                    Exit Function
+                End If
 
 
                 'rendo permanente l'associazione
