@@ -27,6 +27,7 @@ Public Class clsMODELLI_AV
         ' Cleared first so an id with no row leaves empty fields and SELEZIONATO False.
         Me.SvuotaCampi()
         connMODELLI_AV.Open()
+        Try
         Using xRead As SqlClient.SqlDataReader = xCmd.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 While xRead.Read()
@@ -49,7 +50,9 @@ Public Class clsMODELLI_AV
                 mvarSelezionato = False
             End Try
         End Using
-        connMODELLI_AV.Close()
+        Finally
+            connMODELLI_AV.Close()
+        End Try
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -195,6 +198,8 @@ Public Class clsMODELLI_AV
 			connMODELLI_AV.Close()
 		Catch ex As Exception
 			MessageBox.Show(ex.Message.ToString, "Error Messag")
+		Finally
+			connMODELLI_AV.Close()
 		End Try
 	End Sub
 	Friend Function Locate(ByVal vId As Long) As Boolean
@@ -245,6 +250,7 @@ Public Class clsMODELLI_AV
             Return mvarID
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
+			connMODELLI_AV.Close()
 			Return 0
 		End Try
 	End Function
