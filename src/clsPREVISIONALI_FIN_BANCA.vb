@@ -26,6 +26,7 @@ Public Class clsPREVISIONALI_FIN_BANCA
         ' Open sits outside the Try, so a connection failure reaches the caller instead of being
         ' caught here.
         connPREVISIONALI_FIN_BANCA.Open()
+        Try
         Using dReader As SqlClient.SqlDataReader = Comando.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While dReader.Read()
@@ -47,7 +48,9 @@ Public Class clsPREVISIONALI_FIN_BANCA
                 Exit Try
             End Try
         End Using
+        Finally
 		connPREVISIONALI_FIN_BANCA.Close()
+        End Try
 	End Sub
 
     ReadOnly Property SELEZIONATO() As Boolean
@@ -167,6 +170,8 @@ Public Class clsPREVISIONALI_FIN_BANCA
             connPREVISIONALI_FIN_BANCA.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connPREVISIONALI_FIN_BANCA.Close()
         End Try
 	End Sub
 
@@ -237,6 +242,8 @@ Public Class clsPREVISIONALI_FIN_BANCA
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Return 0
+        Finally
+            connPREVISIONALI_FIN_BANCA.Close()
         End Try
     End Function
 
@@ -244,7 +251,7 @@ Public Class clsPREVISIONALI_FIN_BANCA
         ' A positive cId loads that record. Otherwise the record already selected is edited, and
         ' with none selected no dialog opens.
         If cId > 0 Then
-            Locate(cId)
+            If Not Locate(cId) Then Return False
         Else
             If mvarSelezionato = False Then Return False
         End If
@@ -364,6 +371,7 @@ Public Class clsPREVISIONALI_FIN_BANCA
         Else
             mvarSelezionato = False
         End If
+        xFRM.Dispose()
     End Sub
 
     ''' <summary>
