@@ -22,6 +22,7 @@ Public Class clsPREVISIONALI_FIN_BANCA_ANNI
         SvuotaCampi()
 
         connPREVISIONALI_FIN_BANCA_ANNI.Open()
+        Try
         Using dReader As SqlClient.SqlDataReader = Comando.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While dReader.Read()
@@ -41,7 +42,9 @@ Public Class clsPREVISIONALI_FIN_BANCA_ANNI
                 Exit Try
             End Try
         End Using
-        connPREVISIONALI_FIN_BANCA_ANNI.Close()
+        Finally
+            connPREVISIONALI_FIN_BANCA_ANNI.Close()
+        End Try
     End Sub
 
     ReadOnly Property SELEZIONATO() As Boolean
@@ -159,6 +162,7 @@ Public Class clsPREVISIONALI_FIN_BANCA_ANNI
             MyComm.ExecuteNonQuery()
             connPREVISIONALI_FIN_BANCA_ANNI.Close()
         Catch ex As Exception
+            connPREVISIONALI_FIN_BANCA_ANNI.Close()
             MessageBox.Show(ex.Message.ToString, "Error Messag")
         End Try
     End Sub
@@ -227,6 +231,7 @@ Public Class clsPREVISIONALI_FIN_BANCA_ANNI
             mvarId = Vid
             Return mvarId
         Catch ex As Exception
+            connPREVISIONALI_FIN_BANCA_ANNI.Close()
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Return 0
         End Try
@@ -237,7 +242,7 @@ Public Class clsPREVISIONALI_FIN_BANCA_ANNI
         If CurrentId <> 0 Then
             ' Load first, because the year and loan must be read before SvuotaCampi clears them.
             ' The data rows are deleted by that pair.
-            Locate(xid)
+            If Not Locate(xid) Then Exit Sub
 
             Dim vANNO As Short = mvarANNO
             Dim vID_PREVISIONALI_FIN_BANCA As Long = mvarID_PREVISIONALI_FIN_BANCA
