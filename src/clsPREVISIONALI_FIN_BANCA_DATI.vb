@@ -26,6 +26,7 @@ Public Class clsPREVISIONALI_FIN_BANCA_DATI
 		' False, which Locate relies on.
 		SvuotaCampi()
 		connPREVISIONALI_FIN_BANCA_DATI.Open()
+		Try
 		Using dr As SqlClient.SqlDataReader = cm.ExecuteReader(CommandBehavior.SingleRow)
 			Try
 				Do While dr.Read()
@@ -47,7 +48,9 @@ Public Class clsPREVISIONALI_FIN_BANCA_DATI
 				mvarSelezionato = False
 			End Try
 		End Using
-		connPREVISIONALI_FIN_BANCA_DATI.Close()
+		Finally
+			connPREVISIONALI_FIN_BANCA_DATI.Close()
+		End Try
 	End Sub
 
 	Public ReadOnly Property SELEZIONATO() As Boolean
@@ -178,6 +181,8 @@ Public Class clsPREVISIONALI_FIN_BANCA_DATI
 			' Errors are shown to the user and not rethrown, so the caller cannot tell whether the
 			' update happened.
 			MessageBox.Show(ex.Message.ToString, "Error Messag")
+		Finally
+			connPREVISIONALI_FIN_BANCA_DATI.Close()
 		End Try
 	End Sub
 
@@ -246,6 +251,8 @@ Public Class clsPREVISIONALI_FIN_BANCA_DATI
 		Catch ex As Exception
 			MessageBox.Show(ex.Message.ToString, "Error Message")
 			Return 0
+		Finally
+			connPREVISIONALI_FIN_BANCA_DATI.Close()
 		End Try
 	End Function
 
