@@ -74,6 +74,7 @@ Public Class clsPREVISIONALI_TRIB
     Public Sub ConnettiDati(ByVal vData As Long)
         Dim MyCmd As SqlCommand = New SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connPREVISIONALI_TRIB)
         SvuotaCampi()
+        Try
         connPREVISIONALI_TRIB.Open()
         ' SingleRow limits the result to one row, so the loop body runs at most once.
         Using MyReader As SqlDataReader = MyCmd.ExecuteReader(CommandBehavior.SingleRow)
@@ -95,14 +96,16 @@ Public Class clsPREVISIONALI_TRIB
                 mvarSelezionato = False
             End Try
         End Using ' chiude e dealloca il datareader
-        connPREVISIONALI_TRIB.Close()
+        Finally
+            connPREVISIONALI_TRIB.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Loads the plan picked in the company-filtered dialog. On cancel only SELEZIONATO is
     ''' reset, and the current field values stay as they were.
     ''' </summary>
     Public Sub Seleziona(vIdAzienda As Long)
-        Dim Modulo As New frmSelezionaTRIBUTARIO
+        Using Modulo As New frmSelezionaTRIBUTARIO
         Modulo.ID_AZIENDA = vIdAzienda
         Modulo.ShowDialog()
         If Modulo.Tag Is "C" Then
@@ -110,6 +113,7 @@ Public Class clsPREVISIONALI_TRIB
         Else
             mvarSelezionato = False
         End If
+        End Using
 
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
@@ -213,6 +217,7 @@ Public Class clsPREVISIONALI_TRIB
             MyCmd.ExecuteNonQuery()
             connPREVISIONALI_TRIB.Close()
         Catch ex As Exception
+            connPREVISIONALI_TRIB.Close()
             MessageBox.Show(ex.Message.ToString, "Error Messag")
         End Try
 
@@ -267,17 +272,18 @@ Public Class clsPREVISIONALI_TRIB
             mvarID = Vid
             Inserisci = mvarID
         Catch ex As Exception
+            connPREVISIONALI_TRIB.Close()
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
         End Try
     End Function
     ''' <summary>
-    ''' With cId &gt; 0 that record is loaded and the Locate result is not checked. Otherwise a
-    ''' record must already be selected.
+    ''' With cId &gt; 0 that record is loaded, and False is returned when it is not found.
+    ''' Otherwise a record must already be selected.
     ''' </summary>
     Friend Function Edit(Optional cId As Long = 0) As Boolean
         If cId > 0 Then
-            Me.Locate(cId)
+            If Not Me.Locate(cId) Then Return False
         Else
             If Not mvarSelezionato Then
                 Edit = False
@@ -359,6 +365,7 @@ Public Class clsPREVISIONALI_TRIB
         ' Inserisci without an id takes a fresh ticket, so the copy never reuses vId. IDCODE,
         ' description and dates are copied from the source.
         newId = cTrib.Inserisci()
+        If newId = 0 Then Exit Sub
         ' Adesso duplico gli anni
         RiempiDataTable(TmpTable, "SELECT ID FROM dbo.PREVISIONALI_TRIB_ANNI WHERE ID_PREVISIONALI_TRIB=" & vId.ToString)
         Dim rigaAnno As DataRow
