@@ -32,6 +32,7 @@ Public Class clsPREVISIONALI_TRIB_ANNI
     Public Sub ConnettiDati(ByVal vData As Long)
         Dim MyCmd As SqlCommand = New SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connPREVISIONALI_TRIB_ANNI)
         SvuotaCampi()
+        Try
         connPREVISIONALI_TRIB_ANNI.Open()
         ' SingleRow limits the result to one row, so the loop body runs at most once.
         Using MyReader As SqlDataReader = MyCmd.ExecuteReader(CommandBehavior.SingleRow)
@@ -51,7 +52,9 @@ Public Class clsPREVISIONALI_TRIB_ANNI
                 mvarSelezionato = False
             End Try
         End Using ' chiude e dealloca il datareader
-        connPREVISIONALI_TRIB_ANNI.Close()
+        Finally
+            connPREVISIONALI_TRIB_ANNI.Close()
+        End Try
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -163,9 +166,10 @@ Public Class clsPREVISIONALI_TRIB_ANNI
         Try
             connPREVISIONALI_TRIB_ANNI.Open()
             MyCmd.ExecuteNonQuery()
-            connPREVISIONALI_TRIB_ANNI.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connPREVISIONALI_TRIB_ANNI.Close()
         End Try
 
     End Sub
@@ -216,12 +220,13 @@ Public Class clsPREVISIONALI_TRIB_ANNI
         Try
             connPREVISIONALI_TRIB_ANNI.Open()
             MyCmd.ExecuteNonQuery()
-            connPREVISIONALI_TRIB_ANNI.Close()
             mvarID = Vid
             Inserisci = mvarID
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connPREVISIONALI_TRIB_ANNI.Close()
         End Try
     End Function
 
