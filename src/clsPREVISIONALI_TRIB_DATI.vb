@@ -20,6 +20,7 @@ Public Class clsPREVISIONALI_TRIB_DATI
         ' empty and SELEZIONATO False.
         SvuotaCampi()
         connPREVISIONALI_TRIB_DATI.Open()
+        Try
         ' SingleRow means at most one row comes back, so the loop body runs once or not at all.
         rsData = cmdSql.ExecuteReader(CommandBehavior.SingleRow)
         Using rsData
@@ -44,7 +45,9 @@ Public Class clsPREVISIONALI_TRIB_DATI
                 mvarSelezionato = False
             End Try
         End Using
-        connPREVISIONALI_TRIB_DATI.Close()
+        Finally
+            connPREVISIONALI_TRIB_DATI.Close()
+        End Try
     End Sub
 
     Private mvarSelezionato As Boolean = False
@@ -181,6 +184,8 @@ Public Sub SvuotaCampi()
             ' Errors are only shown to the user, not rethrown, so the caller cannot tell whether
             ' the update ran.
             MessageBox.Show(EX.Message.ToString, "Error Messag")
+        Finally
+            connPREVISIONALI_TRIB_DATI.Close()
         End Try
     End Sub
 
@@ -189,9 +194,9 @@ Public Sub SvuotaCampi()
     '''''''''''''''''''''''''''''''''''''''''''''''''
     Friend Function Locate(ByVal vId As Long) As Boolean
         ConnettiDati(vId)
-        ' ConnettiDati leaves mvarID at 0 when no row is found, so comparing it with vId tells
-        ' whether the record exists.
-        If mvarID = vId Then
+        ' ConnettiDati sets SELEZIONATO only when a row is read, so checking it together with
+        ' mvarID tells whether the record exists.
+        If mvarSelezionato AndAlso mvarID = vId Then
             CurrentId = vId
             Return True
         Else
@@ -239,6 +244,8 @@ Public Sub SvuotaCampi()
         Catch EX As Exception
             MessageBox.Show(EX.Message.ToString, "Error Message")
             Return 0
+        Finally
+            connPREVISIONALI_TRIB_DATI.Close()
         End Try
     End Function
     '''''''''''''''''''''''''''''''''''''''''''''''''
