@@ -47,6 +47,7 @@ Public Class clsPREVISIONALI
         ' SELEZIONATO False and ID 0. Locate depends on that.
         SvuotaCampi()
         connPREVISIONALI.Open()
+        Try
         ' SingleRow returns at most one row, so the loop body runs once or not at all.
         Using rset As SqlClient.SqlDataReader = sqlCom.ExecuteReader(CommandBehavior.SingleRow)
             Try
@@ -71,7 +72,9 @@ Public Class clsPREVISIONALI
                 mvarSelezionato = False
             End Try
         End Using
-        connPREVISIONALI.Close()
+        Finally
+            connPREVISIONALI.Close()
+        End Try
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -248,6 +251,7 @@ Public Class clsPREVISIONALI
             sqlSalva.ExecuteNonQuery()
             connPREVISIONALI.Close()
         Catch ex As Exception
+            connPREVISIONALI.Close()
             MessageBox.Show(ex.Message.ToString, "Error Messag")
         End Try
     End Sub
@@ -306,6 +310,7 @@ Public Class clsPREVISIONALI
             ConnettiDati(Vid)
             Return mvarID
         Catch ex As Exception
+            connPREVISIONALI.Close()
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Return 0
         End Try
@@ -326,7 +331,7 @@ Public Class clsPREVISIONALI
     ''' MODIFICA PREVISIONALE
     ''' </summary>
     Friend Function Edit(ByVal vIdAzienda As Long, ByVal vAnno As Short, vAzzeraConsuntivo As Boolean) As Boolean
-        Dim frmModEdit As New frmEditPrevisionale
+        Using frmModEdit As New frmEditPrevisionale
 
         frmModEdit.ID_AZIENDA = vIdAzienda
         frmModEdit.AZZERA_CONSUNTIVO = vAzzeraConsuntivo
@@ -336,6 +341,7 @@ Public Class clsPREVISIONALI
 
         ' The result is True whatever the user does in the dialog.
         Dim cret As Object = frmModEdit.Tag
+        End Using
         Return True
     End Function
     ''' <summary>
@@ -367,25 +373,27 @@ Public Class clsPREVISIONALI
     End Function
     Public Sub GeneraRighePrevisionale(ByVal vIdAzienda As Long, vAnno As Short, vNumeroAnni As Short)
         ' The dialog receives the company, the first year and the number of years to generate.
-        Dim frmNA As New frmGeneraEditPrevisionali
-        With frmNA
-            .ID_AZIENDA = vIdAzienda
-            .ANNO = vAnno
-            .NUMEROANNI = vNumeroAnni
-            .ShowDialog()
-        End With
+        Using frmNA As New frmGeneraEditPrevisionali
+            With frmNA
+                .ID_AZIENDA = vIdAzienda
+                .ANNO = vAnno
+                .NUMEROANNI = vNumeroAnni
+                .ShowDialog()
+            End With
+        End Using
 
     End Sub
     ''' <summary>
     ''' CARICA I BUDGET ALL'INTERNO DEL PREVISIONALE
     ''' </summary>
     Friend Function Recupera(ByVal cId As Long) As Boolean
-        Dim frmBdg As New frmGeneraEditBudget
+        Using frmBdg As New frmGeneraEditBudget
 
         With frmBdg
             .ID_BUDGET = cId
             .ShowDialog()
         End With
+        End Using
         ' This always returns True, whatever the outcome of the dialog.
         Return True
     End Function
@@ -429,6 +437,7 @@ Public Class clsPREVISIONALI_DATI
         Dim sqlCom As New SqlClient.SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connPREVISIONALI_DATI)
         SvuotaCampi()
         connPREVISIONALI_DATI.Open()
+        Try
         Using rset As SqlClient.SqlDataReader = sqlCom.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While rset.Read()
@@ -447,7 +456,9 @@ Public Class clsPREVISIONALI_DATI
                 mvarSelezionato = False
             End Try
         End Using
-        connPREVISIONALI_DATI.Close()
+        Finally
+            connPREVISIONALI_DATI.Close()
+        End Try
     End Sub
     Public ReadOnly Property SELEZIONATO() As Boolean
         Get
@@ -567,6 +578,7 @@ Public Class clsPREVISIONALI_DATI
             sqlSalva.ExecuteNonQuery()
             connPREVISIONALI_DATI.Close()
         Catch ex As Exception
+            connPREVISIONALI_DATI.Close()
             MessageBox.Show(ex.Message.ToString, "Error Messag")
         End Try
     End Sub
@@ -619,6 +631,7 @@ Public Class clsPREVISIONALI_DATI
             ConnettiDati(Vid)
             Return mvarID
         Catch ex As Exception
+            connPREVISIONALI_DATI.Close()
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Return 0
         End Try
