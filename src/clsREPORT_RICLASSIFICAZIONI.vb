@@ -36,6 +36,7 @@ Public Class clsREPORT_RICLASSIFICAZIONI
         ' SELEZIONATO False.
         SvuotaCampi()
         connREPORT_RICLASSIFICAZIONI.Open()
+        Try
         ' SingleRow returns at most one row, so the loop body runs once or not at all.
         Using reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SingleRow)
             Try
@@ -61,7 +62,9 @@ Public Class clsREPORT_RICLASSIFICAZIONI
                 mvarSelezionato = False
             End Try
         End Using
-        connREPORT_RICLASSIFICAZIONI.Close()
+        Finally
+            connREPORT_RICLASSIFICAZIONI.Close()
+        End Try
     End Sub
     'proprieta 
     'Se ho fatto almeno una SELECT
@@ -229,6 +232,8 @@ Public Class clsREPORT_RICLASSIFICAZIONI
             ' The error is only shown, not rethrown, so the caller cannot tell that the update
             ' failed.
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connREPORT_RICLASSIFICAZIONI.Close()
         End Try
 
     End Sub
@@ -289,6 +294,8 @@ Public Class clsREPORT_RICLASSIFICAZIONI
             ' A result of 0 tells the caller the insert failed.
             Inserisci = 0
 
+        Finally
+            connREPORT_RICLASSIFICAZIONI.Close()
         End Try
     End Function
     'Funzione Elimina Record nel database
@@ -316,6 +323,7 @@ Public Class clsREPORT_RICLASSIFICAZIONI
         Dim command = New SqlClient.SqlCommand(mySql, connREPORT_RICLASSIFICAZIONI)
         SvuotaCampi()
         connREPORT_RICLASSIFICAZIONI.Open()
+        Try
         ' With several matches only one ID is read, and without ORDER BY which one is not defined.
         Using reader As SqlDataReader = command.ExecuteReader(CommandBehavior.SingleRow)
             Try
@@ -327,7 +335,9 @@ Public Class clsREPORT_RICLASSIFICAZIONI
                 mvarSelezionato = False
             End Try
         End Using
-        connREPORT_RICLASSIFICAZIONI.Close()
+        Finally
+            connREPORT_RICLASSIFICAZIONI.Close()
+        End Try
         ' Locate reloads the full row. A match with an ID of 0 or below is not loaded.
         If MyID > 0 Then
             Call Locate(MyID)
