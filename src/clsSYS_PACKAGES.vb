@@ -22,6 +22,7 @@ Public Class clsSYS_PACKAGES
         Dim cmd As New SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connSYS_PACKAGES)
         Me.SvuotaCampi()
         connSYS_PACKAGES.Open()
+        Try
         Using dr As SqlDataReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While dr.Read()
@@ -40,7 +41,9 @@ Public Class clsSYS_PACKAGES
                 mvarSelezionato = False
             End Try
         End Using
-        connSYS_PACKAGES.Close()
+        Finally
+            connSYS_PACKAGES.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO As Boolean
@@ -181,6 +184,8 @@ Public Class clsSYS_PACKAGES
             connSYS_PACKAGES.Close()
         Catch ex As System.Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connSYS_PACKAGES.Close()
         End Try
 
     End Sub
@@ -237,6 +242,8 @@ Public Class clsSYS_PACKAGES
         Catch ex As System.Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connSYS_PACKAGES.Close()
         End Try
 
     End Function
