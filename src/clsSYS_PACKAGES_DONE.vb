@@ -14,6 +14,7 @@ Public Class clsSYS_PACKAGES_DONE
                                          connSYS_PACKAGES_DONE)
         SvuotaCampi()
         connSYS_PACKAGES_DONE.Open()
+        Try
         Using reader As System.Data.SqlClient.SqlDataReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
             With reader
                 Try
@@ -34,7 +35,9 @@ Public Class clsSYS_PACKAGES_DONE
                 End Try
             End With
         End Using
-        connSYS_PACKAGES_DONE.Close()
+        Finally
+            connSYS_PACKAGES_DONE.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO() As Boolean
@@ -94,9 +97,10 @@ Public Class clsSYS_PACKAGES_DONE
         Try
             connSYS_PACKAGES_DONE.Open()
             cmd.ExecuteNonQuery()
-            connSYS_PACKAGES_DONE.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connSYS_PACKAGES_DONE.Close()
         End Try
 
     End Sub
@@ -146,6 +150,8 @@ Public Class clsSYS_PACKAGES_DONE
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connSYS_PACKAGES_DONE.Close()
         End Try
     End Function
 
