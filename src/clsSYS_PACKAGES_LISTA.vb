@@ -14,6 +14,7 @@ Public Class clsSYS_PACKAGES_LISTA
                                          connSYS_PACKAGES_LISTA)
         SvuotaCampi()
         connSYS_PACKAGES_LISTA.Open()
+        Try
         Using reader As System.Data.SqlClient.SqlDataReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
             With reader
                 Try
@@ -34,7 +35,9 @@ Public Class clsSYS_PACKAGES_LISTA
                 End Try
             End With
         End Using
-        connSYS_PACKAGES_LISTA.Close()
+        Finally
+            connSYS_PACKAGES_LISTA.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO() As Boolean
@@ -97,6 +100,8 @@ Public Class clsSYS_PACKAGES_LISTA
             connSYS_PACKAGES_LISTA.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connSYS_PACKAGES_LISTA.Close()
         End Try
 
     End Sub
@@ -146,6 +151,8 @@ Public Class clsSYS_PACKAGES_LISTA
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connSYS_PACKAGES_LISTA.Close()
         End Try
     End Function
 
