@@ -27,6 +27,7 @@ Public Class clsTEMPLATE
         ' Fields are cleared first, so an id with no row leaves ID 0 and SELEZIONATO False.
         SvuotaCampi()
         connTEMPLATE.Open()
+        Try
         Using drTEMPLATE As SqlDataReader = cmdTEMPLATE.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While drTEMPLATE.Read
@@ -45,7 +46,9 @@ Public Class clsTEMPLATE
                 mvarSelezionato = False
             End Try
         End Using
-        connTEMPLATE.Close()
+        Finally
+            connTEMPLATE.Close()
+        End Try
     End Sub
 
     Public ReadOnly Property SELEZIONATO() As Boolean
@@ -168,6 +171,7 @@ Public Class clsTEMPLATE
         Catch ex As Exception
             Dim ErrorMessage As String = ex.Message.ToString
             Dim ErrorTitle As String = "Error Messag"
+            connTEMPLATE.Close()
             MessageBox.Show(ErrorMessage, ErrorTitle)
 
         End Try
@@ -231,6 +235,7 @@ Public Class clsTEMPLATE
         Catch ex As Exception
             Dim ErrorMessage As String = ex.Message.ToString
             Dim ErrorTitle As String = "Error Message"
+            connTEMPLATE.Close()
             MessageBox.Show(ErrorMessage, ErrorTitle)
             Return 0
         End Try
@@ -250,7 +255,7 @@ Public Class clsTEMPLATE
         SvuotaCampi()
     End Sub
     Public Sub Seleziona(Optional ByVal vSoloGenerico As Boolean = False, Optional ByVal vSoloAzienda As Boolean = False, Optional ByVal vIdAzienda As Long = 0)
-        Dim frmS As New frmSelezionaTemplate
+        Using frmS As New frmSelezionaTemplate
         ' vSoloGenerico disables chkAzienda; vSoloAzienda passes vIdAzienda to the selection form.
         If vSoloGenerico Then
             frmS.chkAzienda.Enabled = False
@@ -266,6 +271,7 @@ Public Class clsTEMPLATE
         Else
             mvarSelezionato = False
         End If
+        End Using
 
     End Sub
     Friend Function Edit(Optional ByVal cId As Long = 0) As Boolean
