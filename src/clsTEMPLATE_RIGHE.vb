@@ -24,6 +24,7 @@ Public Class clsTEMPLATE_RIGHE
         SvuotaCampi()
 
         connTEMPLATE_RIGHE.Open()
+        Try
         Using xOBJ As SqlClient.SqlDataReader = XconnTEMPLATE_RIGHE.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 ' SingleRow returns at most one row, so this loop runs no more than once.
@@ -46,7 +47,9 @@ Public Class clsTEMPLATE_RIGHE
                 mvarSelezionato = False
             End Try
         End Using
-        connTEMPLATE_RIGHE.Close()
+        Finally
+            connTEMPLATE_RIGHE.Close()
+        End Try
 
     End Sub
 #End Region
@@ -202,6 +205,8 @@ Public Class clsTEMPLATE_RIGHE
             ' Errors are shown to the user and not raised, so the caller cannot tell whether the
             ' update happened.
             MessageBox.Show(ex.Message.ToString, "Error Messag")
+        Finally
+            connTEMPLATE_RIGHE.Close()
         End Try
 
     End Sub
@@ -264,6 +269,8 @@ Public Class clsTEMPLATE_RIGHE
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
             Inserisci = 0
+        Finally
+            connTEMPLATE_RIGHE.Close()
         End Try
 
     End Function
@@ -344,20 +351,20 @@ FROM            dbo.TEMPLATE_RIGHE LEFT OUTER JOIN
         SvuotaCampi()
 
         connTEMPLATE_RIGHE.Open()
+        Try
         Using xOBJ As SqlClient.SqlDataReader = XconnTEMPLATE_RIGHE.ExecuteReader(CommandBehavior.SingleRow)
             Try
                 Do While xOBJ.Read
-                    ' These columns are read without IsDBNull checks. A NULL in any of them makes
-                    ' the cast throw, and the Catch below then leaves the object cleared and not
-                    ' selected.
+                    ' ID, ID_TEMPLATE and CONTO are read without IsDBNull checks; the WHERE clause
+                    ' already excludes NULL in them. A NULL in another column keeps its default.
                     mvarID = xOBJ("ID")
                     mvarID_TEMPLATE = xOBJ("ID_TEMPLATE")
                     mvarCONTO = xOBJ("CONTO")
-                    mvarDESCRIZIONE = xOBJ("DESCRIZIONE")
-                    mvarID_PC_BPEXCEL = xOBJ("ID_PC_BPEXCEL")
-                    mvarNOTE = xOBJ("NOTE")
-                    mvarINVERTI_SEGNO = xOBJ("INVERTI_SEGNO")
-                    mvarID_IMPORTAZIONE = xOBJ("ID_IMPORTAZIONE")
+                    If Not IsDBNull(xOBJ("DESCRIZIONE")) Then mvarDESCRIZIONE = xOBJ("DESCRIZIONE")
+                    If Not IsDBNull(xOBJ("ID_PC_BPEXCEL")) Then mvarID_PC_BPEXCEL = xOBJ("ID_PC_BPEXCEL")
+                    If Not IsDBNull(xOBJ("NOTE")) Then mvarNOTE = xOBJ("NOTE")
+                    If Not IsDBNull(xOBJ("INVERTI_SEGNO")) Then mvarINVERTI_SEGNO = xOBJ("INVERTI_SEGNO")
+                    If Not IsDBNull(xOBJ("ID_IMPORTAZIONE")) Then mvarID_IMPORTAZIONE = xOBJ("ID_IMPORTAZIONE")
 
                     mvarSelezionato = True
                 Loop
@@ -367,7 +374,9 @@ FROM            dbo.TEMPLATE_RIGHE LEFT OUTER JOIN
                 mvarSelezionato = False
             End Try
         End Using
-        connTEMPLATE_RIGHE.Close()
+        Finally
+            connTEMPLATE_RIGHE.Close()
+        End Try
 
     End Sub
 
