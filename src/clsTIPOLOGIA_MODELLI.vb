@@ -18,7 +18,8 @@ Public Class clsTIPOLOGIA_MODELLI
 		' Cleared first so an id with no row leaves empty fields and SELEZIONATO False.
 		SvuotaCampi()
 		connTIPOLOGIA_MODELLI.Open()
-		' Only the reading is inside the Try; errors from Open or ExecuteReader reach the caller.
+		Try
+		' Only the reading is caught; errors from Open or ExecuteReader reach the caller.
 		Using xRead As SqlClient.SqlDataReader = xCmd.ExecuteReader(CommandBehavior.SingleRow)
 			Try
 				While xRead.Read()
@@ -35,10 +36,12 @@ Public Class clsTIPOLOGIA_MODELLI
 				mvarSelezionato = False
 			End Try
 		End Using
-		connTIPOLOGIA_MODELLI.Close()
+		Finally
+			connTIPOLOGIA_MODELLI.Close()
+		End Try
 	End Sub
 	Public Sub Seleziona(Optional ByVal vIdPrecedente As Long = 0)
-		Dim xfrmSeleziona As New frmSelezionaTIPOLOGIA_MODELLI
+		Using xfrmSeleziona As New frmSelezionaTIPOLOGIA_MODELLI
 		xfrmSeleziona.ShowDialog()
 		' Only a "C" tag loads the picked id; any other close keeps the current fields but marks
 		' nothing selected.
@@ -47,6 +50,7 @@ Public Class clsTIPOLOGIA_MODELLI
 		Else
 			mvarSelezionato = False
 		End If
+		End Using
 	End Sub
 	Public ReadOnly Property SELEZIONATO() As Boolean
 		Get
@@ -127,6 +131,8 @@ Public Class clsTIPOLOGIA_MODELLI
 			connTIPOLOGIA_MODELLI.Close()
 		Catch ex As Exception
 			MessageBox.Show(ex.Message.ToString, "Error Messag")
+		Finally
+			connTIPOLOGIA_MODELLI.Close()
 		End Try
 	End Sub
 	Friend Function Locate(ByVal vId As Long) As Boolean
@@ -172,6 +178,8 @@ Public Class clsTIPOLOGIA_MODELLI
         Catch ex As Exception
             MessageBox.Show(ex.Message.ToString, "Error Message")
 			Return 0
+		Finally
+			connTIPOLOGIA_MODELLI.Close()
 		End Try
 	End Function
 	Public Sub Elimina(ByVal xid As Long)
