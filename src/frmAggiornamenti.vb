@@ -63,6 +63,7 @@ Public Class frmAggiornamenti
             Application.DoEvents()
             AggiornaProgramma()
         End If
+        frmDownload.Dispose()
 
         TimerLauncher.Enabled = True
 
@@ -82,10 +83,7 @@ Public Class frmAggiornamenti
 
         ExecInfoOld = FileVersionInfo.GetVersionInfo(FileDaAggiornare)
         ExecInfoNew = FileVersionInfo.GetVersionInfo(cFileAggiornamento)
-        If ExecInfoOld.FileMajorPart < ExecInfoNew.FileMajorPart Then Aggiorna = True
-        If ExecInfoOld.FileMinorPart < ExecInfoNew.FileMinorPart Then Aggiorna = True
-        If ExecInfoOld.FileBuildPart < ExecInfoNew.FileBuildPart Then Aggiorna = True
-        If ExecInfoOld.FilePrivatePart < ExecInfoNew.FilePrivatePart Then Aggiorna = True
+        If New Version(ExecInfoOld.FileMajorPart, ExecInfoOld.FileMinorPart, ExecInfoOld.FileBuildPart, ExecInfoOld.FilePrivatePart) < New Version(ExecInfoNew.FileMajorPart, ExecInfoNew.FileMinorPart, ExecInfoNew.FileBuildPart, ExecInfoNew.FilePrivatePart) Then Aggiorna = True
 
         If Aggiorna = True Then
             cAggiornaProgramma = True
@@ -103,10 +101,7 @@ Public Class frmAggiornamenti
 
         ExecInfoOld = FileVersionInfo.GetVersionInfo(cFileDaAggiornare)
         ExecInfoNew = FileVersionInfo.GetVersionInfo(cFileDestinazione)
-        If ExecInfoOld.FileMajorPart < ExecInfoNew.FileMajorPart Then Aggiorna = True
-        If ExecInfoOld.FileMinorPart < ExecInfoNew.FileMinorPart Then Aggiorna = True
-        If ExecInfoOld.FileBuildPart < ExecInfoNew.FileBuildPart Then Aggiorna = True
-        If ExecInfoOld.FilePrivatePart < ExecInfoNew.FilePrivatePart Then Aggiorna = True
+        If New Version(ExecInfoOld.FileMajorPart, ExecInfoOld.FileMinorPart, ExecInfoOld.FileBuildPart, ExecInfoOld.FilePrivatePart) < New Version(ExecInfoNew.FileMajorPart, ExecInfoNew.FileMinorPart, ExecInfoNew.FileBuildPart, ExecInfoNew.FilePrivatePart) Then Aggiorna = True
 
         If Aggiorna = True Then
             Try
@@ -117,7 +112,7 @@ Public Class frmAggiornamenti
                 End If
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, vbExclamation, cApplicationName)
             End Try
 
         End If
@@ -170,6 +165,7 @@ Public Class frmAggiornamenti
             Application.DoEvents()
             AggiornaLauncher()
         End If
+        frmDownload.Dispose()
 
 
         TimerClose.Enabled = True
