@@ -375,7 +375,7 @@ Public Class frmAvvio
 
         If File.Exists(fjc) Then
 
-            Dim fx As String = Trim(Str(FileVersionInfo.GetVersionInfo(fjc).FileVersion))
+            Dim fx As String = Trim(Replace(FileVersionInfo.GetVersionInfo(fjc).FileVersion, ".", ""))
 
             If String.IsNullOrEmpty(fx) Then fx = "1011"
 
@@ -414,6 +414,7 @@ Public Class frmAvvio
             Return True
 
         Catch ex As Exception
+            Connection.Close()
             MsgBox("Errore aggiornamenteo programma di avvio", MsgBoxStyle.Critical, cApplicationName)
             Return False
         End Try
@@ -447,19 +448,25 @@ Public Class frmAvvio
             Return False
         End Try
 
-        Connection.Open()
-
-        Dim SQLquery = "SELECT CONTENUTO FROM FILESTORAGE WHERE ID=@FN"
-        Dim xF As String = "EXE"
-
         Dim theFile As Byte()
 
-        Using command = New SqlClient.SqlCommand(SQLquery, Connection)
-            command.Parameters.AddWithValue("@FN", xF)
-            theFile = DirectCast(command.ExecuteScalar(), Byte())
-        End Using
+        Try
+            Connection.Open()
 
-        Connection.Close()
+            Dim SQLquery = "SELECT CONTENUTO FROM FILESTORAGE WHERE ID=@FN"
+            Dim xF As String = "EXE"
+
+            Using command = New SqlClient.SqlCommand(SQLquery, Connection)
+                command.Parameters.AddWithValue("@FN", xF)
+                theFile = DirectCast(command.ExecuteScalar(), Byte())
+            End Using
+
+            Connection.Close()
+        Catch ex As Exception
+            Connection.Close()
+            MsgBox("Errore aggiornamento programma", MsgBoxStyle.Critical, cApplicationName)
+            Return False
+        End Try
 
         Try
             File.WriteAllBytes(pathup, theFile)
@@ -1050,6 +1057,7 @@ ORDER BY dbo.TEMPLATE_RIGHE.ID")
 
         Dim fU As New frmUpdater
         fU.ShowDialog()
+        fU.Dispose()
 
     End Sub
 
