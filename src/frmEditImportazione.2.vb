@@ -344,12 +344,11 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ID_IMPORTAZIONE = " & cIdImportazione & ") 
     End Sub
 
     Private Sub PuntaRecordSP(ByVal vid As Long)
-        ' Find returns -1 when the ID is not in the list. That value is then assigned as the
-        ' focused row handle.
+        ' Find returns -1 when the ID is not in the list, which gives no row handle.
         Dim cm As CurrencyManager = Me.BindingContext(GridSP.DataSource, GridSP.DataMember)
         Dim pv As PropertyDescriptor = cm.GetItemProperties()("ID")
         Dim pc As Integer = CType(cm.List, IBindingList).Find(pv, vid)
-        GridViewSP.FocusedRowHandle = pc
+        GridViewSP.FocusedRowHandle = GridViewSP.GetRowHandle(pc)
     End Sub
 
     Private Sub BindDataSP(Optional ByVal vTesto As String = "")
@@ -385,7 +384,7 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ID_IMPORTAZIONE = " & cIdImportazione & ") 
         Dim cm As CurrencyManager = Me.BindingContext(GridCE.DataSource, GridCE.DataMember)
         Dim pv As PropertyDescriptor = cm.GetItemProperties()("ID")
         Dim pc As Integer = CType(cm.List, IBindingList).Find(pv, vid)
-        GridViewCE.FocusedRowHandle = pc
+        GridViewCE.FocusedRowHandle = GridViewCE.GetRowHandle(pc)
     End Sub
 
     Private Sub BindDataCE(Optional ByVal vTesto As String = "")
@@ -468,10 +467,8 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ID_IMPORTAZIONE = " & cIdImportazione & ") 
                 Exit Sub
             End If
         End If
-        ' CE rows are deleted here, before the file dialog opens. If the dialog is cancelled or
-        ' the workbook fails to open, the import is left with no CE rows. SP rows are deleted only
+        ' CE rows are deleted only once the workbook has opened. SP rows are deleted only
         ' after the CE import has run.
-        FunzionidiBase.EseguiSql("DELETE FROM IMPORTAZIONI_RIGHE WHERE ID_IMPORTAZIONE=" & cIdImportazione.ToString & " AND CE=1")
 
         If Len(Trim(cPercorsoPredefinito)) > 0 Then OpenFileDialog.InitialDirectory = cPercorsoPredefinito
         OpenFileDialog.Filter = "Cartella di lavoro Excel|*.xlsx|File Excel|*.xls"
@@ -479,6 +476,7 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ID_IMPORTAZIONE = " & cIdImportazione & ") 
         If OpenFileDialog.ShowDialog = DialogResult.OK Then
             Try
                 If ApriWorkbook(OpenFileDialog.FileName) Then
+                    FunzionidiBase.EseguiSql("DELETE FROM IMPORTAZIONI_RIGHE WHERE ID_IMPORTAZIONE=" & cIdImportazione.ToString & " AND CE=1")
                     Me.Cursor = Cursors.WaitCursor
 
                     ImportaDatiCE(Idmodello, chkImportaAutomaticamenteAI.Checked, cIdBpC)
@@ -490,6 +488,7 @@ WHERE        (dbo.IMPORTAZIONI_RIGHE.ID_IMPORTAZIONE = " & cIdImportazione & ") 
                     Me.Cursor = Cursors.Default
                 End If
             Catch ex As Exception
+                Me.Cursor = Cursors.Default
                 MsgBox("Errore nell'apertura del file con i dati da importare", MsgBoxStyle.Critical, xApplicationName)
             End Try
 
