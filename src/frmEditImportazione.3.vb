@@ -43,10 +43,8 @@ Partial Public Class frmEditImportazione
                 cCEElaborato = False
             End If
         End If
-        ' This delete runs whether or not balance sheet data was present. It runs before the file
-        ' is chosen, so cancelling the dialog or a failed open leaves no balance sheet rows for
-        ' this import.
-        EseguiSql("DELETE FROM IMPORTAZIONI_RIGHE WHERE ID_IMPORTAZIONE=" & cIdImportazione.ToString & " AND SP=1")
+        ' This delete runs whether or not balance sheet data was present, once the workbook has
+        ' opened.
 
         ' Len(Trim(...)) treats Nothing and blank paths alike, so the dialog keeps its own start
         ' folder in both cases.
@@ -59,11 +57,13 @@ Partial Public Class frmEditImportazione
         If OpenFileDialog.ShowDialog = DialogResult.OK Then
             Try
                 If ApriWorkbook(OpenFileDialog.FileName) = True Then
+                    EseguiSql("DELETE FROM IMPORTAZIONI_RIGHE WHERE ID_IMPORTAZIONE=" & cIdImportazione.ToString & " AND SP=1")
                     Me.Cursor = Cursors.WaitCursor
                     ImportaDatiSP(pIdImportatore, chkAiSearch.Checked, cIdBpC)
                     Me.Cursor = Cursors.Default
                 End If
             Catch ex As Exception
+                Me.Cursor = Cursors.Default
                 MsgBox("Errore nell'apertura del file", MsgBoxStyle.Critical, xApplicationName)
             End Try
         End If
@@ -112,7 +112,7 @@ Partial Public Class frmEditImportazione
             myBz.Elimina(cIdImportazione)
             cSPElaborabile = False
             cSPElaborato = False
-            cSPElaborato = False
+            cCEElaborato = False
         End If
 
         ' With cSP False, the reclassification refresh is skipped and a new import does not ask to
@@ -424,10 +424,10 @@ Partial Public Class frmEditImportazione
     End Sub
 
     Private Sub SimpleButton37_Click(sender As Object, e As EventArgs) Handles SimpleButton37.Click
-        ' The company text and the description are concatenated into the RTF as typed. A backslash
-        ' or brace in either is read as RTF markup, not as text.
+        ' The company text and the description are escaped by RtfEscape before they are
+        ' concatenated into the RTF, so a backslash or brace in either is read as text.
         Dim pRtf As String = "{\rtf1\deff0 \stshfdbch2\stshfloch1\stshfhich1\stshfbi1{\fonttbl{\f0 Calibri;}{\f1 Times New Roman;}{\fdbminor\f2 Times New Roman;}{\f3 Source Code Pro Semibold;}}{\colortbl ;\red0\green0\blue255 ;}{\*\defchp \fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\cgrid1\fs24}{\stylesheet {\ql\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24 Normal;}{\*\cs1\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24 Default Paragraph Font;}{\*\cs2\sbasedon1\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24 Line Number;}{\*\cs3\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24\ul\cf1 Hyperlink;}{\*\ts4\tsrowd\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24\ql\tscellpaddfl3\tscellpaddl108\tscellpaddfb3\tscellpaddfr3\tscellpaddr108\tscellpaddft3\tsvertalt\cltxlrtb Normal Table;}{\*\ts5\tsrowd\sbasedon4\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24\ql\trbrdrt\brdrs\brdrw10\trbrdrl\brdrs\brdrw10\trbrdrb\brdrs\brdrw10\trbrdrr\brdrs\brdrw10\trbrdrh\brdrs\brdrw10\trbrdrv\brdrs\brdrw10\tscellpaddfl3\tscellpaddl108\tscellpaddfr3\tscellpaddr108\ts
-vertalt\cltxlrtb Table Simple 1;}}{\*\listoverridetable}{\info{\creatim\yr2021\mo4\dy29\hr9\min22}{\version1}}\nouicompat\htmautsp\splytwnine\alntblind\expshrtn\spltpgpar\nogrowautofit\utinl\nobrkwrptbl\ftnlytwnine\notcvasp\formshade\sectd\marglsxn0\margrsxn0\endnhere\pard\plain\ql{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0 " + btnAzienda.Text + "}{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0  }{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\cf0 - " + txtDescrizione.Text + " - CONTO ECONOMICO}\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\par\pard\plain\ql\fcs1\af1\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\par{\*\themedata 
+vertalt\cltxlrtb Table Simple 1;}}{\*\listoverridetable}{\info{\creatim\yr2021\mo4\dy29\hr9\min22}{\version1}}\nouicompat\htmautsp\splytwnine\alntblind\expshrtn\spltpgpar\nogrowautofit\utinl\nobrkwrptbl\ftnlytwnine\notcvasp\formshade\sectd\marglsxn0\margrsxn0\endnhere\pard\plain\ql{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0 " + RtfEscape(btnAzienda.Text) + "}{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0  }{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\cf0 - " + RtfEscape(txtDescrizione.Text) + " - CONTO ECONOMICO}\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\par\pard\plain\ql\fcs1\af1\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\par{\*\themedata 
 504b03041400020008000000210201159325ae000000270100000b0000005f72656c732f2e72656c738d8f310ec2300c45af1279a76e1910424dbbb07460415c204a9d34a24da224457036068ec415c8d82206164b5ffe7efffbfd7cd5ed7d1ad98d4234
 ce72a88a121859e97a63358739a9cd1edaa63ed3285276c4c1f8c8f2898d1c8694fc0131ca8126110be7c9e68d72611229cba0d10b79159a705b963b0c4b06ac99aceb3984aeaf805d1e9efe613ba58ca4a393f34436fd88f87264b2089a12879499848b
 791236b70c454e00864d8dab779b0f504b0304140002000800000021027f624aeb730000007b0000001c0000007468656d652f7468656d652f7468656d654d616e616765722e786d6c0d8cc10d83300c005789fc2f4e7954554460820e61810991888392
