@@ -38,7 +38,7 @@ Partial Public Class frmEditImportazione
         ' inserted between fixed RTF groups, so the braces around each insertion must stay
         ' balanced.
         sRTF = "{\rtf1\deff0 \stshfdbch2\stshfloch1\stshfhich1\stshfbi1{\fonttbl{\f0 Calibri;}{\f1 Times New Roman;}{\fdbminor\f2 Times New Roman;}{\f3 Source Code Pro Semibold;}}{\colortbl ;\red0\green0\blue255 ;}{\*\defchp \fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\cgrid1\fs24}{\stylesheet {\ql\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24 Normal;}{\*\cs1\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24 Default Paragraph Font;}{\*\cs2\sbasedon1\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24 Line Number;}{\*\cs3\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24\ul\cf1 Hyperlink;}{\*\ts4\tsrowd\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24\ql\tscellpaddfl3\tscellpaddl108\tscellpaddfb3\tscellpaddfr3\tscellpaddr108\tscellpaddft3\tsvertalt\cltxlrtb Normal Table;}{\*\ts5\tsrowd\sbasedon4\fcs1\f1\fcs1\f1\hich\af1\loch\af1\dbch\af2\fs24\ql\trbrdrt\brdrs\brdrw10\trbrdrl\brdrs\brdrw10\trbrdrb\brdrs\brdrw10\trbrdrr\brdrs\brdrw10\trbrdrh\brdrs\brdrw10\trbrdrv\brdrs\brdrw10\tscellpaddfl3\tscellpaddl108\tscellpaddfr3\tscellpaddr108\ts
-vertalt\cltxlrtb Table Simple 1;}}{\*\listoverridetable}{\info{\creatim\yr2021\mo4\dy29\hr9\min22}{\version1}}\nouicompat\htmautsp\splytwnine\alntblind\expshrtn\spltpgpar\nogrowautofit\utinl\nobrkwrptbl\ftnlytwnine\notcvasp\formshade\sectd\marglsxn0\margrsxn0\endnhere\pard\plain\ql{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0 " + btnAzienda.Text + "}{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0  }{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\cf0 - " + txtDescrizione.Text + " - STATO PATRIMONIALE}\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\par\pard\plain\ql\fcs1\af1\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\par{\*\themedata 
+vertalt\cltxlrtb Table Simple 1;}}{\*\listoverridetable}{\info{\creatim\yr2021\mo4\dy29\hr9\min22}{\version1}}\nouicompat\htmautsp\splytwnine\alntblind\expshrtn\spltpgpar\nogrowautofit\utinl\nobrkwrptbl\ftnlytwnine\notcvasp\formshade\sectd\marglsxn0\margrsxn0\endnhere\pard\plain\ql{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0 " + RtfEscape(btnAzienda.Text) + "}{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs36\lang1040\langfe1040\langnp1040\langfenp1040\b\cf0  }{\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\cf0 - " + RtfEscape(txtDescrizione.Text) + " - STATO PATRIMONIALE}\fcs1\af1\alang1040\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\lang1040\langfe1040\langnp1040\langfenp1040\par\pard\plain\ql\fcs1\af1\ltrch\fcs0\hich\af3\dbch\af2\loch\f3\fs24\par{\*\themedata 
 504b03041400020008000000210201159325ae000000270100000b0000005f72656c732f2e72656c738d8f310ec2300c45af1279a76e1910424dbbb07460415c204a9d34a24da224457036068ec415c8d82206164b5ffe7efffbfd7cd5ed7d1ad98d4234
 ce72a88a121859e97a63358739a9cd1edaa63ed3285276c4c1f8c8f2898d1c8694fc0131ca8126110be7c9e68d72611229cba0d10b79159a705b963b0c4b06ac99aceb3984aeaf805d1e9efe613ba58ca4a393f34436fd88f87264b2089a12879499848b
 791236b70c454e00864d8dab779b0f504b0304140002000800000021027f624aeb730000007b0000001c0000007468656d652f7468656d652f7468656d654d616e616765722e786d6c0d8cc10d83300c005789fc2f4e7954554460820e61810991888392
@@ -76,6 +76,22 @@ d70000007468656d652f7468656d652f7468656d654d616e616765722e786d6c504b010214001400
 
         GridViewSP.ShowPrintPreview()
     End Sub
+
+    Private Function RtfEscape(ByVal s As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In s
+            Dim n As Integer = AscW(c)
+            If c = "\"c OrElse c = "{"c OrElse c = "}"c Then
+                sb.Append("\"c).Append(c)
+            ElseIf n > 127 Then
+                If n > 32767 Then n -= 65536
+                sb.Append("\u").Append(n.ToString(System.Globalization.CultureInfo.InvariantCulture)).Append("?"c)
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString()
+    End Function
 
 
     Private Sub SimpleButton27_Click(sender As Object, e As EventArgs) Handles SimpleButton27.Click
