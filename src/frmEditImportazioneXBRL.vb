@@ -83,7 +83,7 @@ Public Class frmEditImportazioneXBRL
         Dim curcorrente As CurrencyManager = CType(Me.BindingContext(GridXBRL.DataSource, GridXBRL.DataMember), CurrencyManager)
         Dim pd As PropertyDescriptor = curcorrente.GetItemProperties()("ID")
         Dim trovaRiga As Integer = CType(curcorrente.List, IBindingList).Find(pd, vid)
-        GridViewXBRL.FocusedRowHandle = trovaRiga
+        GridViewXBRL.FocusedRowHandle = GridViewXBRL.GetRowHandle(trovaRiga)
 
     End Sub
 
@@ -120,14 +120,16 @@ Public Class frmEditImportazioneXBRL
 
     Private Sub SimpleButton39_Click(sender As Object, e As EventArgs) Handles SimpleButton39.Click
 
-        If GridViewXBRL.RowCount > 0 Then
+        cCancellaRighe = False
+        cImportAvviato = False
+        If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
             If MsgBox("I dati del del bilancio sono già presenti. Cancellarli ed effettuare una nuova importazione ?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, cApplicationName) = MsgBoxResult.No Then
                 Exit Sub
             End If
 
-            ' Existing lines are deleted before a file is chosen. Cancelling the dialog or a
-            ' failed import does not restore them.
-            FunzionidiBase.EseguiSql("DELETE FROM BILANCI_SEMP_RIGHE WHERE ID_BILANCIO=" & cIdBilancio.ToString)
+            ' Existing lines are deleted only after a file is chosen and its header is valid.
+            ' A failed import after that point does not restore them.
+            cCancellaRighe = True
         End If
 
         If Len(Trim(cPercorsoPredefinito)) > 0 Then
@@ -147,7 +149,11 @@ Public Class frmEditImportazioneXBRL
 
 
             Catch ex As Exception
-                MsgBox("Errore nell'apertura del file con i dati da importare", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, xApplicationName)
+                If cImportAvviato Then
+                    FunzionidiBase.EseguiSql("DELETE FROM BILANCI_SEMP_RIGHE WHERE ID_BILANCIO=" & cIdBilancio.ToString)
+                    AggiornaDati()
+                End If
+                MsgBox("Errore nell'apertura del file con i dati da importare" & vbCrLf & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, xApplicationName)
 
             End Try
 
@@ -157,93 +163,102 @@ Public Class frmEditImportazioneXBRL
     End Sub
 
     Dim cPercorsoPredefinito As String = ""
+    Dim cCancellaRighe As Boolean = False
+    Dim cImportAvviato As Boolean = False
 
     Friend Function AcquisisciDatiBilancio(vNomeFile As String, vidBilancio As Long) As Boolean
 
-        Dim parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(vNomeFile)
-        parser.Delimiters = New String() {";"}
-        parser.TextFieldType = FileIO.FieldType.Delimited
+        Using parser As New Microsoft.VisualBasic.FileIO.TextFieldParser(vNomeFile)
+            parser.Delimiters = New String() {";"}
+            parser.TextFieldType = FileIO.FieldType.Delimited
 
-        ' The header line is read raw, not split into fields, so removing the semicolons lets
-        ' "BILANCIO ABBREVIATO;;;" pass. Returning False here is the only failure that does not
-        ' throw.
-        If Replace(parser.ReadLine, ";", "") <> "BILANCIO ABBREVIATO" Then
-            MsgBox("Il file selezionato non è conforme alle specifiche richieste", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, cApplicationName)
-            Return False
-        End If
-
-        Dim bs As New clsBILANCI_SEMP
-        Dim brighe As New clsBILANCI_SEMP_RIGHE
-
-        Dim currow() As String
-
-        Dim prima As Boolean = True
-
-        Dim Contalinee As Short = 2
-        While Not parser.EndOfData
-
-            lblprogressivo.Text = Contalinee.ToString & " Righe elaborate"
-            ' Lets the progress label repaint during the loop.
-            Application.DoEvents()
-
-            currow = parser.ReadFields
-
-            If prima Then
-                ' Leggo la prima riga che contiene l'anno
-                Dim vAnno As Short = 0
-                vAnno = CShort(Strings.Right(currow(1).ToString, 4))
-
-                intAnno.Value = vAnno
-
-                prima = False
-                Contalinee += 1
-            Else
-                ' Inizio ad acquisire i dati devo iniziare dalla riga 21
-                If Contalinee >= 21 Then
-
-                    ' One object is reused for every row, so its fields are cleared before each
-                    ' fill.
-                    brighe.SvuotaCampi()
-
-                    brighe.RIGA = Contalinee
-                    brighe.ID_BILANCIO = vidBilancio
-                    brighe.DESCRIZIONE = currow(0)
-
-                    ' Each data row needs at least five fields. Blank amounts are stored as 0 and
-                    ' blank texts as empty strings.
-                    If Len(Trim(currow(1))) = 0 Then
-                        brighe.CORRENTE = 0
-                    Else
-                        brighe.CORRENTE = currow(1)
-
-                    End If
-
-                    If Len(Trim(currow(2))) = 0 Then
-                        brighe.PRECEDENTE = 0
-                    Else
-                        brighe.PRECEDENTE = currow(2)
-                    End If
-
-                    If Len(Trim(currow(3))) = 0 Then
-                        brighe.NOTE = ""
-                    Else
-                        brighe.NOTE = currow(3)
-                    End If
-
-                    If Len(Trim(currow(4))) = 0 Then
-                        brighe.TAG_XBRL = ""
-                    Else
-                        brighe.TAG_XBRL = currow(4)
-                    End If
-
-                    brighe.Inserisci(0)
-                End If
-
-                Contalinee += 1
-
+            ' The header line is read raw, not split into fields, so removing the semicolons lets
+            ' "BILANCIO ABBREVIATO;;;" pass. Returning False here is the only failure that does not
+            ' throw.
+            If Replace(parser.ReadLine, ";", "") <> "BILANCIO ABBREVIATO" Then
+                MsgBox("Il file selezionato non è conforme alle specifiche richieste", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, cApplicationName)
+                Return False
             End If
 
-        End While
+            If cCancellaRighe Then
+                FunzionidiBase.EseguiSql("DELETE FROM BILANCI_SEMP_RIGHE WHERE ID_BILANCIO=" & vidBilancio.ToString)
+                cCancellaRighe = False
+            End If
+            cImportAvviato = True
+
+            Dim bs As New clsBILANCI_SEMP
+            Dim brighe As New clsBILANCI_SEMP_RIGHE
+
+            Dim currow() As String
+
+            Dim prima As Boolean = True
+
+            Dim Contalinee As Short = 2
+            While Not parser.EndOfData
+
+                lblprogressivo.Text = Contalinee.ToString & " Righe elaborate"
+                ' Lets the progress label repaint during the loop.
+                Application.DoEvents()
+
+                currow = parser.ReadFields
+
+                If prima Then
+                    ' Leggo la prima riga che contiene l'anno
+                    Dim vAnno As Short = 0
+                    vAnno = CShort(Strings.Right(currow(1).ToString, 4))
+
+                    intAnno.Value = vAnno
+
+                    prima = False
+                    Contalinee += 1
+                Else
+                    ' Inizio ad acquisire i dati devo iniziare dalla riga 21
+                    If Contalinee >= 21 Then
+
+                        ' One object is reused for every row, so its fields are cleared before each
+                        ' fill.
+                        brighe.SvuotaCampi()
+
+                        brighe.RIGA = Contalinee
+                        brighe.ID_BILANCIO = vidBilancio
+                        brighe.DESCRIZIONE = currow(0)
+
+                        ' Each data row needs at least five fields. Blank amounts are stored as 0 and
+                        ' blank texts as empty strings.
+                        If Len(Trim(currow(1))) = 0 Then
+                            brighe.CORRENTE = 0
+                        Else
+                            brighe.CORRENTE = currow(1)
+
+                        End If
+
+                        If Len(Trim(currow(2))) = 0 Then
+                            brighe.PRECEDENTE = 0
+                        Else
+                            brighe.PRECEDENTE = currow(2)
+                        End If
+
+                        If Len(Trim(currow(3))) = 0 Then
+                            brighe.NOTE = ""
+                        Else
+                            brighe.NOTE = currow(3)
+                        End If
+
+                        If Len(Trim(currow(4))) = 0 Then
+                            brighe.TAG_XBRL = ""
+                        Else
+                            brighe.TAG_XBRL = currow(4)
+                        End If
+
+                        brighe.Inserisci(0)
+                    End If
+
+                    Contalinee += 1
+
+                End If
+
+            End While
+        End Using
 
         MsgBox("Importazione completata", MsgBoxStyle.OkOnly, cApplicationName)
 
