@@ -99,10 +99,9 @@ Public Class frmEditPackage
                 ' Ricava il nome del file e la sua estensione
                 Dim fileName As String = System.IO.Path.GetFileName(filePath)
                 Dim fileExtension As String = System.IO.Path.GetExtension(filePath)
-                Dim mFileStorage As New clsFILESTORAGE
-                ' Any archive already stored under this code is deleted first, so a repeated
-                ' upload replaces it instead of adding a second row.
-                mFileStorage.Elimina(txtCodice.Text)
+                ' InserisciFile deletes any archive already stored under this code in the same
+                ' transaction as the insert, so a repeated upload replaces it instead of adding a
+                ' second row.
                 InserisciFile(filePath, "PACKAGE AGGIORNAMENTO", txtCodice.Text, "U", fileExtension)
                 cUploaded = True
             Catch
@@ -124,17 +123,21 @@ Public Class frmEditPackage
         ' istanza su connessione
         Dim sqlQuery As New SqlClient.SqlCommand
         sqlQuery.Connection = Connection
+        Dim trans As SqlClient.SqlTransaction = Nothing
 
         Try
             ' apertura connessione
             Connection.Open()
+            trans = Connection.BeginTransaction()
+            sqlQuery.Transaction = trans
 
             With sqlQuery
-                .CommandText = "INSERT INTO FILESTORAGE(id, nome_file, contenuto, tipo, estensione)VALUES(@id, @filename, @content, @tipo, @estensione)"
-
                 ' The storage row is keyed by the package code, not by the numeric ID; Annulla
                 ' deletes by the same code.
                 .Parameters.Add(New SqlClient.SqlParameter("@id", vId))
+                .CommandText = "DELETE FROM FILESTORAGE WHERE ID=@id"
+                .ExecuteNonQuery()
+                .CommandText = "INSERT INTO FILESTORAGE(id, nome_file, contenuto, tipo, estensione)VALUES(@id, @filename, @content, @tipo, @estensione)"
                 .Parameters.Add(New SqlClient.SqlParameter("@filename", vNomeModello))
                 .Parameters.Add(New SqlClient.SqlParameter("@content", fileBytes))
                 .Parameters.Add(New SqlClient.SqlParameter("@tipo", vTipo))
@@ -142,15 +145,19 @@ Public Class frmEditPackage
 
                 .ExecuteNonQuery()
             End With
-
-            ' chiudo
-            sqlQuery.Connection.Close()
+            trans.Commit()
 
             MsgBox("Saved", MsgBoxStyle.OkOnly)
 
         Catch ex As Exception
 
+            If trans IsNot Nothing Then trans.Rollback()
             MsgBox(ex.Message)
+            Throw
+
+        Finally
+            ' chiudo
+            sqlQuery.Connection.Close()
 
         End Try
 
