@@ -29,6 +29,7 @@ Public Class frmEditRigaBudget
     ''' </summary>
     Public ReadOnly Property ValoriInseriti As Boolean
         Get
+            cVI = False
 
             If valGEN.Value > 0 Then
                 cVI = True
@@ -85,8 +86,8 @@ Public Class frmEditRigaBudget
 
     Public ReadOnly Property IMPORTO As Decimal
         Get
-            ' Sums the twelve months, not valImporto. After spreading 1000 evenly this returns 996
-            ' (12 × 83).
+            ' Sums the twelve months, not valImporto. After spreading 1000 evenly this returns 1000
+            ' (11 × 83 + 87).
             Return valGEN.Value + valFEB.Value + valMAR.Value + valAPR.Value + valMAG.Value + valGIU.Value + valLUG.Value + valAGO.Value + valSET.Value + valOTT.Value + valNOV.Value + valDIC.Value
 
         End Get
@@ -217,9 +218,9 @@ Public Class frmEditRigaBudget
     End Property
 
     Public Sub DistribuisciUniformemente()
-        ' Decimal Math.Round rounds halves to even, and the remainder is not placed in any month.
-        ' 1000/12 = 83.33 gives 83 (total 996), 1002/12 = 83.5 gives 84, and 1014/12 = 84.5 gives
-        ' 84.
+        ' Decimal Math.Round rounds halves to even, and December takes what the other months leave.
+        ' 1000/12 = 83.33 gives 83 (December 87), 1002/12 = 83.5 gives 84 (December 78), and
+        ' 1014/12 = 84.5 gives 84 (December 90).
         Dim x As Decimal = Math.Round(valImporto.Value / 12, 0)
         valGEN.Value = x
         valFEB.Value = x
@@ -232,7 +233,7 @@ Public Class frmEditRigaBudget
         valSET.Value = x
         valOTT.Value = x
         valNOV.Value = x
-        valDIC.Value = x
+        valDIC.Value = valImporto.Value - x * 11
 
     End Sub
 
@@ -252,9 +253,9 @@ Public Class frmEditRigaBudget
     End Sub
 
     Public Sub DistribuisciPercentuale()
-        ' xPerc is Single, so Tot / 100 * xPerc is computed in Single (Decimal times Single widens
-        ' to Single). Totals beyond about seven significant digits lose precision before rounding.
-        Dim xPerc As Single = 0
+        ' xPerc is Decimal, so Tot / 100 * xPerc is computed in Decimal and large totals keep
+        ' their precision before rounding.
+        Dim xPerc As Decimal = 0
         Dim Val As Decimal = 0
         Dim Tot As Decimal = 0
 
@@ -264,8 +265,8 @@ Public Class frmEditRigaBudget
 
         xPerc = m01.Value
         If xPerc > 0 Then
-            ' Example: total 1001 split 50/50 gives 500.5 each, which rounds to even 500, so the
-            ' months sum to 1000.
+            ' Example: total 1001 split 50/50 gives 500.5 each, which rounds to even 500; the last
+            ' month with a share then takes the missing unit.
             Val = Math.Round(Tot / 100 * xPerc, 0)
             valGEN.Value = Val
         End If
@@ -334,6 +335,36 @@ Public Class frmEditRigaBudget
         If xPerc > 0 Then
             Val = Math.Round(Tot / 100 * xPerc, 0)
             valDIC.Value = Val
+        End If
+
+        ' With percentages totalling 100, the rounding difference goes to the last month with a share.
+        If m01.Value + m02.Value + m03.Value + m04.Value + m05.Value + m06.Value + m07.Value + m08.Value + m09.Value + m10.Value + m11.Value + m12.Value = 100 Then
+            Val = Tot - IMPORTO
+            If m12.Value > 0 Then
+                valDIC.Value += Val
+            ElseIf m11.Value > 0 Then
+                valNOV.Value += Val
+            ElseIf m10.Value > 0 Then
+                valOTT.Value += Val
+            ElseIf m09.Value > 0 Then
+                valSET.Value += Val
+            ElseIf m08.Value > 0 Then
+                valAGO.Value += Val
+            ElseIf m07.Value > 0 Then
+                valLUG.Value += Val
+            ElseIf m06.Value > 0 Then
+                valGIU.Value += Val
+            ElseIf m05.Value > 0 Then
+                valMAG.Value += Val
+            ElseIf m04.Value > 0 Then
+                valAPR.Value += Val
+            ElseIf m03.Value > 0 Then
+                valMAR.Value += Val
+            ElseIf m02.Value > 0 Then
+                valFEB.Value += Val
+            ElseIf m01.Value > 0 Then
+                valGEN.Value += Val
+            End If
         End If
 
     End Sub
