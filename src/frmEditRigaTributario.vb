@@ -200,6 +200,7 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_TRIB_DATI.DATA
         Get
             ' Only the principal share is checked, and only for values above zero. Penalties and
             ' interest are ignored.
+            cVI = False
             If valGEN.Value > 0 Then
                 cVI = True
             End If
@@ -236,8 +237,8 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_TRIB_DATI.DATA
             If valDIC.Value > 0 Then
                 cVI = True
             End If
-            ' cVI is never set back to False, so once any month has been seen above zero this
-            ' keeps returning True.
+            ' cVI is set back to False on each read, so this reflects the current month
+            ' values.
             Return cVI
         End Get
     End Property
