@@ -158,9 +158,8 @@ Public Class frmEdit_Modelli
             Try
                 Dim vFile As String = OpenFileDialog1.FileName
                 txtNOME_FILE.Text = System.IO.Path.GetFileName(OpenFileDialog1.FileName)
-                ' Any stored file under this ID is removed first, so the insert leaves one row per
-                ' ID.
-                Call EseguiSql("DELETE FROM FILESTORAGE WHERE ID=N'" & Replace(txtID.Text, "'", "''") & "'")
+                ' InserisciFile removes any stored file under this ID in the same transaction as the
+                ' insert, so one row per ID is left.
                 InserisciFile(vFile, txtDescrizione.Text, txtID.Text, tipo, estensione)
             Catch ex As Exception
                 MsgBox("Errore nell'inserimento del file", vbCritical, xApplicationName)
@@ -176,20 +175,29 @@ Public Class frmEdit_Modelli
         Dim file_data As Byte() = System.IO.File.ReadAllBytes(vFile)
         Dim cmd As New SqlClient.SqlCommand()
         cmd.Connection = Connection
+        Dim trans As SqlClient.SqlTransaction = Nothing
         Try
             Connection.Open()
-            cmd.CommandText = "INSERT INTO FILESTORAGE(id, nome_file, contenuto, tipo, estensione)VALUES(@id, @filename, @content, @tipo, @estensione)"
+            trans = Connection.BeginTransaction()
+            cmd.Transaction = trans
             cmd.Parameters.Add(New SqlClient.SqlParameter("@id", vId))
+            cmd.CommandText = "DELETE FROM FILESTORAGE WHERE ID=@id"
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "INSERT INTO FILESTORAGE(id, nome_file, contenuto, tipo, estensione)VALUES(@id, @filename, @content, @tipo, @estensione)"
             ' This column receives the model description, not the file name on disk.
             cmd.Parameters.Add(New SqlClient.SqlParameter("@filename", vNomeModello))
             cmd.Parameters.Add(New SqlClient.SqlParameter("@content", file_data))
             cmd.Parameters.Add(New SqlClient.SqlParameter("@tipo", vTipo))
             cmd.Parameters.Add(New SqlClient.SqlParameter("@estensione", vEstensione))
             cmd.ExecuteNonQuery()
-            Connection.Close()
+            trans.Commit()
             MsgBox("Saved")
         Catch ex As Exception
+            If trans IsNot Nothing Then trans.Rollback()
             MsgBox(ex.Message)
+        Finally
+            cmd.Dispose()
+            Connection.Close()
         End Try
 
     End Sub
