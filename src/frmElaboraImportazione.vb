@@ -72,7 +72,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
             recTestaRighe.ID_ELABORAZIONE = cIdImportazione
             recTestaRighe.VALORE = TotaleTabella("SELECT SUM(IMPORTO) AS Somma FROM IMPORTAZIONI_RIGHE WHERE ID_IMPORTAZIONE=" & cIdImportazione.ToString & " AND ID_BPE_PC=" & riga("ID").ToString)
             recTestaRighe.IMPORTO = recTestaRighe.VALORE
-            If recTestaRighe.VALORE <> 0 Then MsgBox("Importo non zero")
+            If recTestaRighe.VALORE <> 0 Then System.Diagnostics.Debug.WriteLine("Importo non zero")
             recTestaRighe.Inserisci(0)
             If recTestaRighe.IMPORTO <> 0 Then
                 pbAbbinamento.BackColor = Color.DarkGreen
