@@ -57,11 +57,11 @@ ORDER BY dbo.BUDGET_RIGHE.ID_BPE_PC"
         Dim xCella As String = ""
         For Each rRiga In dtRisultatoQuery.Rows
             xCella = "A" & RigaInserimento.ToString
-            xcl.ScriviTesto(xCella, rRiga("CONTO"))
+            xcl.ScriviTesto(xCella, rRiga("CONTO").ToString)
             xCella = "B" & RigaInserimento.ToString
-            xcl.ScriviTesto(xCella, rRiga("DESCRIZIONE"))
+            xcl.ScriviTesto(xCella, rRiga("DESCRIZIONE").ToString)
             xCella = "C" & RigaInserimento.ToString
-            xcl.ScriviTesto(xCella, rRiga("CATEGORIA"))
+            xcl.ScriviTesto(xCella, rRiga("CATEGORIA").ToString)
             xCella = "D" & RigaInserimento.ToString
             ' Fields are read by name, so the month order in the SELECT does not matter; columns D
             ' to O hold M01 to M12.
@@ -90,14 +90,14 @@ ORDER BY dbo.BUDGET_RIGHE.ID_BPE_PC"
             xcl.ScriviNumero(xCella, rRiga("M12"))
             RigaInserimento += 1
 
-            If CDec(rRiga("IMPORTO")) <> 0 Then
+            If Not IsDBNull(rRiga("IMPORTO")) AndAlso CDec(rRiga("IMPORTO")) <> 0 Then
                 pbAbbinamento.BackColor = Color.DarkGreen
             Else
                 pbAbbinamento.BackColor = Color.DarkRed
             End If
-            txtConto.Text = rRiga("CONTO")
-            txtDescrizione.Text = rRiga("DESCRIZIONE")
-            txtCategoria.Text = rRiga("CATEGORIA")
+            txtConto.Text = rRiga("CONTO").ToString
+            txtDescrizione.Text = rRiga("DESCRIZIONE").ToString
+            txtCategoria.Text = rRiga("CATEGORIA").ToString
 
             pb1.PerformStep()
             ' Lets the form repaint between lines, since the export runs on the UI thread.
