@@ -101,36 +101,39 @@ Public Class frmEsportaElaborazione
         Dim i As Short = 2
         Dim loc As String = ""
 
-        For Each r In dt.Rows
-            loc = "A" & i.ToString
-            xcl.ScriviTesto(loc, r.Item("CONTO"))
-            loc = "B" & i.ToString
-            xcl.ScriviTesto(loc, r.Item("DESCRIZIONE"))
-            loc = "C" & i.ToString
-            xcl.ScriviTesto(loc, r.Item("CATEGORIA"))
-            loc = "D" & i.ToString
-            xcl.ScriviNumero(loc, r.Item("IMPORTO"))
-            i += 1
+        Try
+            For Each r In dt.Rows
+                loc = "A" & i.ToString
+                xcl.ScriviTesto(loc, r.Item("CONTO").ToString())
+                loc = "B" & i.ToString
+                xcl.ScriviTesto(loc, r.Item("DESCRIZIONE").ToString())
+                loc = "C" & i.ToString
+                xcl.ScriviTesto(loc, r.Item("CATEGORIA").ToString())
+                loc = "D" & i.ToString
+                xcl.ScriviNumero(loc, r.Item("IMPORTO"))
+                i += 1
 
-            ' The strip turns green for a non-zero amount and red for zero.
-            If CDec(r.Item("IMPORTO")) <> 0 Then
-                Me.pbAbbinamento.BackColor = Color.DarkGreen
-            Else
-                Me.pbAbbinamento.BackColor = Color.DarkRed
-            End If
+                ' The strip turns green for a non-zero amount and red for zero.
+                If CDec(r.Item("IMPORTO")) <> 0 Then
+                    Me.pbAbbinamento.BackColor = Color.DarkGreen
+                Else
+                    Me.pbAbbinamento.BackColor = Color.DarkRed
+                End If
 
-            Me.txtConto.Text = r.Item("CONTO")
-            Me.txtDescrizione.Text = r.Item("DESCRIZIONE")
-            Me.txtCategoria.Text = r.Item("CATEGORIA")
-            Me.pb1.PerformStep()
-            Application.DoEvents()
-        Next
+                Me.txtConto.Text = r.Item("CONTO").ToString()
+                Me.txtDescrizione.Text = r.Item("DESCRIZIONE").ToString()
+                Me.txtCategoria.Text = r.Item("CATEGORIA").ToString()
+                Me.pb1.PerformStep()
+                Application.DoEvents()
+            Next
 
-        SalvaWorkbook(cNomeFile)
-        xWorkBook.Dispose()
-        ' Tag becomes "C" only here, after the save.
-        Me.Tag = "C"
-        Me.Hide()
+            SalvaWorkbook(cNomeFile)
+            ' Tag becomes "C" only here, after the save.
+            Me.Tag = "C"
+        Finally
+            xWorkBook.Dispose()
+            Me.Hide()
+        End Try
     End Sub
     ''' <summary>
     ''' Exports only rows with a non-zero DARE or AVERE. The CE and SP flags go to columns A and B
@@ -167,53 +170,56 @@ Public Class frmEsportaElaborazione
         Dim i As Short = 2
         Dim loc As String = ""
 
-        For Each r In dt.Rows
-            loc = "A" & i.ToString
-            If CBool(r.Item("CE")) = True Then
-                xcl.ScriviTesto(loc, "1")
-            Else
-                xcl.ScriviTesto(loc, "0")
-            End If
-            loc = "B" & i.ToString
-            If CBool(r.Item("SP")) = True Then
-                xcl.ScriviTesto(loc, "1")
-            Else
-                xcl.ScriviTesto(loc, "0")
-            End If
+        Try
+            For Each r In dt.Rows
+                loc = "A" & i.ToString
+                If Not IsDBNull(r.Item("CE")) AndAlso CBool(r.Item("CE")) = True Then
+                    xcl.ScriviTesto(loc, "1")
+                Else
+                    xcl.ScriviTesto(loc, "0")
+                End If
+                loc = "B" & i.ToString
+                If Not IsDBNull(r.Item("SP")) AndAlso CBool(r.Item("SP")) = True Then
+                    xcl.ScriviTesto(loc, "1")
+                Else
+                    xcl.ScriviTesto(loc, "0")
+                End If
 
-            loc = "C" & i.ToString
-            xcl.ScriviTesto(loc, r.Item("CONTO"))
-            loc = "D" & i.ToString
-            xcl.ScriviTesto(loc, r.Item("DESCRIZIONE"))
-            loc = "E" & i.ToString
-            xcl.ScriviTesto(loc, r.Item("CATEGORIA"))
-            loc = "F" & i.ToString
-            xcl.ScriviNumero(loc, r.Item("VALORE"))
-            loc = "G" & i.ToString
-            xcl.ScriviNumero(loc, r.Item("DARE"))
-            loc = "H" & i.ToString
-            xcl.ScriviNumero(loc, r.Item("AVERE"))
-            loc = "I" & i.ToString
-            xcl.ScriviNumero(loc, r.Item("IMPORTO"))
-            i += 1
+                loc = "C" & i.ToString
+                xcl.ScriviTesto(loc, r.Item("CONTO").ToString())
+                loc = "D" & i.ToString
+                xcl.ScriviTesto(loc, r.Item("DESCRIZIONE").ToString())
+                loc = "E" & i.ToString
+                xcl.ScriviTesto(loc, r.Item("CATEGORIA").ToString())
+                loc = "F" & i.ToString
+                xcl.ScriviNumero(loc, r.Item("VALORE"))
+                loc = "G" & i.ToString
+                xcl.ScriviNumero(loc, r.Item("DARE"))
+                loc = "H" & i.ToString
+                xcl.ScriviNumero(loc, r.Item("AVERE"))
+                loc = "I" & i.ToString
+                xcl.ScriviNumero(loc, r.Item("IMPORTO"))
+                i += 1
 
-            If CDec(r.Item("IMPORTO")) <> 0 Then
-                Me.pbAbbinamento.BackColor = Color.DarkGreen
-            Else
-                Me.pbAbbinamento.BackColor = Color.DarkRed
-            End If
+                If CDec(r.Item("IMPORTO")) <> 0 Then
+                    Me.pbAbbinamento.BackColor = Color.DarkGreen
+                Else
+                    Me.pbAbbinamento.BackColor = Color.DarkRed
+                End If
 
-            Me.txtConto.Text = r.Item("CONTO")
-            Me.txtDescrizione.Text = r.Item("DESCRIZIONE")
-            Me.txtCategoria.Text = r.Item("CATEGORIA")
-            Me.pb1.PerformStep()
-            Application.DoEvents()
-        Next
+                Me.txtConto.Text = r.Item("CONTO").ToString()
+                Me.txtDescrizione.Text = r.Item("DESCRIZIONE").ToString()
+                Me.txtCategoria.Text = r.Item("CATEGORIA").ToString()
+                Me.pb1.PerformStep()
+                Application.DoEvents()
+            Next
 
-        SalvaWorkbook(cNomeFile)
-        xWorkBook.Dispose()
-        Me.Tag = "C"
-        Me.Hide()
+            SalvaWorkbook(cNomeFile)
+            Me.Tag = "C"
+        Finally
+            xWorkBook.Dispose()
+            Me.Hide()
+        End Try
     End Sub
 
 End Class
