@@ -12,7 +12,7 @@ Public Class frmEsportaPC
     Private cPc As New clsBPE_VER
     Private cIdPC As Long = 0
     ''' <summary>
-    ''' Entries use rows 1 to 100 only, with column 1 holding the old ID and column 2 the new ID.
+    ''' Entries use rows 1 to the category count of the current export, with column 1 holding the old ID and column 2 the new ID.
     ''' Row 0 and column 0 stay unused.
     ''' </summary>
     Private aIdCategoria(100, 2) As Long
@@ -96,6 +96,8 @@ Public Class frmEsportaPC
 
         'LE CATEGORIE
         FunzionidiBase.RiempiDataTable(dt, "SELECT ID FROM dbo.BPE_CAT WHERE ID_BPE_VER=" & cIdPC.ToString & " ORDER BY ID, ORDINE")
+        ReDim aIdCategoria(dt.Rows.Count, 2)
+        Me.cCategorie = 0S
         For Each dtRow As DataRow In dt.Rows
             cCategorie.Locate(CLng(dtRow("ID")))
             cCategorie.ID_BPE_VER = cIdPiano
@@ -115,7 +117,7 @@ Public Class frmEsportaPC
             cPianoContiNew.Inserisci(0)
         Next dtRow
 
-        MsgBox("PIANO DEI CONTI INSERITO", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Variabili.cApplicationName)
+        MsgBox("PIANO DEI CONTI INSERITO", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Variabili.cApplicationName)
 
     End Sub
 
