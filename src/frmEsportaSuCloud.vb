@@ -11,39 +11,37 @@ Public Class frmEsportaSuCloud
     ''' <summary>
     ''' Each map holds (new ID, old ID) pairs. Column 1 is the ID returned by Inserisci and column 2
     ''' is the ID from the backup file. Slots start at 1, and row 0 and column 0 are never written.
-    ''' The Int16 counters raise an overflow on the 32768th pair. The counters are never reset, so a
-    ''' second run in the same form instance also replays the first run's pairs.
+    ''' The counters are reset before each run started from the Importa button.
     ''' </summary>
     Dim aTemplate(100000, 2) As Long
-    Dim aCntTemplate As Int16 = 0
+    Dim aCntTemplate As Integer = 0
 
     Dim aTemplateRighe(100000, 2) As Long
-    Dim aCntTemplateRighe As Int16 = 0
+    Dim aCntTemplateRighe As Integer = 0
 
     Dim aImportazioni(100000, 2) As Long
-    Dim aCntImportazioni As Int16 = 0
+    Dim aCntImportazioni As Integer = 0
 
     Dim aImportazioniRighe(100000, 2) As Long
-    Dim aCntImportazioniRighe As Int16 = 0
+    Dim aCntImportazioniRighe As Integer = 0
 
     Dim aElaborazioni(100000, 2) As Long
-    Dim aCntElaborazioni As Int16 = 0
+    Dim aCntElaborazioni As Integer = 0
 
     ''' <summary>
-    ''' This map is sized for 10000 pairs, not 100000. A larger ELABORAZIONI_RIGHE table raises
-    ''' IndexOutOfRangeException inside the Try and ends the run with "Errore".
+    ''' This map is sized for 100000 pairs, like the others.
     ''' </summary>
-    Dim aElaborazioniRighe(10000, 2) As Long
-    Dim aCntElaborazioniRighe As Int16 = 0
+    Dim aElaborazioniRighe(100000, 2) As Long
+    Dim aCntElaborazioniRighe As Integer = 0
 
     Dim aBudget(100000, 2) As Long
-    Dim aCntBudget As Int16 = 0
+    Dim aCntBudget As Integer = 0
 
     Dim aBudgetRighe(100000, 2) As Long
-    Dim aCntBudgetRighe As Int16 = 0
+    Dim aCntBudgetRighe As Integer = 0
 
     Dim aAziende(100000, 2) As Long
-    Dim aCntAziende As Int16 = 0
+    Dim aCntAziende As Integer = 0
 
     Private Sub btnFile_EditValueChanged(sender As Object, e As EventArgs) Handles btnFile.EditValueChanged
 
@@ -71,11 +69,10 @@ Public Class frmEsportaSuCloud
     Sub EsportaDatiNuovo()
         Dim ds As New DataSet()
 
-        ' Carica il DataSet dal file XML
-        ds.ReadXml(cNomeCompleto)
-
-
         Try
+
+            ' Carica il DataSet dal file XML
+            ds.ReadXml(cNomeCompleto)
 
             Dim dtAziende As New DataTable
             Dim dr As DataRow
@@ -146,7 +143,7 @@ Public Class frmEsportaSuCloud
 
                 ' Maximum equals the row count and Step is 1, so the bar reaches 100% after the
                 ' last row. An empty table leaves Maximum at 0. DoEvents repaints between rows,
-                ' and it also processes clicks, so both buttons stay live during the run.
+                ' and it also processes clicks, so the close button stays live during the run.
                 pbAziende.PerformStep()
                 Application.DoEvents()
 
@@ -420,23 +417,29 @@ Public Class frmEsportaSuCloud
             ' The remapping runs only after all tables are inserted, because a row can point at a
             ' record inserted later. For example, AZIENDE.ID_TEMPLATE refers to TEMPLATE, which is
             ' loaded afterwards. Every row is first inserted with its old reference values, and
-            ' each UPDATE swaps old for new. Example: company pair new 1052, old 7 gives "UPDATE
-            ' BUDGET SET ID_AZIENDA=1052 WHERE ID_AZIENDA=7 AND ID>" followed by the ticket.
+            ' each UPDATE swaps old for new. New IDs are first written negated, so a row already
+            ' rewritten cannot match a later pair, and the sign is restored afterwards. Example:
+            ' company pair new 1052, old 7 gives "UPDATE BUDGET SET ID_AZIENDA=-1052 WHERE
+            ' ID_AZIENDA=7 AND ID>" followed by the ticket.
             For k As Integer = 1 To aCntAziende
-                Dim cQuery As String = "UPDATE BUDGET SET ID_AZIENDA=" & aAziende(k, 1) & " WHERE ID_AZIENDA=" & aAziende(k, 2) & " AND ID>" & nticket.ToString
+                Dim cQuery As String = "UPDATE BUDGET SET ID_AZIENDA=-" & aAziende(k, 1) & " WHERE ID_AZIENDA=" & aAziende(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
-                cQuery = "UPDATE IMPORTAZIONI SET ID_AZIENDA=" & aAziende(k, 1) & " WHERE ID_AZIENDA=" & aAziende(k, 2) & " AND ID>" & nticket.ToString
+                cQuery = "UPDATE IMPORTAZIONI SET ID_AZIENDA=-" & aAziende(k, 1) & " WHERE ID_AZIENDA=" & aAziende(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
-                cQuery = "UPDATE TEMPLATE SET ID_AZIENDA=" & aAziende(k, 1) & " WHERE ID_AZIENDA=" & aAziende(k, 2) & " AND ID>" & nticket.ToString
+                cQuery = "UPDATE TEMPLATE SET ID_AZIENDA=-" & aAziende(k, 1) & " WHERE ID_AZIENDA=" & aAziende(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
             Next
+            EseguiSql("UPDATE BUDGET SET ID_AZIENDA=-ID_AZIENDA WHERE ID_AZIENDA<0 AND ID>" & nticket.ToString)
+            EseguiSql("UPDATE IMPORTAZIONI SET ID_AZIENDA=-ID_AZIENDA WHERE ID_AZIENDA<0 AND ID>" & nticket.ToString)
+            EseguiSql("UPDATE TEMPLATE SET ID_AZIENDA=-ID_AZIENDA WHERE ID_AZIENDA<0 AND ID>" & nticket.ToString)
 
             ' BUDGET_RIGHE rows inserted with the backup's budget IDs are pointed at the new
             ' BUDGET IDs.
             For k As Integer = 1 To aCntBudget
-                Dim cQuery As String = "UPDATE BUDGET_RIGHE SET ID_BUDGET=" & aBudget(k, 1) & " WHERE ID_BUDGET=" & aBudget(k, 2) & " AND ID>" & nticket.ToString
+                Dim cQuery As String = "UPDATE BUDGET_RIGHE SET ID_BUDGET=-" & aBudget(k, 1) & " WHERE ID_BUDGET=" & aBudget(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
             Next
+            EseguiSql("UPDATE BUDGET_RIGHE SET ID_BUDGET=-ID_BUDGET WHERE ID_BUDGET<0 AND ID>" & nticket.ToString)
 
             ' An elaborazione shares its ID with the importazione it came from. For each
             ' importazione pair, this loop rewrites ID_ELABORAZIONE in the new ELABORAZIONI_RIGHE
@@ -445,9 +448,9 @@ Public Class frmEsportaSuCloud
             ' elaborazione inserted as 3040. ID_ELABORAZIONE 15 becomes 3021, and ELABORAZIONI row
             ' 3040 gets ID 3021.
             For k As Integer = 1 To aCntImportazioni
-                Dim cQuery As String = "UPDATE IMPORTAZIONI_RIGHE SET ID_IMPORTAZIONE=" & aImportazioni(k, 1) & " WHERE ID_IMPORTAZIONE=" & aImportazioni(k, 2) & " AND ID>" & nticket.ToString
+                Dim cQuery As String = "UPDATE IMPORTAZIONI_RIGHE SET ID_IMPORTAZIONE=-" & aImportazioni(k, 1) & " WHERE ID_IMPORTAZIONE=" & aImportazioni(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
-                cQuery = "UPDATE ELABORAZIONI_RIGHE SET ID_ELABORAZIONE=" & aImportazioni(k, 1) & " WHERE ID_ELABORAZIONE=" & aImportazioni(k, 2) & " AND ID>" & nticket.ToString
+                cQuery = "UPDATE ELABORAZIONI_RIGHE SET ID_ELABORAZIONE=-" & aImportazioni(k, 1) & " WHERE ID_ELABORAZIONE=" & aImportazioni(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
                 ' Stops at the first elaborazione whose old ID matches, so at most one
                 ' ELABORAZIONI row is renumbered per importazione.
@@ -460,17 +463,22 @@ Public Class frmEsportaSuCloud
                 Next
 
             Next
+            EseguiSql("UPDATE IMPORTAZIONI_RIGHE SET ID_IMPORTAZIONE=-ID_IMPORTAZIONE WHERE ID_IMPORTAZIONE<0 AND ID>" & nticket.ToString)
+            EseguiSql("UPDATE ELABORAZIONI_RIGHE SET ID_ELABORAZIONE=-ID_ELABORAZIONE WHERE ID_ELABORAZIONE<0 AND ID>" & nticket.ToString)
 
             ' Template pairs are applied last. They rewrite ID_TEMPLATE in TEMPLATE_RIGHE, AZIENDE
             ' and IMPORTAZIONI, restricted by the same ticket filter.
             For k As Integer = 1 To aCntTemplate
-                Dim cQuery As String = "UPDATE TEMPLATE_RIGHE SET ID_TEMPLATE=" & aTemplate(k, 1) & " WHERE ID_TEMPLATE=" & aTemplate(k, 2) & " AND ID>" & nticket.ToString
+                Dim cQuery As String = "UPDATE TEMPLATE_RIGHE SET ID_TEMPLATE=-" & aTemplate(k, 1) & " WHERE ID_TEMPLATE=" & aTemplate(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
-                cQuery = "UPDATE AZIENDE SET ID_TEMPLATE=" & aTemplate(k, 1) & " WHERE ID_TEMPLATE=" & aTemplate(k, 2) & " AND ID>" & nticket.ToString
+                cQuery = "UPDATE AZIENDE SET ID_TEMPLATE=-" & aTemplate(k, 1) & " WHERE ID_TEMPLATE=" & aTemplate(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
-                cQuery = "UPDATE IMPORTAZIONI SET ID_TEMPLATE=" & aTemplate(k, 1) & " WHERE ID_TEMPLATE=" & aTemplate(k, 2) & " AND ID>" & nticket.ToString
+                cQuery = "UPDATE IMPORTAZIONI SET ID_TEMPLATE=-" & aTemplate(k, 1) & " WHERE ID_TEMPLATE=" & aTemplate(k, 2) & " AND ID>" & nticket.ToString
                 EseguiSql(cQuery)
             Next
+            EseguiSql("UPDATE TEMPLATE_RIGHE SET ID_TEMPLATE=-ID_TEMPLATE WHERE ID_TEMPLATE<0 AND ID>" & nticket.ToString)
+            EseguiSql("UPDATE AZIENDE SET ID_TEMPLATE=-ID_TEMPLATE WHERE ID_TEMPLATE<0 AND ID>" & nticket.ToString)
+            EseguiSql("UPDATE IMPORTAZIONI SET ID_TEMPLATE=-ID_TEMPLATE WHERE ID_TEMPLATE<0 AND ID>" & nticket.ToString)
 
         Catch ex As Exception
             ' Any exception stops the remaining inserts and updates. Rows already inserted are not
@@ -864,7 +872,7 @@ Public Class frmEsportaSuCloud
 
     ''' <summary>
     ''' Appends one (new, old) pair at the next slot, starting from 1. Past slot 100000 the array
-    ''' raises IndexOutOfRangeException, but the Int16 counter overflows first, after 32767.
+    ''' raises IndexOutOfRangeException.
     ''' </summary>
     Public Sub InserisciAzienda(ByVal vnew As Long, ByVal vold As Long)
         aCntAziende += 1
@@ -915,7 +923,7 @@ Public Class frmEsportaSuCloud
     End Sub
 
     ''' <summary>
-    ''' This map has 10000 slots, so the 10001st pair raises IndexOutOfRangeException.
+    ''' This map has 100000 slots, so the 100001st pair raises IndexOutOfRangeException.
     ''' </summary>
     Public Sub InserisciElaborazioniRighe(ByVal vnew As Long, ByVal vold As Long)
         aCntElaborazioniRighe += 1
@@ -955,13 +963,31 @@ Public Class frmEsportaSuCloud
             MsgBox("Inserire un IDCODE corretto", vbCritical + vbOKOnly, cApplicationName)
             Exit Sub
         End If
-        ' The Importa button runs EsportaDatiNuovo.
-        EsportaDatiNuovo()
+        ' The Importa button runs EsportaDatiNuovo, starting from empty ID maps.
+        AzzeraMappe()
+        SimpleButton35.Enabled = False
+        Try
+            EsportaDatiNuovo()
+        Finally
+            SimpleButton35.Enabled = True
+        End Try
+    End Sub
+
+    Private Sub AzzeraMappe()
+        aCntTemplate = 0
+        aCntTemplateRighe = 0
+        aCntImportazioni = 0
+        aCntImportazioniRighe = 0
+        aCntElaborazioni = 0
+        aCntElaborazioniRighe = 0
+        aCntBudget = 0
+        aCntBudgetRighe = 0
+        aCntAziende = 0
     End Sub
 
     Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
         ' Hide keeps the instance alive, and with it the ID maps and counters. A later import
-        ' through the same instance starts with the earlier pairs still present.
+        ' through the same instance clears them before it starts.
         Me.Tag = "C"
         Me.Hide()
     End Sub
