@@ -116,6 +116,7 @@ Public Class frmEsportaXLS
 
             frmExport.NOME_FILE = xNomeFileDestinazione
             frmExport.ShowDialog()
+            frmExport.Dispose()
 
             ' This message shows whatever the export form did.
             MsgBox("Esportazione completata", vbOKOnly, Variabili.cApplicationName)
@@ -163,6 +164,7 @@ Public Class frmEsportaXLS
             frmExport.SP = vSP
             frmExport.NOME_FILE = xNomeFileDestinazione
             frmExport.ShowDialog()
+            frmExport.Dispose()
 
             MsgBox("Esportazione completata", vbOKOnly, Variabili.cApplicationName)
         End If
