@@ -31,6 +31,8 @@ Public Class frmGestioneDati
             MsgBox("Saved")
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            Connection.Close()
         End Try
     End Sub
 
@@ -39,23 +41,27 @@ Public Class frmGestioneDati
         ' The company id is read at click time.
         f.ID_AZIENDA = xIdAzienda
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub BarButtonItem8_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem8.ItemClick
         Dim f As New frmVisNuovoCheckupAziendale
         f.ID_AZIENDA = xIdAzienda
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub BarButtonItem13_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem13.ItemClick
         Dim f As New frmSelezionaFINANZIAMENTO_BANCA
         f.ID_AZIENDA = xIdAzienda
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub BarButtonItem25_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItem25.ItemClick
         Dim f As New frmSelezionaTRIBUTARIO
         f.ID_AZIENDA = xIdAzienda
         f.ShowDialog()
+        f.Dispose()
     End Sub
 End Class
