@@ -50,6 +50,7 @@ Public Class frmModalitaImportazione
 
         End If
         frm.Close()
+        frm.Dispose()
 
     End Sub
 
