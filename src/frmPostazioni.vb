@@ -85,9 +85,10 @@ Public Class frmPostazioni
         OpenFileDialog1.Title = "Seleziona il file con i dati di postazione attive"
         '--visualizza la finestra
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Dim sr As StreamReader = Nothing
             Try
                 '-- legge il file
-                Dim sr As New StreamReader(OpenFileDialog1.FileName)
+                sr = New StreamReader(OpenFileDialog1.FileName)
                 Dim cPostazione As New clsLICENZE_HWID
                 Do While Not sr.EndOfStream
                     ' One object is reused for every line, so its fields are reset before each
@@ -101,6 +102,7 @@ Public Class frmPostazioni
                 Application.DoEvents()
                 AggiornaDati()
             Catch
+                If sr IsNot Nothing Then sr.Close()
                 MsgBox("Errore nella lettura del file con i dati delle postazioni", MsgBoxStyle.Critical, xApplicationName)
             End Try
         End If
@@ -133,6 +135,7 @@ Public Class frmPostazioni
             AggiornaDati()
             PuntaRecord(nIdNew)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub PuntaRecord(vid As Long)
@@ -143,7 +146,7 @@ Public Class frmPostazioni
         Dim Property23 As PropertyDescriptor = BindDati.GetItemProperties().Item("ID")
         ' The position comes from the bound list, in data-source order.
         Dim Posizione As Integer = DirectCast(BindDati.List, IBindingList).Find(Property23, Valore)
-        GridViewPostazioni.FocusedRowHandle = Posizione
+        GridViewPostazioni.FocusedRowHandle = GridViewPostazioni.GetRowHandle(Posizione)
     End Sub
 
     Private Sub SimpleButton6_Click(sender As Object, e As EventArgs) Handles SimpleButton6.Click
@@ -178,6 +181,7 @@ Public Class frmPostazioni
                     AggiornaDati()
                     PuntaRecord(vId)
                 End If
+                frm.Dispose()
             End If
         End If
     End Sub

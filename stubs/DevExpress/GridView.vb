@@ -214,6 +214,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Set
         End Property
 
+        ''' <summary>The row handle of the row at dataSourceIndex in the bound list: the stand-in shows the rows in list order.</summary>
+        Public Function GetRowHandle(dataSourceIndex As Integer) As Integer
+            Return dataSourceIndex
+        End Function
+
         ''' <summary>The value of field (a name or a GridColumn) in the row at rowHandle; Nothing if there is no such row.</summary>
         Public Function GetRowCellValue(rowHandle As Integer, column As Object) As Object
             Dim m = Manager
