@@ -64,7 +64,7 @@ Public Class frmSelezionaFINANZIAMENTO_BANCA
         Dim pror As PropertyDescriptor = cm.GetItemProperties()("ID")
         ' This is the position in the bound list, or -1 if no row has this ID.
         Dim position As Integer = DirectCast(cm.List, IBindingList).Find(pror, vid)
-        Me.GridView1.FocusedRowHandle = position
+        Me.GridView1.FocusedRowHandle = Me.GridView1.GetRowHandle(position)
     End Sub
     Private Sub BindData(Optional ByVal vTesto As String = "")
 
