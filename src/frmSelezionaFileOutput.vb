@@ -566,6 +566,8 @@ Public Class frmSelezionaFileOutput
     ''' </summary>
     Private Sub cmdConferma_Click(sender As Object, e As EventArgs) Handles cmdConferma.Click
 
+        cNomeModello = lblTipologiaFile.Text
+
 
         Select Case cModelloFile
 
@@ -578,6 +580,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
 
             ' Same entry window as AFHTYRR.
@@ -590,6 +593,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
 
             ' After data entry, this template also shows the reports configured for "BCTool", if
@@ -604,6 +608,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
 
                 'visualizzo i report contenuti nella cartella principale
@@ -611,16 +616,16 @@ Public Class frmSelezionaFileOutput
 
                 'verifico se sono presenti dei report
                 If Variabili.xNumRepAnnuali = 0 Then
-                    ' With no reports the handler stops here, before the file is opened and before
-                    ' the dialog hides.
+                    ' With no reports only the message is shown; the steps after the Select still
+                    ' run.
                     MsgBox("Non sono presenti report in questa categoria.", MsgBoxStyle.OkOnly, Variabili.cApplicationName)
-                    Return
 
                 Else
                     Dim frmRepAnn As New frmVisualizzaReport
 
                     frmRepAnn.Inizializza(Variabili.xReportAnnuali, Variabili.xNumRepAnnuali, "Checkup Aziendale Consuntivo")
                     frmRepAnn.ShowDialog()
+                    frmRepAnn.Dispose()
 
                 End If
 
@@ -634,6 +639,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
             Case "AB3RRTY"
 
@@ -644,6 +650,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
             Case "ALMGHI"
 
@@ -655,6 +662,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
             Case "ADRTWWD"
 
@@ -665,6 +673,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
 
             Case "AGGURIK"
@@ -676,6 +685,7 @@ Public Class frmSelezionaFileOutput
                 frmBa.ID_AZIENDA = cIdAzienda
 
                 frmBa.ShowDialog()
+                frmBa.Dispose()
 
 
             Case "AQHWYR"
@@ -687,6 +697,7 @@ Public Class frmSelezionaFileOutput
                 frmBa.ID_AZIENDA = cIdAzienda
 
                 frmBa.ShowDialog()
+                frmBa.Dispose()
 
             Case "XDHTTR1"
 
@@ -697,6 +708,7 @@ Public Class frmSelezionaFileOutput
                 frmBa.ID_AZIENDA = cIdAzienda
 
                 frmBa.ShowDialog()
+                frmBa.Dispose()
 
             Case "DEVAJH1"
 
@@ -707,6 +719,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
 
             Case "AFHTMWS"
@@ -718,6 +731,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
 
             ' GMHTURK and Q378TYY reuse the developer entry window.
@@ -730,6 +744,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
             Case "Q378TYY"
 
@@ -740,6 +755,7 @@ Public Class frmSelezionaFileOutput
                 frmAF.ID_AZIENDA = cIdAzienda
 
                 frmAF.ShowDialog()
+                frmAF.Dispose()
 
             Case Else
 
@@ -786,6 +802,9 @@ Public Class frmSelezionaFileOutput
 
                 quadrato.Visible = False
                 txtNomeFile.Text = ""
+                cmdConferma.Enabled = False
+                cModelloFile = ""
+                lblTipologiaFile.Text = ""
 
                 ID_AZIENDA = cAziende.ID
 
@@ -826,21 +845,26 @@ Public Class frmSelezionaFileOutput
 
             ' Validation reads the chart-of-accounts version from the current cAziende record.
             ' This path does not call Locate first.
-            If ValutaFileExcel(cNomeCompleto) Then
-                'attivo il bottone di conferma e stampo il modello 
+            Try
+                If ValutaFileExcel(cNomeCompleto) Then
+                    'attivo il bottone di conferma e stampo il modello 
 
-                cmdConferma.Enabled = True
-                quadrato.Visible = True
-                quadrato.BackColor = Color.DarkGreen
+                    cmdConferma.Enabled = True
+                    quadrato.Visible = True
+                    quadrato.BackColor = Color.DarkGreen
 
 
-            Else
-                cmdConferma.Enabled = False
-                lblTipologiaFile.Text = ""
-                quadrato.Visible = True
-                quadrato.BackColor = Color.Red
-            End If
+                Else
+                    cmdConferma.Enabled = False
+                    lblTipologiaFile.Text = ""
+                    quadrato.Visible = True
+                    quadrato.BackColor = Color.Red
+                End If
+            Catch ex As Exception
+                MsgBox("Errore nell'apertura del file", MsgBoxStyle.Critical, Variabili.xApplicationName)
+            End Try
         End If
+        frm.Dispose()
 
     End Sub
 
