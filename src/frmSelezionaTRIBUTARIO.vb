@@ -61,7 +61,7 @@ Public Class frmSelezionaTRIBUTARIO
         Dim prop As PropertyDescriptor = CurrencyManager1.GetItemProperties()("ID")
         ' Find returns -1 when no row in the bound list has that ID.
         Dim Row As Integer = CType(CurrencyManager1.List, IBindingList).Find(prop, vid)
-        GridView1.FocusedRowHandle = Row
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(Row)
 
 
     End Sub
