@@ -28,12 +28,13 @@ Public Class frmTestFile
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim fileLocation As String = txtNomeFile.Text
         ' The path comes from the text box, so manual edits after choosing a file take effect;
-        ' this read happens outside the Try.
-        Dim fileBytes() As Byte = File.ReadAllBytes(fileLocation)
+        ' this read happens inside the Try.
+        Dim fileBytes() As Byte
 
         Dim cmd As New SqlCommand
         cmd.Connection = VariabiliDatabase.Connection
         Try
+            fileBytes = File.ReadAllBytes(fileLocation)
             VariabiliDatabase.Connection.Open()
             cmd.CommandText = "INSERT INTO ELENCOFILE(id, filename, fileextension, contenuto)VALUES(@id, @filename, @extension, @content)"
             ' The literal id "Prova" must match the one Button2_Click looks up; this row is the
@@ -47,6 +48,8 @@ Public Class frmTestFile
             MsgBox("Saved")
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            VariabiliDatabase.Connection.Close()
         End Try
 
     End Sub
@@ -59,13 +62,15 @@ Public Class frmTestFile
             VariabiliDatabase.Connection)
                 command.Parameters.AddWithValue("@FN", "Prova")
                 ' With no matching row ExecuteScalar returns Nothing and WriteAllBytes then
-                ' throws; the Catch below only writes the message to the console.
+                ' throws; the Catch below shows the message.
                 Bincom = CType(command.ExecuteScalar, Byte())
             End Using
             ' An existing file at this fixed path is overwritten.
             File.WriteAllBytes("f:\temp\prova.xlsx", Bincom)
         Catch ex As Exception
-            Console.WriteLine(ex.Message)
+            MsgBox(ex.Message)
+        Finally
+            VariabiliDatabase.Connection.Close()
         End Try
     End Sub
 
