@@ -145,7 +145,7 @@ Public Class frmVisBilancioAbbreviato
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         Dim vRP As Short = vRiga
 
         Dim DR As DataRow
@@ -155,20 +155,27 @@ Public Class frmVisBilancioAbbreviato
         ' rows are expected to start lower.
         xcl.ScriviData("B2", "31/12/" & intAnno.Value.ToString)
         xcl.ScriviData("C2", "31/12/" & (intAnno.Value - 1).ToString)
-        For Each DR In TB.Rows
+        SimpleButton3.Enabled = False
+        SimpleButton27.Enabled = False
+        Try
+            For Each DR In TB.Rows
 
-            ' RIGA is used directly as the sheet row number: RIGA 15 writes CORRENTE to B15 and
-            ' PRECEDENTE to C15.
-            vRange = "B" & DR!RIGA.ToString
-            xcl.ScriviNumero(vRange, DR!CORRENTE)
+                ' RIGA is used directly as the sheet row number: RIGA 15 writes CORRENTE to B15 and
+                ' PRECEDENTE to C15.
+                vRange = "B" & DR!RIGA.ToString
+                xcl.ScriviNumero(vRange, DR!CORRENTE)
 
-            vRange = "C" & DR!RIGA.ToString
-            xcl.ScriviNumero(vRange, DR!PRECEDENTE)
+                vRange = "C" & DR!RIGA.ToString
+                xcl.ScriviNumero(vRange, DR!PRECEDENTE)
 
-            pb1.PerformStep()
-            ' This lets the progress bar and label repaint while the loop runs on the UI thread.
-            Application.DoEvents()
-        Next
+                pb1.PerformStep()
+                ' This lets the progress bar and label repaint while the loop runs on the UI thread.
+                Application.DoEvents()
+            Next
+        Finally
+            SimpleButton3.Enabled = True
+            SimpleButton27.Enabled = True
+        End Try
 
     End Sub
 
