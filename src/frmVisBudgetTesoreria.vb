@@ -214,8 +214,7 @@ Public Class frmVisBudgetTesoreria
 		If vNomeColonna <> "COLONNA" Then
 			vNomeRiga = xcl.LeggiNumero("H3")
 			vNomeCella = vNomeColonna & vNomeRiga.ToString
-			If Len(Trim(vNomeCella)) > 0 Then
-				xcl.VaiAFoglio(vNomeFoglio)
+			If Len(Trim(vNomeColonna)) > 0 AndAlso xcl.VaiAFoglio(vNomeFoglio) Then
 				xcl.ScriviData(vNomeCella, vData)
 			End If
 		End If
@@ -230,42 +229,49 @@ Public Class frmVisBudgetTesoreria
 	Private Sub SimpleButton27_Click(sender As Object, e As EventArgs) Handles SimpleButton27.Click
 
 		If chkUltimoCESP.Checked = True Then
-			panelCalcolo.Visible = True
-			InserisciData(dTData.DateTime)
-			If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
-				InserisciUltimoCESP(chkRettifiche.Checked)
-			End If
-			' chkPrevisionaliEconomici is hidden in the designer, so this branch runs only if its
-			' Checked value is set in code.
-			If chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
-				' dTData is set by SelezionaUltimo to the import date, so the forecast months
-				' start the month after that date.
-				If cFlagColonne = False Then
-					CreaNomiColonna(dTData.DateTime)
+			SimpleButton3.Enabled = False
+			SimpleButton27.Enabled = False
+			Try
+				panelCalcolo.Visible = True
+				InserisciData(dTData.DateTime)
+				If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
+					InserisciUltimoCESP(chkRettifiche.Checked)
 				End If
-				InserisciPrevisionaliEconomici()
-			End If
-			If chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
-				If cFlagColonne = False Then
-					CreaNomiColonna(dTData.DateTime)
+				' chkPrevisionaliEconomici is hidden in the designer, so this branch runs only if its
+				' Checked value is set in code.
+				If chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
+					' dTData is set by SelezionaUltimo to the import date, so the forecast months
+					' start the month after that date.
+					If cFlagColonne = False Then
+						CreaNomiColonna(dTData.DateTime)
+					End If
+					InserisciPrevisionaliEconomici()
 				End If
-				InserisciFinanziamentiBancariQuotaCapitale()
-				InserisciFinanziamentiBancariOneriFinanziari()
-			End If
-			If chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
-				If cFlagColonne = False Then
-					CreaNomiColonna(dTData.DateTime)
+				If chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
+					If cFlagColonne = False Then
+						CreaNomiColonna(dTData.DateTime)
+					End If
+					InserisciFinanziamentiBancariQuotaCapitale()
+					InserisciFinanziamentiBancariOneriFinanziari()
 				End If
-				InserisciDebitiTributariQuotaCapitale()
-				InserisciDebitiTributariOneriFinanziari()
-			End If
-			' A full recalculation runs before saving, so template formulas reflect the values
-			' just written.
-			xWorkBook.CalculateFullRebuild()
-			SalvaWorkbook(cNomeFile)
-			MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
-			Tag = "C"
-			Hide()
+				If chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
+					If cFlagColonne = False Then
+						CreaNomiColonna(dTData.DateTime)
+					End If
+					InserisciDebitiTributariQuotaCapitale()
+					InserisciDebitiTributariOneriFinanziari()
+				End If
+				' A full recalculation runs before saving, so template formulas reflect the values
+				' just written.
+				xWorkBook.CalculateFullRebuild()
+				SalvaWorkbook(cNomeFile)
+				MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
+				Tag = "C"
+				Hide()
+			Finally
+				SimpleButton3.Enabled = True
+				SimpleButton27.Enabled = True
+			End Try
 		End If
 	End Sub
 	Sub InserisciPrevisionaliEconomici()
@@ -279,7 +285,7 @@ Public Class frmVisBudgetTesoreria
 		xcl.VaiAFoglio("BCTool")
 		'ELABORAZIONE PER IL CALCOLO DEL TESTO
 		vNomeFoglio = xcl.LeggiTesto("F22")
-		If Len(Trim(cNomeFile)) = 0 Then
+		If Len(Trim(vNomeFoglio)) = 0 Then
 			MsgBox("Il foglio per i previsionali economici non è stato trovato", MsgBoxStyle.Critical, cApplicationName)
 			Exit Sub
 		End If
@@ -296,7 +302,7 @@ Public Class frmVisBudgetTesoreria
 		Dim dtDati As New DataTable
 		' One sheet row per account, taken downward from H22 in ORDINE order. The template rows
 		' must follow the same order.
-		RiempiDataTable(dt, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [BPC-FC09001].[dbo].[BPE_PC] WHERE ID_BPE_VER=1 AND  PREVISIONALE=1 ORDER BY ORDINE")
+		RiempiDataTable(dt, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [dbo].[BPE_PC] WHERE ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " AND  PREVISIONALE=1 ORDER BY ORDINE")
 		lblInserimento.Text = "Inserimento Previsionali Economici"
 		pb1.EditValue = 0
 		pb1.Properties.Maximum = dt.Rows.Count
@@ -691,7 +697,7 @@ Public Class frmVisBudgetTesoreria
 		pb1.Properties.Minimum = 0
 		pb1.Properties.Step = 1
 		pb1.Properties.PercentView = True
-		xcl.VaiAFoglio(vNomeFoglio)
+		If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
 		Dim dr As DataRow
 		Dim vRighe As Short = vRiga
 		Dim vNomeRiga$ = ""
