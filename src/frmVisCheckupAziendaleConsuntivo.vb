@@ -140,6 +140,7 @@ Public Class frmVisCheckupAziendaleConsuntivo
          If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdBilancioN3 Or cIdBilancioN1 = cIdBilancioN4 Or cIdBilancioN1 = cIdUltimoCESP Then
             MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
             cIdBilancioN1 = 0
+            ButtonEdit2.Text = ""
             Exit Sub
          End If
          ButtonEdit2.Text = cImportazioni.DESCRIZIONE
@@ -175,6 +176,7 @@ Public Class frmVisCheckupAziendaleConsuntivo
          If cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN4 Or cIdBilancioN3 = cIdUltimoCESP Then
             MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
             cIdBilancioN3 = 0
+            ButtonEdit4.Text = ""
             Exit Sub
          End If
          ButtonEdit4.Text = cImportazioni.DESCRIZIONE
@@ -197,6 +199,7 @@ Public Class frmVisCheckupAziendaleConsuntivo
          If cIdBilancioN4 = cIdBilancioN1 Or cIdBilancioN4 = cIdBilancioN2 Or cIdBilancioN4 = cIdBilancioN3 Or cIdBilancioN4 = cIdUltimoCESP Then
             MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
             cIdBilancioN4 = 0
+            ButtonEdit5.Text = ""
             Exit Sub
          End If
          ButtonEdit5.Text = cImportazioni.DESCRIZIONE
@@ -216,6 +219,7 @@ Public Class frmVisCheckupAziendaleConsuntivo
          If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN3 Or cIdUltimoCESP = cIdBilancioN4 Or cIdUltimoCESP = cIdBilancioN2 Then
             MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
             cIdUltimoCESP = 0
+            ButtonEdit7.Text = ""
             Exit Sub
          End If
          ButtonEdit7.Text = cImportazioni.DESCRIZIONE
@@ -235,6 +239,7 @@ Public Class frmVisCheckupAziendaleConsuntivo
          If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
             MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
             cIdBilancioN2 = 0
+            ButtonEdit3.Text = ""
             Exit Sub
          End If
          ButtonEdit3.Text = cImportazioni.DESCRIZIONE
@@ -256,41 +261,48 @@ Public Class frmVisCheckupAziendaleConsuntivo
       End If
 
       panelCalcolo.Visible = True
+      SimpleButton27.Enabled = False
+      SimpleButton3.Enabled = False
 
-      ' The year is written on every run, before any period block.
-      InserisciData(CInt(intAnno.Value))
-      If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
-         InserisciUltimoCESP(chkRettifiche.Checked)
-      End If
-      If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
-         InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
-      End If
-      If chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
-         InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
-      End If
-      If chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
-         InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
-      End If
-      If chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
-         InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
-      End If
-      If chkBudget.Checked = True And cIdBudget > 0 Then
-         InserisciBudget(cIdBudget, "Budget")
-      End If
+      Try
+         ' The year is written on every run, before any period block.
+         InserisciData(CInt(intAnno.Value))
+         If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
+            InserisciUltimoCESP(chkRettifiche.Checked)
+         End If
+         If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
+            InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+         End If
+         If chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
+            InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+         End If
+         If chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
+            InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
+         End If
+         If chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
+            InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
+         End If
+         If chkBudget.Checked = True And cIdBudget > 0 Then
+            InserisciBudget(cIdBudget, "Budget")
+         End If
 
-      ' Recalculates the whole workbook so formulas that read the new values are current before
-      ' the file is saved.
-      xWorkBook.CalculateFullRebuild()
-      Call SalvaWorkbook(cNomeFile)
+         ' Recalculates the whole workbook so formulas that read the new values are current before
+         ' the file is saved.
+         xWorkBook.CalculateFullRebuild()
+         Call SalvaWorkbook(cNomeFile)
 
-      MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, Variabili.cApplicationName)
-
-
-      ' Both exits set Tag to "C" and hide the form rather than close it.
-      Me.Tag = "C"
-      Me.Hide()
+         MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, Variabili.cApplicationName)
 
 
+         ' Both exits set Tag to "C" and hide the form rather than close it.
+         Me.Tag = "C"
+         Me.Hide()
+
+
+      Finally
+         SimpleButton27.Enabled = True
+         SimpleButton3.Enabled = True
+      End Try
    End Sub
 
    Public Sub InserisciData(vAnno As Integer)
@@ -309,9 +321,9 @@ Public Class frmVisCheckupAziendaleConsuntivo
       If Colonna = "COLONNA" Then Exit Sub
       Riga = CShort(xcl.LeggiNumero("H3"))
       Posizione = Colonna & Riga.ToString
-      If Len(Trim(Posizione)) = 0 Then Exit Sub
+      If Len(Trim(Colonna)) = 0 Then Exit Sub
 
-      xcl.VaiAFoglio(Foglio)
+      If xcl.VaiAFoglio(Foglio) = False Then Exit Sub
       xcl.ScriviNumero(Posizione, vAnno)
 
       Exit Sub
@@ -374,7 +386,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
       pb1.Properties.Step = 1
       pb1.Properties.PercentView = True
 
-      xcl.VaiAFoglio(vNomeFoglio)
+      If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
       curRiga = CShort(vRiga)
 
       Dim xPos As String = ""
@@ -508,7 +520,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
       pb1.Properties.Step = 1
       pb1.Properties.PercentView = True
 
-      xcl.VaiAFoglio(vNomeFoglio)
+      If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
       curRiga = CShort(vRiga)
       cPosizione = ""
       For Each row In Dt.Rows
@@ -545,7 +557,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
       pb1.Properties.Step = 1
       pb1.Properties.PercentView = True
 
-      xcl.VaiAFoglio(vNomeFoglio)
+      If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
       curRiga = CShort(vRiga)
       cPosizione = ""
 
