@@ -206,6 +206,7 @@ Public Class frmVisCheckupCommessa
                 If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdBilancioN3 Or cIdBilancioN1 = cIdBilancioN4 Or cIdBilancioN1 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
                     cIdBilancioN1 = 0
+                    ButtonEdit2.Text = ""
                     Exit Sub
                 End If
                 ButtonEdit2.Text = cImportazioni.DESCRIZIONE
@@ -243,6 +244,7 @@ Public Class frmVisCheckupCommessa
                 If cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN4 Or cIdBilancioN3 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
                     cIdBilancioN3 = 0
+                    ButtonEdit4.Text = ""
                     Exit Sub
                 End If
                 ButtonEdit4.Text = cImportazioni.DESCRIZIONE
@@ -269,6 +271,7 @@ Public Class frmVisCheckupCommessa
                 If cIdBilancioN4 = cIdBilancioN1 Or cIdBilancioN4 = cIdBilancioN2 Or cIdBilancioN4 = cIdBilancioN3 Or cIdBilancioN4 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
                     cIdBilancioN4 = 0
+                    ButtonEdit5.Text = ""
                     Exit Sub
                 End If
                 ButtonEdit5.Text = cImportazioni.DESCRIZIONE
@@ -296,6 +299,7 @@ Public Class frmVisCheckupCommessa
             If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN3 Or cIdUltimoCESP = cIdBilancioN4 Or cIdUltimoCESP = cIdBilancioN2 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit8.Text = ""
                 Exit Sub
             End If
             ButtonEdit8.Text = cImportazioni.DESCRIZIONE
@@ -316,6 +320,7 @@ Public Class frmVisCheckupCommessa
                 If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, Variabili.cApplicationName)
                     cIdBilancioN2 = 0
+                    ButtonEdit7.Text = ""
                     Exit Sub
                 End If
                 ButtonEdit7.Text = cImportazioni.DESCRIZIONE
@@ -343,116 +348,123 @@ Public Class frmVisCheckupCommessa
             Exit Sub
         End If
         panelCalcolo.Visible = True
-        InserisciData(dtData.DateTime)
-        ' Each block needs its box ticked and a selected id; a ticked box with no selection is
-        ' skipped without a message.
-        If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
-            InserisciUltimoCESP(chkRettifiche.Checked)
-            ' ElaboraRiassuntivoCESP only stores rows under a tag. The sheet is written once by
-            ' InserisciRiassuntivoCESP after all years are collected, and the tags S01 and AP1 to
-            ' AP4 must match the PIVOT list and the column names ScriviReport reads.
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
+        Try
+            InserisciData(dtData.DateTime)
+            ' Each block needs its box ticked and a selected id; a ticked box with no selection is
+            ' skipped without a message.
+            If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
+                InserisciUltimoCESP(chkRettifiche.Checked)
+                ' ElaboraRiassuntivoCESP only stores rows under a tag. The sheet is written once by
+                ' InserisciRiassuntivoCESP after all years are collected, and the tags S01 and AP1 to
+                ' AP4 must match the PIVOT list and the column names ScriviReport reads.
+                If chkReportCESP.Checked = True Then
+                    ElaboraRiassuntivoCESP(cIdUltimoCESP, "S01")
+                End If
+            End If
+            If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
+                If RadioAnno1.SelectedIndex = 0 Then
+
+                    InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+                    If chkReportCESP.Checked = True Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN1, "AP1")
+                    End If
+                Else
+                    ' XBRL years go to the abbreviated-statement sheet and store no summary rows, so
+                    ' their report columns stay empty.
+                    InserisciBilancioSemplificato(1)
+                End If
+            End If
+            If chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
+                If RadioAnno2.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+                    If chkReportCESP.Checked = True Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN2, "AP2")
+                    End If
+                Else
+                    InserisciBilancioSemplificato(2)
+                End If
+            End If
+            If chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
+                If RadioAnno3.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
+                    If chkReportCESP.Checked = True Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN3, "AP3")
+                    End If
+                Else
+                    InserisciBilancioSemplificato(3)
+                End If
+
+            End If
+            If chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
+                If RadioAnno4.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
+                    If chkReportCESP.Checked = True Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN4, "AP4")
+                    End If
+                Else
+                    InserisciBilancioSemplificato(4)
+                End If
+            End If
+            If CheckEdit1.Checked = True And cIdBudget > 0 Then
+                InserisciBudget(cIdBudget, "Budget")
+            End If
+
+            ' Must stay after every ElaboraRiassuntivoCESP call above, since it pivots what they
+            ' stored.
             If chkReportCESP.Checked = True Then
-                ElaboraRiassuntivoCESP(cIdUltimoCESP, "S01")
+                InserisciRiassuntivoCESP()
             End If
-        End If
-        If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
-            If RadioAnno1.SelectedIndex = 0 Then
-
-                InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
-                If chkReportCESP.Checked = True Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN1, "AP1")
+            ' Forecasts are written only when a last CE/SP is selected, whatever the forecast boxes
+            ' say.
+            If chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    CreaNomiColonna(dtData.DateTime)
                 End If
-            Else
-                ' XBRL years go to the abbreviated-statement sheet and store no summary rows, so
-                ' their report columns stay empty.
-                InserisciBilancioSemplificato(1)
+
+                InserisciPrevisionaliEconomici()
+
             End If
-        End If
-        If chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
-            If RadioAnno2.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
-                If chkReportCESP.Checked = True Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN2, "AP2")
+            If chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    CreaNomiColonna(dtData.DateTime)
                 End If
-            Else
-                InserisciBilancioSemplificato(2)
+
+                InserisciFinanziamentiBancariQuotaCapitale()
+                InserisciFinanziamentiBancariOneriFinanziari()
             End If
-        End If
-        If chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
-            If RadioAnno3.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
-                If chkReportCESP.Checked = True Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN3, "AP3")
+            If chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    CreaNomiColonna(dtData.DateTime)
                 End If
-            Else
-                InserisciBilancioSemplificato(3)
+
+                InserisciDebitiTributariQuotaCapitale()
+                InserisciDebitiTributariOneriFinanziari()
             End If
 
-        End If
-        If chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
-            If RadioAnno4.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
-                If chkReportCESP.Checked = True Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN4, "AP4")
-                End If
-            Else
-                InserisciBilancioSemplificato(4)
-            End If
-        End If
-        If CheckEdit1.Checked = True And cIdBudget > 0 Then
-            InserisciBudget(cIdBudget, "Budget")
-        End If
 
-        ' Must stay after every ElaboraRiassuntivoCESP call above, since it pivots what they
-        ' stored.
-        If chkReportCESP.Checked = True Then
-            InserisciRiassuntivoCESP()
-        End If
-        ' Forecasts are written only when a last CE/SP is selected, whatever the forecast boxes
-        ' say.
-        If chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                CreaNomiColonna(dtData.DateTime)
-            End If
+            ' Recalculates every formula so the saved file carries results for the values just
+            ' written.
+            xWorkBook.CalculateFullRebuild()
 
-            InserisciPrevisionaliEconomici()
+            Dim ms As New System.IO.MemoryStream()
 
-        End If
-        If chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                CreaNomiColonna(dtData.DateTime)
-            End If
+            xWorkBook.SaveDocument(ms, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
+            ms.Position = 0
+            moduliExcel.SalvaWorkbook(cNomeFile)
+            ' This run's summary rows are in the workbook now, so they are removed from the table.
+            FunzionidiBase.EseguiSql("DELETE FROM REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" & cIdReport.ToString)
+            MsgBox("Inserimento su file completato", vbOKOnly, Variabili.cApplicationName)
+            ' Tag "C" tells the caller the export completed; Hide keeps the form alive for the caller
+            ' to read it.
+            Me.Tag = "C"
+            Me.Hide()
 
-            InserisciFinanziamentiBancariQuotaCapitale()
-            InserisciFinanziamentiBancariOneriFinanziari()
-        End If
-        If chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                CreaNomiColonna(dtData.DateTime)
-            End If
-
-            InserisciDebitiTributariQuotaCapitale()
-            InserisciDebitiTributariOneriFinanziari()
-        End If
-
-
-        ' Recalculates every formula so the saved file carries results for the values just
-        ' written.
-        xWorkBook.CalculateFullRebuild()
-
-        Dim ms As New System.IO.MemoryStream()
-
-        xWorkBook.SaveDocument(ms, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
-        ms.Position = 0
-        moduliExcel.SalvaWorkbook(cNomeFile)
-        ' This run's summary rows are in the workbook now, so they are removed from the table.
-        FunzionidiBase.EseguiSql("DELETE FROM REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" & cIdReport.ToString)
-        MsgBox("Inserimento su file completato", vbOKOnly, Variabili.cApplicationName)
-        ' Tag "C" tells the caller the export completed; Hide keeps the form alive for the caller
-        ' to read it.
-        Me.Tag = "C"
-        Me.Hide()
-
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
     ''' <summary>
     ''' Writes 60 months of economic forecasts, one sheet row per forecast account (BPE_PC with
@@ -485,7 +497,7 @@ Public Class frmVisCheckupCommessa
         Dim cTab As New DataTable
         Dim cRig As DataRow
         Dim cTabRettifiche As New DataTable
-        FunzionidiBase.RiempiDataTable(cTab, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [BPC-FC09001].[dbo].[BPE_PC] WHERE ID_BPE_VER=1 AND  PREVISIONALE=1 ORDER BY ORDINE")
+        FunzionidiBase.RiempiDataTable(cTab, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [dbo].[BPE_PC] WHERE ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " AND  PREVISIONALE=1 ORDER BY ORDINE")
         lblInserimento.Text = "Inserimento Previsionali Economici"
         pb1.EditValue = 0
         pb1.Properties.Maximum = cTab.Rows.Count
@@ -847,7 +859,7 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_TRIB_DATI.DATA
         Dim cTabDati As New DataTable
         Dim cRigDati() As DataRow
         Dim cRigRaggruppato As DataRow
-        Dim cSQL As String = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 ORDER BY ORDINE"
+        Dim cSQL As String = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 and ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " ORDER BY ORDINE"
         Dim cRiga As Short
         FunzionidiBase.RiempiDataTable(cTabVoci, cSQL)
         cSQL = "SELECT * FROM BUDGET_RIGHE WHERE ID_BUDGET=" & vIdBudget.ToString
@@ -891,7 +903,7 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_TRIB_DATI.DATA
         Else
             cRiga = CShort(xcl.LeggiNumero("H3"))
             cCella = cColonna & cRiga.ToString
-            xcl.VaiAFoglio(cNomeFoglio)
+            If Len(Trim(cColonna)) = 0 OrElse xcl.VaiAFoglio(cNomeFoglio) = False Then Exit Sub
             If Len(Trim(cCella)) > 0 Then
                 xcl.ScriviNumero(cCella, vData.Year)
             End If
@@ -944,7 +956,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         cRiga = CShort(vRiga)
         Dim cColonnaPartenza As String = ""
         Dim cExCol As Integer = 0
@@ -1186,10 +1198,10 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.ID) T
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
-        ' Clears from the start cell to H19000 before writing, so a shorter run leaves no old rows
-        ' inside that range.
-        Dim cRange As String = vColonna & (vRiga).ToString & ":" & "H19000"
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
+        ' Clears the nine written columns from the start cell down to row 19000 before writing, so
+        ' a shorter run leaves no old rows inside that range.
+        Dim cRange As String = vColonna & (vRiga).ToString & ":" & xcl.ConvertToLetter(xcl.ConvertToNumber(vColonna) + 8) & "19000"
         xcl.CancellaContenutoCelle(cRange)
 
         For Each cRig In cTab.Rows
@@ -1254,7 +1266,7 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.ID) T
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         For Each cRig In cTab.Rows
             cCella = vColonna & cRiga.ToString
             ' False writes IMPORTO, True writes VALORE. Both callers here pass the "Escludi i dati
@@ -1320,7 +1332,7 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.ID) T
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         For Each cRig In cTab.Rows
             cCella = vColonna & cRig("RIGA").ToString
             xcl.ScriviNumero(cCella, cRig("CORRENTE"))
