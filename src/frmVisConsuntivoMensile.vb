@@ -243,70 +243,79 @@ Public Class frmVisConsuntivoMensile
     End Sub
     Private Sub SimpleButton27_Click(sender As Object, e As EventArgs) Handles SimpleButton27.Click
         If chkM01.Checked = False And chkM02.Checked = False And chkM03.Checked = False And chkM04.Checked = False _
-        And chkM05.Checked = False And chkBudget.Checked = False Then
+        And chkM05.Checked = False And chkM06.Checked = False And chkM07.Checked = False And chkM08.Checked = False _
+        And chkM09.Checked = False And chkM10.Checked = False And chkM11.Checked = False And chkM12.Checked = False _
+        And chkBudget.Checked = False Then
             Exit Sub
         End If
         ' Shows the progress label and bar for the writing steps that follow.
         panelCalcolo.Visible = True
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
 
-        InserisciAnno(intAnno.Value)
+        Try
+            InserisciAnno(intAnno.Value)
 
-        ' A month is written only if it is checked and has a run chosen. A checked month whose
-        ' selection was cancelled still has id 0 and is skipped without notice. January to June
-        ' read map rows 9 to 14.
-        If chkM01.Checked = True And cIdM01 > 0 Then
-            InserisciBilancioN(cIdM01, 9, "Gennaio", chkRettifiche.Checked)
-        End If
+            ' A month is written only if it is checked and has a run chosen. A checked month whose
+            ' selection was cancelled still has id 0 and is skipped without notice. January to June
+            ' read map rows 9 to 14.
+            If chkM01.Checked = True And cIdM01 > 0 Then
+                InserisciBilancioN(cIdM01, 9, "Gennaio", chkRettifiche.Checked)
+            End If
 
-        If chkM02.Checked = True And cIdM02 > 0 Then
-            InserisciBilancioN(cIdM02, 10, "Febbraio", chkRettifiche.Checked)
-        End If
-        If chkM03.Checked = True And cIdM03 > 0 Then
-            InserisciBilancioN(cIdM03, 11, "Marzo", chkRettifiche.Checked)
-        End If
-        If chkM04.Checked = True And cIdM04 > 0 Then
-            InserisciBilancioN(cIdM04, 12, "Aprile", chkRettifiche.Checked)
-        End If
-        If chkM05.Checked = True And cIdM05 > 0 Then
-            InserisciBilancioN(cIdM05, 13, "Maggio", chkRettifiche.Checked)
-        End If
+            If chkM02.Checked = True And cIdM02 > 0 Then
+                InserisciBilancioN(cIdM02, 10, "Febbraio", chkRettifiche.Checked)
+            End If
+            If chkM03.Checked = True And cIdM03 > 0 Then
+                InserisciBilancioN(cIdM03, 11, "Marzo", chkRettifiche.Checked)
+            End If
+            If chkM04.Checked = True And cIdM04 > 0 Then
+                InserisciBilancioN(cIdM04, 12, "Aprile", chkRettifiche.Checked)
+            End If
+            If chkM05.Checked = True And cIdM05 > 0 Then
+                InserisciBilancioN(cIdM05, 13, "Maggio", chkRettifiche.Checked)
+            End If
 
-        If chkM06.Checked = True And cIdM06 > 0 Then
-            InserisciBilancioN(cIdM06, 14, "Giugno", chkRettifiche.Checked)
-        End If
+            If chkM06.Checked = True And cIdM06 > 0 Then
+                InserisciBilancioN(cIdM06, 14, "Giugno", chkRettifiche.Checked)
+            End If
 
-        If chkM07.Checked = True And cIdM07 > 0 Then
-            InserisciBilancioN(cIdM07, 15, "Luglio", chkRettifiche.Checked)
-        End If
-        If chkM08.Checked = True And cIdM08 > 0 Then
-            InserisciBilancioN(cIdM08, 16, "Agosto", chkRettifiche.Checked)
-        End If
-        If chkM09.Checked = True And cIdM09 > 0 Then
-            InserisciBilancioN(cIdM09, 17, "Settembre", chkRettifiche.Checked)
-        End If
-        If chkM10.Checked = True And cIdM10 > 0 Then
-            InserisciBilancioN(cIdM10, 18, "Ottobre", chkRettifiche.Checked)
-        End If
-        If chkM11.Checked = True And cIdM11 > 0 Then
-            InserisciBilancioN(cIdM11, 19, "Novembre", chkRettifiche.Checked)
-        End If
-        If chkM12.Checked = True And cIdM12 > 0 Then
-            InserisciBilancioN(cIdM12, 20, "Dicembre", chkRettifiche.Checked)
-        End If
+            If chkM07.Checked = True And cIdM07 > 0 Then
+                InserisciBilancioN(cIdM07, 15, "Luglio", chkRettifiche.Checked)
+            End If
+            If chkM08.Checked = True And cIdM08 > 0 Then
+                InserisciBilancioN(cIdM08, 16, "Agosto", chkRettifiche.Checked)
+            End If
+            If chkM09.Checked = True And cIdM09 > 0 Then
+                InserisciBilancioN(cIdM09, 17, "Settembre", chkRettifiche.Checked)
+            End If
+            If chkM10.Checked = True And cIdM10 > 0 Then
+                InserisciBilancioN(cIdM10, 18, "Ottobre", chkRettifiche.Checked)
+            End If
+            If chkM11.Checked = True And cIdM11 > 0 Then
+                InserisciBilancioN(cIdM11, 19, "Novembre", chkRettifiche.Checked)
+            End If
+            If chkM12.Checked = True And cIdM12 > 0 Then
+                InserisciBilancioN(cIdM12, 20, "Dicembre", chkRettifiche.Checked)
+            End If
 
 
-        ' The budget is written last, after the monthly figures.
-        If chkBudget.Checked = True And cIdBudget > 0 Then
-            InserisciBudget(cIdBudget, "Budget")
-        End If
-        ' All formulas are recalculated before saving, so the saved file holds results based on
-        ' the values just written.
-        xWorkBook.CalculateFullRebuild()
-        SalvaWorkbook(cNomeFile)
-        MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
-        ' After saving, the form marks itself with "C" and hides, as the close button does.
-        Me.Tag = "C"
-        Me.Hide()
+            ' The budget is written last, after the monthly figures.
+            If chkBudget.Checked = True And cIdBudget > 0 Then
+                InserisciBudget(cIdBudget, "Budget")
+            End If
+            ' All formulas are recalculated before saving, so the saved file holds results based on
+            ' the values just written.
+            xWorkBook.CalculateFullRebuild()
+            SalvaWorkbook(cNomeFile)
+            MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
+            ' After saving, the form marks itself with "C" and hides, as the close button does.
+            Me.Tag = "C"
+            Me.Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
     Public Sub InserisciAnno(vData As Integer)
         Dim vFoglio As String
@@ -323,8 +332,8 @@ Public Class frmVisConsuntivoMensile
         vValore = xcl.LeggiNumero("H3")
         vRangeAnno = vCella & vValore.ToString
 
-        If Len(Trim(vRangeAnno)) > 0 Then
-            xcl.VaiAFoglio(vFoglio)
+        If Len(Trim(vCella)) > 0 Then
+            If xcl.VaiAFoglio(vFoglio) = False Then Exit Sub
             xcl.ScriviNumero(vRangeAnno, vData)
         End If
     End Sub
@@ -376,7 +385,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         Dim vRigaFoglio As Short = CType(vRiga, Short)
         Dim vCella As String = ""
         Dim vNumColonna As Integer = 0
@@ -459,7 +468,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         ' vRiga arrives as text and is converted here. A non-numeric value, or one above 32767,
         ' throws before any cell is written. The same Short limit applies as vRigaFoglio grows.
         Dim vRigaFoglio As Short = CType(vRiga, Short)
@@ -496,7 +505,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         Dim vRigaFoglio As Short = CType(vRiga, Short)
         Dim vCella As String = ""
         Dim vNumColonna As Integer = 0
