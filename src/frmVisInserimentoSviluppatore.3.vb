@@ -499,7 +499,7 @@ Partial Public Class frmVisInserimentoSviluppatore
         Dim vCella As String
         Dim vColonnaAppoggio As Integer
 
-        xStr = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 ORDER BY ORDINE"
+        xStr = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 AND ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " ORDER BY ORDINE"
         RiempiDataTable(cDataApp, xStr)
 
         xStr = "SELECT * FROM BUDGET_RIGHE WHERE ID_BUDGET=" & vIdBudget.ToString
@@ -539,7 +539,10 @@ Partial Public Class frmVisInserimentoSviluppatore
         Dim vCella As String
         vCella = vColonna & vRiga.ToString
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then
+            MsgBox("Il foglio per la data non è stato trovato", MsgBoxStyle.Critical, cApplicationName)
+            Exit Sub
+        End If
         xcl.ScriviData(vCella, vData)
     End Sub
     ''' <summary>
