@@ -160,9 +160,8 @@ Partial Public Class frmVisInserimentoSviluppatore
                 mColonna = xcl.ConvertToLetter(xcl.ConvertToNumber(xcl.LeggiTesto("G4")) - vX)
                 mRiga = xcl.LeggiNumero("H4")
                 'Scrivo la data qui
-                xcl.VaiAFoglio(mNomeFoglio)
                 ' The month label goes in the row just above the first value row of that column.
-                xcl.ScriviTesto(mColonna + (mRiga - 1).ToString, cSituazioniInfraMese(vX))
+                If xcl.VaiAFoglio(mNomeFoglio) Then xcl.ScriviTesto(mColonna + (mRiga - 1).ToString, cSituazioniInfraMese(vX))
 
                 ScriviSuFoglio(mSQL, mNomeFoglio, mColonna, mRiga, "CE infra-annuali", vSenzaRettifiche)
 
@@ -177,8 +176,7 @@ Partial Public Class frmVisInserimentoSviluppatore
                 mColonna = xcl.ConvertToLetter(xcl.ConvertToNumber(xcl.LeggiTesto("G5")) - vX)
                 mRiga = xcl.LeggiNumero("H5")
                 'Scrivo la data qui
-                xcl.VaiAFoglio(mNomeFoglio)
-                xcl.ScriviTesto(mColonna + (mRiga - 1).ToString, cSituazioniInfraMese(vX))
+                If xcl.VaiAFoglio(mNomeFoglio) Then xcl.ScriviTesto(mColonna + (mRiga - 1).ToString, cSituazioniInfraMese(vX))
                 ScriviSuFoglio(mSQL, mNomeFoglio, mColonna, mRiga, "SP infra-annuali", vSenzaRettifiche)
             End If
         Next
@@ -325,10 +323,12 @@ Partial Public Class frmVisInserimentoSviluppatore
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
-        ' Only columns up to H and rows up to 3999 are cleared. A report row spans 20 columns, so
-        ' cells right of H keep old values unless overwritten.
-        Dim mRangeCancella As String = vColonna & vRiga.ToString & ":H3999"
+        If Not (xcl.VaiAFoglio(vNomeFoglio)) Then
+            MsgBox("Foglio di destinazione del report [" & vNomeFoglio & "] non trovato", vbCritical, cApplicationName)
+            Exit Sub
+        End If
+        ' Rows up to 3999 are cleared across the 20 columns that a report row spans.
+        Dim mRangeCancella As String = vColonna & vRiga.ToString & ":" & xcl.ConvertToLetter(xcl.ConvertToNumber(vColonna) + 19) & "3999"
         xcl.CancellaContenutoCelle(mRangeCancella)
 
         For Each mDRWReport In mDTBReport.Rows
@@ -403,7 +403,10 @@ Partial Public Class frmVisInserimentoSviluppatore
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If Not (xcl.VaiAFoglio(vNomeFoglio)) Then
+            MsgBox("Foglio di destinazione [" & vNomeFoglio & "] non trovato", vbCritical, cApplicationName)
+            Exit Sub
+        End If
         Dim mDRWRighe As DataRow
         Dim mRiga As Int16 = CShort(vRiga)
         Dim mCella As String
