@@ -180,6 +180,7 @@ Public Class frmVisMonitoraggioAziendale
                 If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdBilancioN3 Or cIdBilancioN1 = cIdBilancioN4 Or cIdBilancioN1 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                     cIdBilancioN1 = 0
+                    ButtonEdit2.Text = ""
                 Else
                     ButtonEdit2.Text = cImportazioni.DESCRIZIONE
                     cFlagColonne = False
@@ -222,6 +223,7 @@ Public Class frmVisMonitoraggioAziendale
                 If cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN4 Or cIdBilancioN3 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                     cIdBilancioN3 = 0
+                    ButtonEdit4.Text = ""
                 Else
                     ButtonEdit4.Text = cImportazioni.DESCRIZIONE
                 End If
@@ -254,6 +256,7 @@ Public Class frmVisMonitoraggioAziendale
                 If cIdBilancioN4 = cIdBilancioN1 Or cIdBilancioN4 = cIdBilancioN2 Or cIdBilancioN4 = cIdBilancioN3 Or cIdBilancioN4 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                     cIdBilancioN4 = 0
+                    ButtonEdit5.Text = ""
                 Else
                     ButtonEdit5.Text = cImportazioni.DESCRIZIONE
                 End If
@@ -283,6 +286,7 @@ Public Class frmVisMonitoraggioAziendale
             If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN3 Or cIdUltimoCESP = cIdBilancioN4 Or cIdUltimoCESP = cIdBilancioN2 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit8.Text = ""
             Else
                 ButtonEdit8.Text = cImportazioni.DESCRIZIONE
                 dtData.DateTime = cImportazioni.DATA
@@ -309,6 +313,7 @@ Public Class frmVisMonitoraggioAziendale
                 If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", vbCritical, cApplicationName)
                     cIdBilancioN2 = 0
+                    ButtonEdit7.Text = ""
                 Else
                     ButtonEdit7.Text = cImportazioni.DESCRIZIONE
                 End If
@@ -337,63 +342,70 @@ Public Class frmVisMonitoraggioAziendale
             Exit Sub
         End If
         panelCalcolo.Visible = True
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
 
-        ' The date block is written first, whichever boxes are ticked.
-        InserisciData(dtData.DateTime)
+        Try
+            ' The date block is written first, whichever boxes are ticked.
+            InserisciData(dtData.DateTime)
 
-        If chkUltimoCESP.Checked And cIdUltimoCESP > 0 Then
-            InserisciUltimoCESP()
-        End If
-
-
-        ' Index 0 means a processed statement written through the CE and SP map rows. Index 1
-        ' means an XBRL balance written to the shared abbreviated sheet.
-        If chkBilancioN1.Checked And cIdBilancioN1 > 0 Then
-            If RadioAnno1.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1")
-            Else
-                InserisciBilancioSemplificato(1)
+            If chkUltimoCESP.Checked And cIdUltimoCESP > 0 Then
+                InserisciUltimoCESP()
             End If
-        End If
-        If chkBilancioN2.Checked And cIdBilancioN2 > 0 Then
-            If RadioAnno2.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2")
-            Else
-                InserisciBilancioSemplificato(2)
-            End If
-        End If
-        If chkBilancioN3.Checked And cIdBilancioN3 > 0 Then
-            If RadioAnno3.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3")
-            Else
-                InserisciBilancioSemplificato(3)
-            End If
-        End If
-        If chkBilancioN4.Checked And cIdBilancioN4 > 0 Then
-            If RadioAnno4.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4")
-            Else
-                InserisciBilancioSemplificato(4)
-            End If
-        End If
 
-        ' Template formulas are recalculated after all writes and before saving, so the saved file
-        ' carries results for the new figures.
-        xWorkBook.CalculateFullRebuild()
-        Dim mStream As New System.IO.MemoryStream()
-        xWorkBook.SaveDocument(mStream, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
-        mStream.Position = 0
-        SalvaWorkbook(cNomeFile)
-        Dim cSql As String
-        ' Removes the report rows stored under this form's cIdReport, so they do not pile up
-        ' between runs.
-        cSql = "DELETE FROM REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" & cIdReport.ToString
-        EseguiSql(cSql)
-        MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
-        ' "C" marks a completed run, while the close button sets "A". Hide leaves the form
-        ' undisposed, so Tag can still be read after it disappears.
-        Me.Tag = "C"
-        Me.Hide()
+
+            ' Index 0 means a processed statement written through the CE and SP map rows. Index 1
+            ' means an XBRL balance written to the shared abbreviated sheet.
+            If chkBilancioN1.Checked And cIdBilancioN1 > 0 Then
+                If RadioAnno1.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1")
+                Else
+                    InserisciBilancioSemplificato(1)
+                End If
+            End If
+            If chkBilancioN2.Checked And cIdBilancioN2 > 0 Then
+                If RadioAnno2.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2")
+                Else
+                    InserisciBilancioSemplificato(2)
+                End If
+            End If
+            If chkBilancioN3.Checked And cIdBilancioN3 > 0 Then
+                If RadioAnno3.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3")
+                Else
+                    InserisciBilancioSemplificato(3)
+                End If
+            End If
+            If chkBilancioN4.Checked And cIdBilancioN4 > 0 Then
+                If RadioAnno4.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4")
+                Else
+                    InserisciBilancioSemplificato(4)
+                End If
+            End If
+
+            ' Template formulas are recalculated after all writes and before saving, so the saved file
+            ' carries results for the new figures.
+            xWorkBook.CalculateFullRebuild()
+            Dim mStream As New System.IO.MemoryStream()
+            xWorkBook.SaveDocument(mStream, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
+            mStream.Position = 0
+            SalvaWorkbook(cNomeFile)
+            Dim cSql As String
+            ' Removes the report rows stored under this form's cIdReport, so they do not pile up
+            ' between runs.
+            cSql = "DELETE FROM REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" & cIdReport.ToString
+            EseguiSql(cSql)
+            MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
+            ' "C" marks a completed run, while the close button sets "A". Hide leaves the form
+            ' undisposed, so Tag can still be read after it disappears.
+            Me.Tag = "C"
+            Me.Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
     Sub InserisciPrevisionaliEconomici()
         Dim cSql As String
@@ -408,7 +420,7 @@ Public Class frmVisMonitoraggioAziendale
 
         xcl.VaiAFoglio("BCTool")
         vNomeFoglio = xcl.LeggiTesto("F22")
-        If Len(Trim(cNomeFile)) = 0 Then
+        If Len(Trim(vNomeFoglio)) = 0 Then
             MsgBox("Il foglio per i previsionali economici non è stato trovato", vbCritical, cApplicationName)
             Exit Sub
         End If
@@ -433,7 +445,7 @@ Public Class frmVisMonitoraggioAziendale
 
         ' Accounts come in ORDINE order, and that order decides the sheet row of each account,
         ' counting from the row read from H22.
-        RiempiDataTable(vTabella, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [BPC-FC09001].[dbo].[BPE_PC] WHERE ID_BPE_VER=1 AND  PREVISIONALE=1 ORDER BY ORDINE")
+        RiempiDataTable(vTabella, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [dbo].[BPE_PC] WHERE ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " AND  PREVISIONALE=1 ORDER BY ORDINE")
 
         lblInserimento.Text = "Inserimento Previsionali Economici"
         pb1.EditValue = 0
@@ -873,7 +885,7 @@ Public Class frmVisMonitoraggioAziendale
         Dim vNumeroColonnaDestinazione As Integer = 0
         Dim vMese As String
 
-        vSql = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 ORDER BY ORDINE"
+        vSql = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 and ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " ORDER BY ORDINE"
         RiempiDataTable(vTabella, vSql)
         vSql = "SELECT * FROM BUDGET_RIGHE WHERE ID_BUDGET=" & vIdBudget.ToString
         RiempiDataTable(vTabella1, vSql)
@@ -918,7 +930,7 @@ Public Class frmVisMonitoraggioAziendale
         vRiga = xcl.LeggiNumero("H3")
 
         vCella = vNomeColonna & vRiga.ToString
-        xcl.VaiAFoglio(vNomeFoglio)
+        If Len(Trim(vNomeColonna)) = 0 OrElse xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         If Len(Trim(vCella)) > 0 Then
             xcl.ScriviNumero(vCella, vData.Year)
         End If
@@ -967,7 +979,7 @@ Public Class frmVisMonitoraggioAziendale
         Dim vNumeroColonnaDestinazione As Integer = 0
         Dim vMese As String
 
-        vSql = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 ORDER BY ORDINE"
+        vSql = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 and ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " ORDER BY ORDINE"
         RiempiDataTable(vTabella, vSql)
         vSql = "SELECT * FROM BUDGET_RIGHE WHERE ID_BUDGET=" & vIdBudget.ToString
         RiempiDataTable(vTabella1, vSql)
@@ -980,7 +992,7 @@ Public Class frmVisMonitoraggioAziendale
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         vRigaCorrente = CShort(vRiga)
 
         For Each vRigaDati In vTabella.Rows
@@ -1227,10 +1239,10 @@ Public Class frmVisMonitoraggioAziendale
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         ' The old content is cleared from the start cell down to row 19000 before writing, so a
         ' shorter report leaves no stale rows under it.
-        Dim vZona As String = vColonna & vRiga.ToString & ":H19000"
+        Dim vZona As String = vColonna & vRiga.ToString & ":" & xcl.ConvertToLetter(xcl.ConvertToNumber(vColonna) + 8) & "19000"
         xcl.CancellaContenutoCelle(vZona)
         For Each vRigaDati In vTabella.Rows
             vNumeroColonnaDestinazione = xcl.ConvertToNumber(vColonna)
@@ -1291,7 +1303,7 @@ Public Class frmVisMonitoraggioAziendale
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         vRigaCorrente = CShort(vRiga)
         For Each vRigaDati In vTabella.Rows
             vRiferimentoCellaDaScrivere = vColonna & vRigaCorrente.ToString
@@ -1360,7 +1372,7 @@ Public Class frmVisMonitoraggioAziendale
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         vRigaCorrente = CShort(vRiga)
 
 
