@@ -202,6 +202,7 @@ Public Class frmVisNuovoCheckupAziendale
                 If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdBilancioN3 Or cIdBilancioN1 = cIdBilancioN4 Or cIdBilancioN1 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                     cIdBilancioN1 = 0
+                    ButtonEdit2.Text = ""
                 Else
                     ButtonEdit2.Text = cImportazioni.DESCRIZIONE
                     cFlagColonne = False
@@ -242,6 +243,7 @@ Public Class frmVisNuovoCheckupAziendale
                 If cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN4 Or cIdBilancioN3 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                     cIdBilancioN3 = 0
+                    ButtonEdit4.Text = ""
                 Else
 
                     ButtonEdit4.Text = cImportazioni.DESCRIZIONE
@@ -270,6 +272,7 @@ Public Class frmVisNuovoCheckupAziendale
                 If cIdBilancioN4 = cIdBilancioN1 Or cIdBilancioN4 = cIdBilancioN2 Or cIdBilancioN4 = cIdBilancioN3 Or cIdBilancioN4 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                     cIdBilancioN4 = 0
+                    ButtonEdit5.Text = ""
                 Else
                     ButtonEdit5.Text = cImportazioni.DESCRIZIONE
                 End If
@@ -293,6 +296,7 @@ Public Class frmVisNuovoCheckupAziendale
             If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN3 Or cIdUltimoCESP = cIdBilancioN4 Or cIdUltimoCESP = cIdBilancioN2 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit8.Text = ""
             Else
                 ButtonEdit8.Text = cImportazioni.DESCRIZIONE
                 ' The import date becomes the processing date. It drives the year captions through
@@ -317,6 +321,7 @@ Public Class frmVisNuovoCheckupAziendale
                 If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
                     MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                     cIdBilancioN2 = 0
+                    ButtonEdit7.Text = ""
                 Else
                     ButtonEdit7.Text = cImportazioni.DESCRIZIONE
                 End If
@@ -340,109 +345,116 @@ Public Class frmVisNuovoCheckupAziendale
             Exit Sub
         End If
         panelCalcolo.Visible = True
-        InserisciData(dtData.DateTime)
-        ' A ticked box with no selection (id 0) is skipped without a message. The same holds for
-        ' every block below.
-        If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
-            InserisciUltimoCESP(chkRettifiche.Checked)
-            If chkReportCESP.Checked Then
-                ' Report rows are collected under cIdReport, each tagged with its year: S01 for
-                ' the latest, AP1 to AP4 for the prior years. These tags must match the PIVOT
-                ' columns in InserisciRiassuntivoCESP and the fields read in ScriviReport.
-                ElaboraRiassuntivoCESP(cIdUltimoCESP, "S01")
-            End If
-        End If
-        If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
-            If RadioAnno1.SelectedIndex = 0 Then
-                ' 9 is the BCtool row of the N-1 CE block. InserisciBilancioN adds 5 to find the
-                ' SP row.
-                InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
+        Try
+            InserisciData(dtData.DateTime)
+            ' A ticked box with no selection (id 0) is skipped without a message. The same holds for
+            ' every block below.
+            If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
+                InserisciUltimoCESP(chkRettifiche.Checked)
                 If chkReportCESP.Checked Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN1, "AP1")
+                    ' Report rows are collected under cIdReport, each tagged with its year: S01 for
+                    ' the latest, AP1 to AP4 for the prior years. These tags must match the PIVOT
+                    ' columns in InserisciRiassuntivoCESP and the fields read in ScriviReport.
+                    ElaboraRiassuntivoCESP(cIdUltimoCESP, "S01")
                 End If
-            Else
-                ' The XBRL source is written by row number into the abbreviated sheet, not through
-                ' the CE/SP blocks, and it adds nothing to the import report.
-                InserisciBilancioSemplificato(1)
             End If
-        End If
-
-        If chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
-            If RadioAnno2.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
-                If chkReportCESP.Checked Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN2, "AP2")
+            If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
+                If RadioAnno1.SelectedIndex = 0 Then
+                    ' 9 is the BCtool row of the N-1 CE block. InserisciBilancioN adds 5 to find the
+                    ' SP row.
+                    InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+                    If chkReportCESP.Checked Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN1, "AP1")
+                    End If
+                Else
+                    ' The XBRL source is written by row number into the abbreviated sheet, not through
+                    ' the CE/SP blocks, and it adds nothing to the import report.
+                    InserisciBilancioSemplificato(1)
                 End If
-            Else
-                InserisciBilancioSemplificato(2)
-            End If
-        End If
-        If chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
-            If RadioAnno3.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
-                If chkReportCESP.Checked Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN3, "AP3")
-                End If
-            Else
-                InserisciBilancioSemplificato(3)
-            End If
-        End If
-        If chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
-            If RadioAnno4.SelectedIndex = 0 Then
-                InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
-                If chkReportCESP.Checked Then
-                    ElaboraRiassuntivoCESP(cIdBilancioN4, "AP4")
-                End If
-            Else
-                InserisciBilancioSemplificato(4)
-            End If
-        End If
-        If CheckEdit1.Checked = True And cIdBudget > 0 Then
-            InserisciBudget(cIdBudget, "Budget")
-        End If
-        ' This must run after every ElaboraRiassuntivoCESP call above, because it reads back the
-        ' rows they inserted.
-        If chkReportCESP.Checked = True Then
-            InserisciRiassuntivoCESP()
-        End If
-        ' Every forecast block requires a latest CE/SP selection, even though the forecast queries
-        ' filter only by company.
-        If chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                ' This uses dtData as it stands now, so the months follow the latest import date
-                ' when one has been chosen.
-                CreaNomiColonna(dtData.DateTime)
             End If
 
-            InserisciPrevisionaliEconomici()
-        End If
-        If chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                CreaNomiColonna(dtData.DateTime)
+            If chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
+                If RadioAnno2.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+                    If chkReportCESP.Checked Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN2, "AP2")
+                    End If
+                Else
+                    InserisciBilancioSemplificato(2)
+                End If
             End If
-            InserisciFinanziamentiBancariQuotaCapitale()
-            InserisciFinanziamentiBancariOneriFinanziari()
-        End If
-        If chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                CreaNomiColonna(dtData.DateTime)
+            If chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
+                If RadioAnno3.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
+                    If chkReportCESP.Checked Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN3, "AP3")
+                    End If
+                Else
+                    InserisciBilancioSemplificato(3)
+                End If
             End If
-            InserisciDebitiTributariQuotaCapitale()
-            InserisciDebitiTributariOneriFinanziari()
-        End If
-        ' Recalculates every formula so that cells depending on the written values are current
-        ' before saving.
-        xWorkBook.CalculateFullRebuild()
-        Dim xStream As New MemoryStream
-        xWorkBook.SaveDocument(xStream, DocumentFormat.Xlsx)
-        xStream.Position = 0
-        SalvaWorkbook(cNomeFile)
-        ' The report rows were only working data for this run, so they are deleted once the file
-        ' has been saved.
-        EseguiSql("DELETE FROM REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" + cIdReport.ToString)
-        MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
-        Me.Tag = "C"
-        Me.Hide()
+            If chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
+                If RadioAnno4.SelectedIndex = 0 Then
+                    InserisciBilancioN(cIdBilancioN4, 12, "Bilancio Anno N-4", chkRettifiche.Checked)
+                    If chkReportCESP.Checked Then
+                        ElaboraRiassuntivoCESP(cIdBilancioN4, "AP4")
+                    End If
+                Else
+                    InserisciBilancioSemplificato(4)
+                End If
+            End If
+            If CheckEdit1.Checked = True And cIdBudget > 0 Then
+                InserisciBudget(cIdBudget, "Budget")
+            End If
+            ' This must run after every ElaboraRiassuntivoCESP call above, because it reads back the
+            ' rows they inserted.
+            If chkReportCESP.Checked = True Then
+                InserisciRiassuntivoCESP()
+            End If
+            ' Every forecast block requires a latest CE/SP selection, even though the forecast queries
+            ' filter only by company.
+            If chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    ' This uses dtData as it stands now, so the months follow the latest import date
+                    ' when one has been chosen.
+                    CreaNomiColonna(dtData.DateTime)
+                End If
+
+                InserisciPrevisionaliEconomici()
+            End If
+            If chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    CreaNomiColonna(dtData.DateTime)
+                End If
+                InserisciFinanziamentiBancariQuotaCapitale()
+                InserisciFinanziamentiBancariOneriFinanziari()
+            End If
+            If chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    CreaNomiColonna(dtData.DateTime)
+                End If
+                InserisciDebitiTributariQuotaCapitale()
+                InserisciDebitiTributariOneriFinanziari()
+            End If
+            ' Recalculates every formula so that cells depending on the written values are current
+            ' before saving.
+            xWorkBook.CalculateFullRebuild()
+            Dim xStream As New MemoryStream
+            xWorkBook.SaveDocument(xStream, DocumentFormat.Xlsx)
+            xStream.Position = 0
+            SalvaWorkbook(cNomeFile)
+            ' The report rows were only working data for this run, so they are deleted once the file
+            ' has been saved.
+            EseguiSql("DELETE FROM REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" + cIdReport.ToString)
+            MsgBox("Inserimento su file completato", vbOKOnly, cApplicationName)
+            Me.Tag = "C"
+            Me.Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
 
     Public Sub InserisciPrevisionaliEconomici()
@@ -460,7 +472,7 @@ Public Class frmVisNuovoCheckupAziendale
         ' Row 22 of BCtool: F holds the target sheet, G the first month column and H the first
         ' data row.
         xColonnaPrev = xcl.LeggiTesto("F22")
-        If Len(Trim(cNomeFile)) = 0 Then
+        If Len(Trim(xColonnaPrev)) = 0 Then
             MsgBox("Il foglio per i previsionali economici non è stato trovato", MsgBoxStyle.Critical, cApplicationName)
             Exit Sub
         End If
@@ -478,10 +490,10 @@ Public Class frmVisNuovoCheckupAziendale
 
 
 
-        ' The account list decides the rows. Every forecast account of version 1 gets one sheet
-        ' row, in ORDINE order, whether or not it has data, so the template rows must follow that
-        ' order.
-        RiempiDataTable(tPrevisioniEco, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [BPC-FC09001].[dbo].[BPE_PC] WHERE ID_BPE_VER=1 AND  PREVISIONALE=1 ORDER BY ORDINE")
+        ' The account list decides the rows. Every forecast account of the company's chart version
+        ' gets one sheet row, in ORDINE order, whether or not it has data, so the template rows
+        ' must follow that order.
+        RiempiDataTable(tPrevisioniEco, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [dbo].[BPE_PC] WHERE ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " AND  PREVISIONALE=1 ORDER BY ORDINE")
         lblInserimento.Text = "Inserimento Previsionali Economici"
         pb1.EditValue = 0
         pb1.Properties.Maximum = tPrevisioniEco.Rows.Count
@@ -532,8 +544,8 @@ ORDER BY dbo.PREVISIONALI_ECONOMICI_DATI.DATA) as source_table PIVOT (avg(import
             ' The row counter is Int16, so a block running past row 32767 overflows and throws.
             xRigaScriviDati = xRigaScriviDati + 1
             pb1.PerformStep()
-            ' DoEvents repaints the progress bar, but it also processes user input, so the form's
-            ' buttons respond while the export runs.
+            ' DoEvents repaints the progress bar and also processes user input; the export and
+            ' cancel buttons are disabled while the export runs.
             Application.DoEvents()
         Next
 
@@ -849,7 +861,7 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_TRIB_DATI.DATA
         Dim tDati As New DataTable
         Dim xDatoRiga() As DataRow
         Dim xDato As DataRow
-        Dim xSql As String = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 ORDER BY ORDINE"
+        Dim xSql As String = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 and ID_BPE_VER=" + cAziende.ID_BPE_VER.ToString + " ORDER BY ORDINE"
         RiempiDataTable(tPrevisioni, xSql)
         xSql = "SELECT * FROM BUDGET_RIGHE WHERE ID_BUDGET=" + vIdBudget.ToString
         RiempiDataTable(tDati, xSql)
@@ -885,7 +897,7 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_TRIB_DATI.DATA
         If xColonnaScriviDati = "COLONNA" Then Exit Sub
         xRigaPrev = xcl.LeggiNumero("H3")
         xColonna = xColonnaScriviDati + xRigaPrev.ToString
-        xcl.VaiAFoglio(xColonnaPrev)
+        If Len(Trim(xColonnaScriviDati)) = 0 OrElse xcl.VaiAFoglio(xColonnaPrev) = False Then Exit Sub
         If Len(Trim(xColonna)) > 0 Then
             ' The year goes in column G on the H3 row, and the month name goes two rows below it.
             xcl.ScriviNumero(xColonna, vData.Year)
@@ -941,7 +953,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         Dim xRigaInt As Int16 = CShort(vRiga)
         Dim xCella As String = ""
         Dim xColonnaExcel As Int32 = 0
@@ -1161,10 +1173,10 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.ID) T
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
-        ' Clears from the first cell down to column H, row 19000 before writing, so lines from an
-        ' earlier, longer report do not remain in that range.
-        Dim xRangeCella As String = vColonna + vRiga.ToString + ":H19000"
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
+        ' Clears the nine written columns from the first cell down to row 19000 before writing, so
+        ' lines from an earlier, longer report do not remain in that range.
+        Dim xRangeCella As String = vColonna + vRiga.ToString + ":" + xcl.ConvertToLetter(xcl.ConvertToNumber(vColonna) + 8) + "19000"
         xcl.CancellaContenutoCelle(xRangeCella)
         ' Each row holds, in order: chart account, import account, import description, the five
         ' years oldest first, and the chart description, which makes nine columns from vColonna.
@@ -1232,7 +1244,7 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.ID) T
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         For Each xDato In tDato.Rows
             xCella = vColonna + xRigaInt.ToString
             If vSenzaRettifiche = False Then
@@ -1290,7 +1302,7 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.ID) T
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         For Each xDato In tDato.Rows
             ' Each value lands on the template row stored with it in RIGA, so gaps or order in the
             ' data do not shift other lines.
