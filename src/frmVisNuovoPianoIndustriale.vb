@@ -97,9 +97,9 @@ Public Class frmVisNuovoPianoIndustriale
         Dim dtPrevisionali As New DataTable
         Dim drPrevisionali As DataRow
         Dim dt As New DataTable
-        ' Only forecast accounts of version 1 of the chart are read, in ORDINE order. That order
-        ' fixes which sheet row each account lands on.
-        RiempiDataTable(dtPrevisionali, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [BPC-FC09001].[dbo].[BPE_PC] WHERE ID_BPE_VER=1 AND  PREVISIONALE=1 ORDER BY ORDINE")
+        ' Only forecast accounts of the company's chart version are read, in ORDINE order. That
+        ' order fixes which sheet row each account lands on.
+        RiempiDataTable(dtPrevisionali, "SELECT TOP (100) PERCENT [ID], [CONTO], [DESCRIZIONE] FROM [dbo].[BPE_PC] WHERE ID_BPE_VER=" + cAziende.ID_BPE_VER.ToString + " AND  PREVISIONALE=1 ORDER BY ORDINE")
 
         lblInserimento.Text = "Inserimento Previsionali Economici"
         pb1.EditValue = 0
@@ -113,7 +113,10 @@ Public Class frmVisNuovoPianoIndustriale
         '----------------------------------------------------------------------
         'SCRIVIAMO SUL FOGLIO
         '----------------------------------------------------------------------
-        xcl.VaiAFoglio(wCella)
+        If Len(Trim(wCella)) = 0 OrElse xcl.VaiAFoglio(wCella) = False Then
+            MsgBox("Il foglio per i Previsionali Economici non è stato trovato", vbCritical, cApplicationName)
+            Return
+        End If
         For Each drPrevisionali In dtPrevisionali.Rows
             wStringSql = "SELECT * FROM ( " + vbCrLf +
             "SELECT        TOP (100) PERCENT dbo.PREVISIONALI_ECONOMICI_DATI.DATA, dbo.PREVISIONALI_ECONOMICI_DATI.IMPORTO, dbo.BPE_PC.ID" + vbCrLf +
@@ -282,7 +285,7 @@ Public Class frmVisNuovoPianoIndustriale
     End Sub
     ''' <summary>
     ''' Refuses an export that is already used as N-2 or as the latest CE/SP. The id is reset to 0
-    ''' and the box text is not changed.
+    ''' and the box text is cleared.
     ''' </summary>
     Public Sub SelezionaN1()
         '-------------------------------------------------------------------------------------------------------------
@@ -295,6 +298,7 @@ Public Class frmVisNuovoPianoIndustriale
             If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdBilancioN1 = 0
+                ButtonEdit2.Text = ""
                 Return
             End If
             ButtonEdit2.Text = cImportazioni.DESCRIZIONE
@@ -324,8 +328,7 @@ Public Class frmVisNuovoPianoIndustriale
 
 
     ''' <summary>
-    ''' The date and year are taken from the chosen export before the duplicate check, so they
-    ''' change even when the pick is refused.
+    ''' The date and year are taken from the chosen export only when the pick is accepted.
     ''' </summary>
     Public Sub SelezionaUltimo()
         '-------------------------------------------------------------------------------------------------------------
@@ -335,15 +338,16 @@ Public Class frmVisNuovoPianoIndustriale
         If cElab.SELEZIONATO Then
             cImportazioni.Locate(cElab.ID)
             cIdUltimoCESP = cElab.ID
+            If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN2 Then
+                MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
+                cIdUltimoCESP = 0
+                ButtonEdit7.Text = ""
+                Return
+            End If
             ' This date sets the first forecast month through CreaNomiColonna.
             dTData.DateTime = cImportazioni.DATA
             intAnno.Value = Year(cImportazioni.DATA)
             Call AggiornaLabelAnni()
-            If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN2 Then
-                MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
-                cIdUltimoCESP = 0
-                Return
-            End If
             ButtonEdit7.Text = cImportazioni.DESCRIZIONE
         End If
     End Sub
@@ -365,6 +369,7 @@ Public Class frmVisNuovoPianoIndustriale
             If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdBilancioN2 = 0
+                ButtonEdit3.Text = ""
                 Return
             End If
             ButtonEdit3.Text = cImportazioni.DESCRIZIONE
@@ -380,57 +385,64 @@ Public Class frmVisNuovoPianoIndustriale
         ' This holds even when only forecast boxes are ticked.
         If chkUltimoCESP.Checked = False And chkBilancioN1.Checked = False And chkBilancioN2.Checked = False Then Return
         panelCalcolo.Visible = True
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
 
-        InserisciData(dTData.DateTime)
+        Try
+            InserisciData(dTData.DateTime)
 
-        '-------------------------------------------------------------------------------------------------------------
-        'INSERIMENTO ULTIMO CESP
-        '-------------------------------------------------------------------------------------------------------------
-        If chkUltimoCESP.Checked And cIdUltimoCESP > 0 Then Call InserisciUltimoCESP(chkRettifiche.Checked)
+            '-------------------------------------------------------------------------------------------------------------
+            'INSERIMENTO ULTIMO CESP
+            '-------------------------------------------------------------------------------------------------------------
+            If chkUltimoCESP.Checked And cIdUltimoCESP > 0 Then Call InserisciUltimoCESP(chkRettifiche.Checked)
 
-        '-------------------------------------------------------------------------------------------------------------
-        'INSERIMENTO N1
-        '-------------------------------------------------------------------------------------------------------------
-        If chkBilancioN1.Checked And cIdBilancioN1 > 0 Then Call InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+            '-------------------------------------------------------------------------------------------------------------
+            'INSERIMENTO N1
+            '-------------------------------------------------------------------------------------------------------------
+            If chkBilancioN1.Checked And cIdBilancioN1 > 0 Then Call InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
 
-        '-------------------------------------------------------------------------------------------------------------
-        'INSERIMENTO N2
-        '-------------------------------------------------------------------------------------------------------------
-        If chkBilancioN2.Checked And cIdBilancioN2 > 0 Then Call InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+            '-------------------------------------------------------------------------------------------------------------
+            'INSERIMENTO N2
+            '-------------------------------------------------------------------------------------------------------------
+            If chkBilancioN2.Checked And cIdBilancioN2 > 0 Then Call InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
 
-        If cFlagColonne = False Then CreaNomiColonna(dTData.DateTime)
-        '---------------------------------------------------------------------------------------------------------
-        'INSERIAMO I PREVISIONALI ECONOMICI
-        '---------------------------------------------------------------------------------------------------------
-        If chkPrevisionaliEconomici.Checked Then InserisciPrevisionaliEconomici()
+            If cFlagColonne = False Then CreaNomiColonna(dTData.DateTime)
+            '---------------------------------------------------------------------------------------------------------
+            'INSERIAMO I PREVISIONALI ECONOMICI
+            '---------------------------------------------------------------------------------------------------------
+            If chkPrevisionaliEconomici.Checked Then InserisciPrevisionaliEconomici()
 
-        '---------------------------------------------------------------------------------------------------------
-        'INSERIAMO I PREVISIONALI FINANZIAMENTI BANCARI
-        '---------------------------------------------------------------------------------------------------------
-        If chkNuoviFinanziamentiBancari.Checked And cIdUltimoCESP > 0 Then
-            Call InserisciFinanziamentiBancariQuotaCapitale()
-            Call InserisciFinanziamentiBancariOneriFinanziari()
-        End If
+            '---------------------------------------------------------------------------------------------------------
+            'INSERIAMO I PREVISIONALI FINANZIAMENTI BANCARI
+            '---------------------------------------------------------------------------------------------------------
+            If chkNuoviFinanziamentiBancari.Checked And cIdUltimoCESP > 0 Then
+                Call InserisciFinanziamentiBancariQuotaCapitale()
+                Call InserisciFinanziamentiBancariOneriFinanziari()
+            End If
 
-        '---------------------------------------------------------------------------------------------------------
-        'INSERIAMO I PREVISIONALI DEBITI TRIBUTARI
-        '---------------------------------------------------------------------------------------------------------
-        If chkDebitiTributari.Checked And cIdUltimoCESP > 0 Then
-            ' The capital block (BCTool row 25) is written before the sanctions and interest block
-            ' (row 26).
-            Call InserisciDebitiTributariQuotaCapitale()
-            Call InserisciDebitiTributariOneriFinanziari()
-        End If
+            '---------------------------------------------------------------------------------------------------------
+            'INSERIAMO I PREVISIONALI DEBITI TRIBUTARI
+            '---------------------------------------------------------------------------------------------------------
+            If chkDebitiTributari.Checked And cIdUltimoCESP > 0 Then
+                ' The capital block (BCTool row 25) is written before the sanctions and interest block
+                ' (row 26).
+                Call InserisciDebitiTributariQuotaCapitale()
+                Call InserisciDebitiTributariOneriFinanziari()
+            End If
 
-        ' Recomputes every formula in the template from the newly written cells before the file is
-        ' saved.
-        Variabili.xWorkBook.CalculateFullRebuild()
-        Call SalvaWorkbook(cNomeFile)
-        MsgBox("Inserimento su file completato", vbOKOnly, Variabili.cApplicationName)
-        ' The form is hidden, not closed, and the caller reads Tag. Chiudi sets the same Tag, so
-        ' Tag alone does not show which button ended the dialog.
-        Me.Tag = "C"
-        Me.Hide()
+            ' Recomputes every formula in the template from the newly written cells before the file is
+            ' saved.
+            Variabili.xWorkBook.CalculateFullRebuild()
+            Call SalvaWorkbook(cNomeFile)
+            MsgBox("Inserimento su file completato", vbOKOnly, Variabili.cApplicationName)
+            ' The form is hidden, not closed, and the caller reads Tag. Chiudi sets the same Tag, so
+            ' Tag alone does not show which button ended the dialog.
+            Me.Tag = "C"
+            Me.Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
@@ -451,9 +463,9 @@ Public Class frmVisNuovoPianoIndustriale
         wRiga = xcl.LeggiNumero("H3")
         wCellaRiferimento = wColonna + wRiga.ToString
 
-        If Len(Trim(wCellaRiferimento)) = 0 Then Return
+        If Len(Trim(wColonna)) = 0 Then Return
 
-        xcl.VaiAFoglio(wCella)
+        If xcl.VaiAFoglio(wCella) = False Then Return
         xcl.ScriviData(wCellaRiferimento, vData)
     End Sub
 
@@ -956,7 +968,7 @@ Public Class frmVisNuovoPianoIndustriale
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Return
         Dim wRiga As Short = vRiga
         Dim wCella As String = ""
         For Each dr In dt.Rows
@@ -988,7 +1000,7 @@ Public Class frmVisNuovoPianoIndustriale
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Return
         Dim wRiga As Short = vRiga
         Dim wCella As String = ""
         Dim wColonnaProgressiva As Integer = 0
