@@ -92,8 +92,8 @@ Public Class frmVisSemplificata
         vLetta = xcl.LeggiTesto("G3")
         vNcella = xcl.LeggiNumero("H3")
         vComposta = vLetta & vNcella.ToString
-        If Len(Trim(vComposta)) > 0 Then
-            xcl.VaiAFoglio(vFoglio)
+        If Len(Trim(vLetta)) > 0 Then
+            If xcl.VaiAFoglio(vFoglio) = False Then Exit Sub
             xcl.ScriviNumero(vComposta, vAnno)
         End If
     End Sub
@@ -156,9 +156,10 @@ Public Class frmVisSemplificata
         If cElab.SELEZIONATO = True Then
             cImportazioni.Locate(cElab.ID)
             cIdBilancioN1 = cElab.ID
-            If cIdBilancioN1 = cIdBilancioN2 Then
+            If cIdBilancioN1 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdBilancioN1 = 0
+                ButtonEdit2.Text = ""
             Else
                 ButtonEdit2.Text = cImportazioni.DESCRIZIONE
             End If
@@ -204,6 +205,7 @@ Public Class frmVisSemplificata
             If cIdUltimoCESP = cIdBilancioN1 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit7.Text = ""
             Else
                 ButtonEdit7.Text = cImportazioni.DESCRIZIONE
             End If
@@ -223,26 +225,33 @@ Public Class frmVisSemplificata
             Exit Sub
         End If
         panelCalcolo.Visible = True
-        InserisciData(intAnno.Value)
-        ' Inserisco l'ultimo CESP
-        If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
-            InserisciUltimoCESP(chkRettifiche.Checked)
-        End If
-        If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
-            ' Row 9 of the control sheet holds the sheet, column and start row for the prior-year
-            ' statement.
-            InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
-        End If
-        If chkBudget.Checked = True And cIdBudget > 0 Then
-            InserisciBudget(cIdBudget, "Budget")
-        End If
-        ' Recalculates every formula from the written cells before saving, so the stored results
-        ' match the new inputs.
-        xWorkBook.CalculateFullRebuild()
-        SalvaWorkbook(cNomeFile)
-        MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
-        Me.Tag = "C"
-        Me.Hide()
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
+        Try
+            InserisciData(intAnno.Value)
+            ' Inserisco l'ultimo CESP
+            If chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
+                InserisciUltimoCESP(chkRettifiche.Checked)
+            End If
+            If chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
+                ' Row 9 of the control sheet holds the sheet, column and start row for the prior-year
+                ' statement.
+                InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+            End If
+            If chkBudget.Checked = True And cIdBudget > 0 Then
+                InserisciBudget(cIdBudget, "Budget")
+            End If
+            ' Recalculates every formula from the written cells before saving, so the stored results
+            ' match the new inputs.
+            xWorkBook.CalculateFullRebuild()
+            SalvaWorkbook(cNomeFile)
+            MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
+            Me.Tag = "C"
+            Me.Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
     Public Sub InserisciBudget(vIdBudget As Long, vTitolo As String)
         Dim vSql As String = "SELECT        TOP (100) PERCENT dbo.BUDGET_RIGHE.ID, dbo.BPE_PC.CONTO, dbo.BPE_PC.DESCRIZIONE, dbo.BPE_PC.TIPO, dbo.BPE_CAT.CATEGORIA, dbo.BUDGET_RIGHE.ID_BPE_PC, dbo.BUDGET_RIGHE.ID_BUDGET, 
@@ -270,7 +279,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
         Dim vTableBudget As New DataTable
         Dim vRowsBudget() As DataRow
         Dim vRowB As DataRow
-        Dim vSql As String = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 ORDER BY ORDINE"
+        Dim vSql As String = "SELECT ID FROM BPE_PC WHERE CE=1 and BUDGET=1 and ID_BPE_VER=" & cAziende.ID_BPE_VER.ToString & " ORDER BY ORDINE"
         RiempiDataTable(vTable, vSql)
         vSql = "SELECT * FROM BUDGET_RIGHE WHERE ID_BUDGET=" & vIdBudget.ToString
         RiempiDataTable(vTableBudget, vSql)
@@ -281,7 +290,7 @@ ORDER BY dbo.BPE_PC.ORDINE"
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         ' vRiga arrives as a String and is converted here. Text that is not a number throws, and a
         ' row above 32767 overflows Short.
         Dim vRiga1 As Short = vRiga
@@ -352,7 +361,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         vRiga1 = vRiga
         For Each vRow In vTable.Rows()
             vCarta = vColonna & vRiga1.ToString
@@ -383,7 +392,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Minimum = 0
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
         vRiga1 = vRiga
         For Each vRow In vTable.Rows()
             For vColonnaActive = 1 To vColonne
