@@ -110,8 +110,8 @@ Public Class frmVisValutazioneAzienda
             ' The cell name is G3 followed by H3, e.g. "C" and 2 give "C2".
             vNomeColonna = vIntestazioneColonna & vNumeroColonna.ToString
 
-            If Len(Trim(vNomeColonna)) > 0 Then
-                xcl.VaiAFoglio(vNomeFoglio)
+            If Len(Trim(vIntestazioneColonna)) > 0 Then
+                If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
                 xcl.ScriviData(vNomeColonna, vData)
             End If
 
@@ -167,15 +167,13 @@ Public Class frmVisValutazioneAzienda
         cElab.SelezionaPronte(cIdAzienda, True)
         If cElab.SELEZIONATO Then
             cImportazioni.Locate(cElab.ID)
-            cIdBilancioN1 = cElab.ID
 
-            ' A pick equal to the N-2 id is rejected and reset to 0, and the text box keeps its
-            ' previous description.
-            If cIdBilancioN1 = cIdBilancioN2 Then
+            ' A pick equal to the N-2, N-3 or latest CE/SP id is rejected; the previous id and
+            ' its description stay.
+            If cElab.ID = cIdBilancioN2 Or cElab.ID = cIdBilancioN3 Or cElab.ID = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
-                cIdBilancioN1 = 0
             Else
-
+                cIdBilancioN1 = cElab.ID
                 ButtonEdit2.Text = cImportazioni.DESCRIZIONE
             End If
         End If
@@ -188,11 +186,12 @@ Public Class frmVisValutazioneAzienda
             cImportazioni.Locate(cElab.ID)
             cIdBilancioN2 = cElab.ID
 
-            ' Equality with N-1 or N-3 rejects the pick. Ids of 0 never match here, because a
-            ' selected import sets a nonzero id first.
-            If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN2 = cIdBilancioN3 Then
+            ' Equality with N-1, N-3 or the latest CE/SP rejects the pick. Ids of 0 never match
+            ' here, because a selected import sets a nonzero id first.
+            If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdBilancioN2 = 0
+                ButtonEdit3.Text = ""
             Else
 
                 ButtonEdit3.Text = cImportazioni.DESCRIZIONE
@@ -206,9 +205,10 @@ Public Class frmVisValutazioneAzienda
         If cElab.SELEZIONATO Then
             cImportazioni.Locate(cElab.ID)
             cIdBilancioN3 = cElab.ID
-            If cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN1 Then
+            If cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdBilancioN3 = 0
+                ButtonEdit4.Text = ""
             Else
 
                 ButtonEdit4.Text = cImportazioni.DESCRIZIONE
@@ -251,17 +251,17 @@ Public Class frmVisValutazioneAzienda
         If cElab.SELEZIONATO Then
             cImportazioni.Locate(cElab.ID)
             cIdUltimoCESP = cElab.ID
-            ' Date and year are taken from the pick before the duplicate check, so they change
-            ' even when the pick is rejected.
-            dTData.DateTime = cImportazioni.DATA
-            intAnno.Value = DateAndTime.Year(cImportazioni.DATA)
-            AggiornaLabelAnni()
+            ' Date and year are taken from the pick only when it is accepted.
 
 
-            If cIdUltimoCESP = cIdBilancioN1 Then
+            If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN2 Or cIdUltimoCESP = cIdBilancioN3 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit7.Text = ""
             Else
+                dTData.DateTime = cImportazioni.DATA
+                intAnno.Value = DateAndTime.Year(cImportazioni.DATA)
+                AggiornaLabelAnni()
 
                 ButtonEdit7.Text = cImportazioni.DESCRIZIONE
             End If
@@ -279,41 +279,48 @@ Public Class frmVisValutazioneAzienda
         End If
 
         panelCalcolo.Visible = True
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
 
-        ' The date is written even when no latest CE/SP is chosen.
-        InserisciData(dTData.DateTime)
+        Try
+            ' The date is written even when no latest CE/SP is chosen.
+            InserisciData(dTData.DateTime)
 
-        ' A checked box with id 0 (cancelled or rejected pick) is skipped silently.
-        If chkUltimoCESP.Checked And cIdUltimoCESP > 0 Then
-            InserisciUltimoCESP(chkRettifiche.Checked)
-        End If
+            ' A checked box with id 0 (cancelled or rejected pick) is skipped silently.
+            If chkUltimoCESP.Checked And cIdUltimoCESP > 0 Then
+                InserisciUltimoCESP(chkRettifiche.Checked)
+            End If
 
-        If chkBilancioN1.Checked And cIdBilancioN1 > 0 Then
-            ' 9, 10 and 11 are BCTool settings rows for the CE blocks; InserisciBilancioN adds 5
-            ' to reach the SP rows 14, 15 and 16.
-            InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
+            If chkBilancioN1.Checked And cIdBilancioN1 > 0 Then
+                ' 9, 10 and 11 are BCTool settings rows for the CE blocks; InserisciBilancioN adds 5
+                ' to reach the SP rows 14, 15 and 16.
+                InserisciBilancioN(cIdBilancioN1, 9, "Bilancio Anno N-1", chkRettifiche.Checked)
 
-        End If
-        If chkBilancioN2.Checked And cIdBilancioN2 > 0 Then
-            InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
+            End If
+            If chkBilancioN2.Checked And cIdBilancioN2 > 0 Then
+                InserisciBilancioN(cIdBilancioN2, 10, "Bilancio Anno N-2", chkRettifiche.Checked)
 
-        End If
-        If chkBilancioN3.Checked And cIdBilancioN3 > 0 Then
-            InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
+            End If
+            If chkBilancioN3.Checked And cIdBilancioN3 > 0 Then
+                InserisciBilancioN(cIdBilancioN3, 11, "Bilancio Anno N-3", chkRettifiche.Checked)
 
-        End If
-
-
-        ' Recalculates every formula so the saved file holds results based on the new values.
-        xWorkBook.CalculateFullRebuild()
-        SalvaWorkbook(cNomeFile)
-
-        MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
-        Me.Tag = "C"
-        ' Hide rather than Close keeps the form alive, so the caller can still read Tag.
-        Me.Hide()
+            End If
 
 
+            ' Recalculates every formula so the saved file holds results based on the new values.
+            xWorkBook.CalculateFullRebuild()
+            SalvaWorkbook(cNomeFile)
+
+            MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
+            Me.Tag = "C"
+            ' Hide rather than Close keeps the form alive, so the caller can still read Tag.
+            Me.Hide()
+
+
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
     End Sub
 
     Public Sub InserisciBudget(ByVal vIdBudget As Long, ByVal vTitolo As String)
@@ -461,7 +468,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
 
         Dim mRow As DataRow
         ' vRiga arrives as text and is converted to Int16 here, so it must be numeric. Past 32767
@@ -506,7 +513,7 @@ FROM  dbo.BPE_CAT RIGHT OUTER JOIN
         pb1.Properties.Step = 1
         pb1.Properties.PercentView = True
 
-        xcl.VaiAFoglio(vNomeFoglio)
+        If xcl.VaiAFoglio(vNomeFoglio) = False Then Exit Sub
 
         Dim mRow As DataRow
         Dim rowcount As Int16 = vRiga
