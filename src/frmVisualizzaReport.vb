@@ -34,6 +34,7 @@ Public Class frmVisualizzaReport
         Me.Cursor = Cursors.Default
         Application.DoEvents()
         xForm.ShowDialog()
+        xForm.Dispose()
 
     End Sub
 
