@@ -159,7 +159,7 @@ Public Class frmEditBPE_VER
         ' IBindingList.Find returns -1 when no row has that ID.
         Dim ind As Integer = CType(v.List, IBindingList).Find(prop, vid)
 
-        GridViewCategorie.FocusedRowHandle = ind
+        GridViewCategorie.FocusedRowHandle = GridViewCategorie.GetRowHandle(ind)
     End Sub
     Private Sub BindDataCategorie(Optional ByVal vTesto As String = "")
 
@@ -259,7 +259,7 @@ FROM            dbo.BPE_PC LEFT OUTER JOIN
 
         Dim ind As Integer = CType(v.List, IBindingList).Find(prop, vid)
 
-        Me.GridView1.FocusedRowHandle = ind
+        Me.GridView1.FocusedRowHandle = Me.GridView1.GetRowHandle(ind)
     End Sub
     Private Sub BindDataPC(Optional ByVal vTesto As String = "")
 

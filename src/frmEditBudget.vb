@@ -52,7 +52,7 @@ WHERE dbo.BUDGET_RIGHE.ID_BUDGET=" & cIdBudget.ToString & " ORDER BY dbo.BPE_PC.
 
         cm = Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember)
         pd = cm.GetItemProperties()("ID")
-        GridView1.FocusedRowHandle = CType(cm.List, IBindingList).Find(pd, vid)
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(CType(cm.List, IBindingList).Find(pd, vid))
     End Sub
 
     Friend Function Id() As Long

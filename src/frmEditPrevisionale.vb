@@ -62,7 +62,7 @@ WHERE dbo.PREVISIONALI_ECONOMICI.ID_AZIENDA=" & cIdAzienda.ToString & " AND dbo.
 
         cm = Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember)
         pd = cm.GetItemProperties()("ID")
-        GridView1.FocusedRowHandle = CType(cm.List, IBindingList).Find(pd, vid)
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(CType(cm.List, IBindingList).Find(pd, vid))
     End Sub
 
     Friend Function Id() As Long

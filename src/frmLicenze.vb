@@ -105,7 +105,7 @@ End Sub
         Dim pdSSN As PropertyDescriptor = props("ID")
         ' Find returns the row's position in the bound list, or -1 when no row has that ID.
         vIRow = CType(cmBinder.List, IBindingList).Find(pdSSN, vid)
-        GridViewLicenze.FocusedRowHandle = vIRow
+        GridViewLicenze.FocusedRowHandle = GridViewLicenze.GetRowHandle(vIRow)
 
     End Sub
 

@@ -20,7 +20,7 @@ Public Class frmSelectAziende
     Private Sub PuntaRecord(ByVal vid As Long)
         Dim cm As CurrencyManager = DirectCast(Me.BindingContext(Me.GridControl1.DataSource, Me.GridControl1.DataMember), CurrencyManager)
         Dim pd As PropertyDescriptor = cm.GetItemProperties()("ID")
-        Me.GridView1.FocusedRowHandle = DirectCast(cm.List, IBindingList).Find(pd, vid)
+        Me.GridView1.FocusedRowHandle = Me.GridView1.GetRowHandle(DirectCast(cm.List, IBindingList).Find(pd, vid))
     End Sub
 
     Private Sub BindData(ByVal vTesto As String)

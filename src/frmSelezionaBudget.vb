@@ -26,7 +26,7 @@ Public Class frmSelezionaBudget
 
         cm = Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember)
         pd = cm.GetItemProperties()("ID")
-        GridView1.FocusedRowHandle = CType(cm.List, IBindingList).Find(pd, vid)
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(CType(cm.List, IBindingList).Find(pd, vid))
     End Sub
 
     Private Sub BindData(ByVal vTesto As String)

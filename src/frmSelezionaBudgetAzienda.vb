@@ -37,7 +37,7 @@ Public Class frmSelezionaBudgetAzienda
         cm = Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember)
         pd = cm.GetItemProperties()("ID")
         RowHandle = CType(cm.List, IBindingList).Find(pd, vid)
-        GridView1.FocusedRowHandle = RowHandle
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(RowHandle)
     End Sub
     Private Sub BindData(Optional ByVal vTesto As String = "")
         Dim cTesto As String

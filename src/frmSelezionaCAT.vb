@@ -91,7 +91,7 @@ Public Class frmSelezionaCAT
         cm = CType(BindingContext.Item(GridControlCategorie.DataSource, GridControlCategorie.DataMember), CurrencyManager)
         itmProp = cm.GetItemProperties()("ID")
         intPos = CType(cm.List, IBindingList).Find(itmProp, vid)
-        GridViewCategorie.FocusedRowHandle = intPos
+        GridViewCategorie.FocusedRowHandle = GridViewCategorie.GetRowHandle(intPos)
 
     End Sub
 

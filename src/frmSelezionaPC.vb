@@ -61,7 +61,7 @@ FROM dbo.BPE_PC LEFT OUTER JOIN dbo.BPE_CAT ON dbo.BPE_PC.ID_CAT = dbo.BPE_CAT.I
 
         cm = CType(BindingContext.Item(GridControl1.DataSource, GridControl1.DataMember), CurrencyManager)
         pd = cm.GetItemProperties()("ID")
-        GridView1.FocusedRowHandle = CType(cm.List, IBindingList).Find(pd, vid)
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(CType(cm.List, IBindingList).Find(pd, vid))
     End Sub
 
     Private Sub BindData(ByVal vTesto As String)

@@ -34,7 +34,7 @@ Public Class frmSelezionaPrevisionale
 
         cm = Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember)
         pd = cm.GetItemProperties()("ANNO")
-        GridView1.FocusedRowHandle = CType(cm.List, IBindingList).Find(pd, vAnno)
+        GridView1.FocusedRowHandle = GridView1.GetRowHandle(CType(cm.List, IBindingList).Find(pd, vAnno))
     End Sub
 
     Private Sub BindData(ByVal vTesto As String)
