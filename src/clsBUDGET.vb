@@ -22,30 +22,33 @@ Public Class clsBUDGET
         ' row.
         SvuotaCampi()
         connBUDGET.Open()
-        Using sdrDATI As SqlClient.SqlDataReader = sqlSELECT.ExecuteReader(CommandBehavior.SingleRow)
+        Try
+            Using sdrDATI As SqlClient.SqlDataReader = sqlSELECT.ExecuteReader(CommandBehavior.SingleRow)
 
-            Try
-                While sdrDATI.Read()
-                    mvarID = sdrDATI("ID")
-                    mvarID_AZIENDA = sdrDATI("ID_AZIENDA")
-                    mvarANNO = sdrDATI("ANNO")
-                    mvarFLG01 = sdrDATI("FLG01")
-                    mvarFLG02 = sdrDATI("FLG02")
-                    mvarID01 = sdrDATI("ID01")
-                    mvarID02 = sdrDATI("ID02")
-                    mvarIDCODE = sdrDATI("IDCODE")
+                Try
+                    While sdrDATI.Read()
+                        mvarID = sdrDATI("ID")
+                        mvarID_AZIENDA = sdrDATI("ID_AZIENDA")
+                        mvarANNO = sdrDATI("ANNO")
+                        mvarFLG01 = sdrDATI("FLG01")
+                        mvarFLG02 = sdrDATI("FLG02")
+                        mvarID01 = sdrDATI("ID01")
+                        mvarID02 = sdrDATI("ID02")
+                        mvarIDCODE = sdrDATI("IDCODE")
 
-                    mvarSelezionato = True
-                End While
-            Catch ex As Exception
-                ' A column that cannot convert, such as a NULL read into a Long, lands here, and
-                ' the half-read row is discarded.
-                SvuotaCampi()
-                mvarSelezionato = False
-            End Try
+                        mvarSelezionato = True
+                    End While
+                Catch ex As Exception
+                    ' A column that cannot convert, such as a NULL read into a Long, lands here, and
+                    ' the half-read row is discarded.
+                    SvuotaCampi()
+                    mvarSelezionato = False
+                End Try
 
-        End Using
-        connBUDGET.Close()
+            End Using
+        Finally
+            connBUDGET.Close()
+        End Try
 
     End Sub
 
@@ -179,9 +182,10 @@ Public Class clsBUDGET
         Try
             connBUDGET.Open()
             mySCRITTURA.ExecuteNonQuery()
-            connBUDGET.Close()
         Catch myEX As Exception
             MessageBox.Show(myEX.Message.ToString, "Error Messag")
+        Finally
+            connBUDGET.Close()
         End Try
     End Sub
 
@@ -238,6 +242,8 @@ Public Class clsBUDGET
         Catch myEX As Exception
             MessageBox.Show(myEX.Message.ToString, "Error Message")
             Return 0
+        Finally
+            connBUDGET.Close()
         End Try
     End Function
 

@@ -33,36 +33,38 @@ Public Class clsMODELLI
 
         SvuotaCampi()
         connMODELLI.Open()
+        Try
 
-        myReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
+            myReader = cmd.ExecuteReader(CommandBehavior.SingleRow)
 
-        Using (myReader)
-            Try
-                Do While myReader.Read()
-                    mvarID = myReader("ID")
-                    ' Only ID must be non-NULL. Other NULL columns keep the defaults set by
-                    ' SvuotaCampi, since the fields were cleared before the read.
-                    If Not IsDBNull(myReader("DATA")) Then mvarDATA = myReader("DATA")
-                    If Not IsDBNull(myReader("DESCRIZIONE")) Then mvarDESCRIZIONE = myReader("DESCRIZIONE")
+            Using (myReader)
+                Try
+                    Do While myReader.Read()
+                        mvarID = myReader("ID")
+                        ' Only ID must be non-NULL. Other NULL columns keep the defaults set by
+                        ' SvuotaCampi, since the fields were cleared before the read.
+                        If Not IsDBNull(myReader("DATA")) Then mvarDATA = myReader("DATA")
+                        If Not IsDBNull(myReader("DESCRIZIONE")) Then mvarDESCRIZIONE = myReader("DESCRIZIONE")
 
-                    If Not IsDBNull(myReader("VERSIONE")) Then mvarVERSIONE = myReader("VERSIONE")
-                    If Not IsDBNull(myReader("NOME_FILE")) Then mvarNOME_FILE = myReader("NOME_FILE")
-                    If Not IsDBNull(myReader("TIPOLOGIA")) Then mvarTIPOLOGIA = myReader("TIPOLOGIA")
-                    If Not IsDBNull(myReader("ALIMENTABILE")) Then mvarALIMENTABILE = myReader("ALIMENTABILE")
-                    If Not IsDBNull(myReader("STATO")) Then mvarSTATO = myReader("STATO")
-                    If Not IsDBNull(myReader("TIPOLOGIA_MODELLO")) Then mvarTIPOLOGIA_MODELLO = myReader("TIPOLOGIA_MODELLO")
-                    If Not IsDBNull(myReader("EXCEL")) Then mvarEXCEL = myReader("EXCEL")
-                    If Not IsDBNull(myReader("OPZIONE")) Then mvarOPZIONE = myReader("OPZIONE")
-                    If Not IsDBNull(myReader("ID_VERSIONE")) Then mvarID_VERSIONE = myReader("ID_VERSIONE")
-                    mvarSelezionato = True
-                Loop
-            Catch ex As Exception
-                SvuotaCampi()
-                mvarSelezionato = False
-            End Try
-        End Using
-
-        connMODELLI.Close()
+                        If Not IsDBNull(myReader("VERSIONE")) Then mvarVERSIONE = myReader("VERSIONE")
+                        If Not IsDBNull(myReader("NOME_FILE")) Then mvarNOME_FILE = myReader("NOME_FILE")
+                        If Not IsDBNull(myReader("TIPOLOGIA")) Then mvarTIPOLOGIA = myReader("TIPOLOGIA")
+                        If Not IsDBNull(myReader("ALIMENTABILE")) Then mvarALIMENTABILE = myReader("ALIMENTABILE")
+                        If Not IsDBNull(myReader("STATO")) Then mvarSTATO = myReader("STATO")
+                        If Not IsDBNull(myReader("TIPOLOGIA_MODELLO")) Then mvarTIPOLOGIA_MODELLO = myReader("TIPOLOGIA_MODELLO")
+                        If Not IsDBNull(myReader("EXCEL")) Then mvarEXCEL = myReader("EXCEL")
+                        If Not IsDBNull(myReader("OPZIONE")) Then mvarOPZIONE = myReader("OPZIONE")
+                        If Not IsDBNull(myReader("ID_VERSIONE")) Then mvarID_VERSIONE = myReader("ID_VERSIONE")
+                        mvarSelezionato = True
+                    Loop
+                Catch ex As Exception
+                    SvuotaCampi()
+                    mvarSelezionato = False
+                End Try
+            End Using
+        Finally
+            connMODELLI.Close()
+        End Try
 
     End Sub
 
@@ -287,7 +289,6 @@ Public Class clsMODELLI
         Try
             connMODELLI.Open()
             comm.ExecuteNonQuery()
-            connMODELLI.Close()
             ' mvarID changes only after a successful insert.
             mvarID = Vid
             Inserisci = mvarID
@@ -296,6 +297,8 @@ Public Class clsMODELLI
             ' Failure returns "0", because the zero converts to text. Nuovo returns "" on cancel,
             ' so callers can tell the two cases apart.
             Inserisci = 0
+        Finally
+            connMODELLI.Close()
         End Try
     End Function
 
@@ -320,6 +323,7 @@ Public Class clsMODELLI
         Else
             mvarSelezionato = False
         End If
+        FRM.Dispose()
     End Sub
 
     Friend Function Edit(Optional ByVal cId As String = "") As Boolean

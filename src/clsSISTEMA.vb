@@ -20,19 +20,22 @@ Public Class clsSISTEMA
 		Dim xCmd As New SqlClient.SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connSISTEMA)
 		SvuotaCampi()
 		connSISTEMA.Open()
-		Using xRead As SqlClient.SqlDataReader = xCmd.ExecuteReader(CommandBehavior.SingleRow)
-			Try
-				While xRead.Read()
-					mvarID = xRead("ID")
-					mvarTICKET = xRead("TICKET")
-					mvarSelezionato = True
-				End While
-			Catch ex As Exception
-				SvuotaCampi()
-				mvarSelezionato = False
-			End Try
-		End Using
-		connSISTEMA.Close()
+		Try
+			Using xRead As SqlClient.SqlDataReader = xCmd.ExecuteReader(CommandBehavior.SingleRow)
+				Try
+					While xRead.Read()
+						mvarID = xRead("ID")
+						mvarTICKET = xRead("TICKET")
+						mvarSelezionato = True
+					End While
+				Catch ex As Exception
+					SvuotaCampi()
+					mvarSelezionato = False
+				End Try
+			End Using
+		Finally
+			connSISTEMA.Close()
+		End Try
 	End Sub
 	Public ReadOnly Property SELEZIONATO() As Boolean
 		Get

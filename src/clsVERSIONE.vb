@@ -16,22 +16,25 @@ Public Class clsVERSIONE
 		Dim xCmd As New SqlClient.SqlCommand("Select * from " & mvarTableName & " where id=" & vData.ToString, connVERSIONE)
 		SvuotaCampi()
 		connVERSIONE.Open()
-		Using xRead As SqlClient.SqlDataReader = xCmd.ExecuteReader(CommandBehavior.SingleRow)
-			Try
-				While xRead.Read()
-					mvarID = xRead("ID")
-					mvarVER_A = xRead("VER_A")
-					mvarVER_B = xRead("VER_B")
-					mvarVER_C = xRead("VER_C")
-					mvarVER_D = xRead("VER_D")
-					mvarSelezionato = True
-				End While
-			Catch ex As Exception
-				SvuotaCampi()
-				mvarSelezionato = False
-			End Try
-		End Using
-		connVERSIONE.Close()
+		Try
+			Using xRead As SqlClient.SqlDataReader = xCmd.ExecuteReader(CommandBehavior.SingleRow)
+				Try
+					While xRead.Read()
+						mvarID = xRead("ID")
+						mvarVER_A = xRead("VER_A")
+						mvarVER_B = xRead("VER_B")
+						mvarVER_C = xRead("VER_C")
+						mvarVER_D = xRead("VER_D")
+						mvarSelezionato = True
+					End While
+				Catch ex As Exception
+					SvuotaCampi()
+					mvarSelezionato = False
+				End Try
+			End Using
+		Finally
+			connVERSIONE.Close()
+		End Try
 	End Sub
 	Public ReadOnly Property SELEZIONATO() As Boolean
 		Get

@@ -55,9 +55,8 @@ Public Class frmUpdater
 
                 nomeFile = OpenFileDialog1.FileName
 
-                ' Removes the row for this ID first so the insert leaves a single stored copy.
-                ' Quotes are doubled to keep the SQL literal intact.
-                EseguiSql("DELETE FROM FILESTORAGE WHERE ID=N'" & txtID.Text.Replace("'", "''") & "'")
+                ' InserisciFile removes the row for this ID in the same transaction as the insert,
+                ' so a single stored copy is left.
                 InserisciFile(nomeFile, "BPC", txtID.Text, tipoFile, aFile)
 
 
@@ -90,12 +89,17 @@ Public Class frmUpdater
         Dim myCommand As SqlCommand = New SqlCommand
 
         myCommand.Connection = Connection
+        Dim trans As SqlTransaction = Nothing
         Try
             Connection.Open()
+            trans = Connection.BeginTransaction()
+            myCommand.Transaction = trans
 
+            myCommand.Parameters.Add(New SqlParameter("@id", vId))
+            myCommand.CommandText = "DELETE FROM FILESTORAGE WHERE ID=@id"
+            myCommand.ExecuteNonQuery()
             myCommand.CommandText = "INSERT INTO FILESTORAGE(id, nome_file, contenuto, tipo, estensione)" &
                                     "VALUES(@id, @filename, @content, @tipo, @estensione)"
-            myCommand.Parameters.Add(New SqlParameter("@id", vId))
             ' nome_file receives the fixed model name passed in, not the path of the chosen file.
             myCommand.Parameters.Add(New SqlParameter("@filename", vNomeModello))
             myCommand.Parameters.Add(New SqlParameter("@content", contenuto))
@@ -103,12 +107,15 @@ Public Class frmUpdater
             myCommand.Parameters.Add(New SqlParameter("@estensione", vEstensione))
 
             myCommand.ExecuteNonQuery()
-            Connection.Close()
+            trans.Commit()
 
             MsgBox("Saved")
 
         Catch ex As Exception
+            If trans IsNot Nothing Then trans.Rollback()
             MsgBox(ex.Message)
+        Finally
+            Connection.Close()
         End Try
 
     End Sub
@@ -163,8 +170,8 @@ Public Class frmUpdater
                 nomeFile = OpenFileDialog1.FileName
 
                 ' The launcher is always stored under ID BPL and the release notes under LOG, both
-                ' with type L. The program uses the ID in txtID with type B.
-                EseguiSql("DELETE FROM FILESTORAGE WHERE ID=N'BPL'")
+                ' with type L. The program uses the ID in txtID with type B. InserisciFile replaces
+                ' any row stored under the ID.
                 InserisciFile(nomeFile, "BPTOOL Checker", "BPL", tipoFile, aFile)
 
             Catch ex As Exception
@@ -190,7 +197,6 @@ Public Class frmUpdater
 
                 nomeFile = OpenFileDialog1.FileName
 
-                EseguiSql("DELETE FROM FILESTORAGE WHERE ID=N'LOG'")
                 InserisciFile(nomeFile, "LOG UPDATE", "LOG", tipoFile, aFile)
 
             Catch ex As Exception
