@@ -164,11 +164,12 @@ FROM            (SELECT        TOP (100) PERCENT dbo.PREVISIONALI_FIN_BANCA_DATI
         cStringaColonne = cStringaColonne & ")"
     End Sub
     ''' <summary>
-    ''' Only the principal fields are checked, and only values above zero count. cVI is never set
-    ''' back to False, so once it is True it stays True for the life of the form.
+    ''' Only the principal fields are checked, and only values above zero count. cVI is set back
+    ''' to False on each read, so this reflects the current month values.
     ''' </summary>
     Public ReadOnly Property ValoriInseriti As Boolean
         Get
+            cVI = False
             If valGEN.Value > 0 Then cVI = True
             If valFEB.Value > 0 Then cVI = True
             If valMAR.Value > 0 Then cVI = True

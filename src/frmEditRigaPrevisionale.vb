@@ -195,8 +195,9 @@ Public Class frmEditRigaPrevisionale
         Get
 
 
-            ' cVI is a field and is never set back to False. Once any month has been positive,
-            ' this property keeps returning True. Negative or zero months do not count.
+            ' cVI is set back to False on each read, so this reflects the current month values.
+            ' Negative or zero months do not count.
+            cVI = False
             If valGEN.Value > 0 Then
                 cVI = True
             End If
@@ -382,8 +383,8 @@ Public Class frmEditRigaPrevisionale
 
         Dim iUnix As Decimal
 
-        ' Each month is rounded separately, so the months need not add up to valImporto. For
-        ' example, 1000 / 12 = 83.33 gives 83 per month and a year total of 996. Math.Round on
+        ' December takes what the other months leave, so the months add up to valImporto. For
+        ' example, 1000 / 12 = 83.33 gives 83 per month and 87 in December. Math.Round on
         ' Decimal rounds halves to even, so 6.5 gives 6.
         iUnix = Math.Round(valImporto.Value / 12, 0)
 
@@ -398,7 +399,7 @@ Public Class frmEditRigaPrevisionale
         valSET.Value = iUnix
         valOTT.Value = iUnix
         valNOV.Value = iUnix
-        valDIC.Value = iUnix
+        valDIC.Value = valImporto.Value - iUnix * 11
 
     End Sub
 
@@ -420,7 +421,7 @@ Public Class frmEditRigaPrevisionale
 
     Sub DistribuisciPercentuale()
 
-        Dim xFloat As Single = 0.0
+        Dim xFloat As Decimal = 0
         Dim oDecimal As Decimal
 
         Dim iTotale As Decimal = valImporto.Value
@@ -429,20 +430,50 @@ Public Class frmEditRigaPrevisionale
         ' old amount.
         AzzeraImporti()
 
-        ' The total is divided by 100 and converted to Single before multiplying, so very large
-        ' totals lose precision. For example, a total of 1000 at 8 percent gives 10 * 8 = 80.
-        xFloat = CSng(m01.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valGEN.Value = oDecimal
-        xFloat = CSng(m02.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valFEB.Value = oDecimal
-        xFloat = CSng(m03.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valMAR.Value = oDecimal
-        xFloat = CSng(m04.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valAPR.Value = oDecimal
-        xFloat = CSng(m05.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valMAG.Value = oDecimal
-        xFloat = CSng(m06.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valGIU.Value = oDecimal
-        xFloat = CSng(m07.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valLUG.Value = oDecimal
-        xFloat = CSng(m08.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valAGO.Value = oDecimal
-        xFloat = CSng(m09.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valSET.Value = oDecimal
-        xFloat = CSng(m10.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valOTT.Value = oDecimal
-        xFloat = CSng(m11.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valNOV.Value = oDecimal
-        xFloat = CSng(m12.Value) : If xFloat > 0 Then oDecimal = CDec(Math.Round(CDbl(CSng(iTotale / 100) * xFloat), 0)) : valDIC.Value = oDecimal
+        ' The total is divided by 100 and multiplied in Decimal, so large totals keep their
+        ' precision. For example, a total of 1000 at 8 percent gives 10 * 8 = 80.
+        xFloat = m01.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valGEN.Value = oDecimal
+        xFloat = m02.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valFEB.Value = oDecimal
+        xFloat = m03.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valMAR.Value = oDecimal
+        xFloat = m04.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valAPR.Value = oDecimal
+        xFloat = m05.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valMAG.Value = oDecimal
+        xFloat = m06.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valGIU.Value = oDecimal
+        xFloat = m07.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valLUG.Value = oDecimal
+        xFloat = m08.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valAGO.Value = oDecimal
+        xFloat = m09.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valSET.Value = oDecimal
+        xFloat = m10.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valOTT.Value = oDecimal
+        xFloat = m11.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valNOV.Value = oDecimal
+        xFloat = m12.Value : If xFloat > 0 Then oDecimal = Math.Round(iTotale / 100 * xFloat, 0) : valDIC.Value = oDecimal
+
+        ' With percentages totalling 100, the rounding difference goes to the last month with a share.
+        If m01.Value + m02.Value + m03.Value + m04.Value + m05.Value + m06.Value + m07.Value + m08.Value + m09.Value + m10.Value + m11.Value + m12.Value = 100 Then
+            oDecimal = iTotale - IMPORTO
+            If m12.Value > 0 Then
+                valDIC.Value += oDecimal
+            ElseIf m11.Value > 0 Then
+                valNOV.Value += oDecimal
+            ElseIf m10.Value > 0 Then
+                valOTT.Value += oDecimal
+            ElseIf m09.Value > 0 Then
+                valSET.Value += oDecimal
+            ElseIf m08.Value > 0 Then
+                valAGO.Value += oDecimal
+            ElseIf m07.Value > 0 Then
+                valLUG.Value += oDecimal
+            ElseIf m06.Value > 0 Then
+                valGIU.Value += oDecimal
+            ElseIf m05.Value > 0 Then
+                valMAG.Value += oDecimal
+            ElseIf m04.Value > 0 Then
+                valAPR.Value += oDecimal
+            ElseIf m03.Value > 0 Then
+                valMAR.Value += oDecimal
+            ElseIf m02.Value > 0 Then
+                valFEB.Value += oDecimal
+            ElseIf m01.Value > 0 Then
+                valGEN.Value += oDecimal
+            End If
+        End If
 
     End Sub
 
