@@ -286,10 +286,11 @@ Partial Public Class frmVisInserimentoSviluppatore
             cImportazioni.Locate(cElab.ID)
             cIdBilancioN1 = cElab.ID
             ' One export may fill only one slot. On a clash the id goes back to 0 and the text box
-            ' keeps its previous text.
+            ' is emptied.
             If cIdBilancioN1 = cIdBilancioN2 Or cIdBilancioN1 = cIdBilancioN3 Or cIdBilancioN1 = cIdBilancioN4 Or cIdBilancioN1 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, Variabili.cApplicationName)
                 cIdBilancioN1 = 0
+                ButtonEdit2.Text = ""
                 Exit Sub
             End If
             ButtonEdit2.Text = cImportazioni.DESCRIZIONE
@@ -318,6 +319,7 @@ Partial Public Class frmVisInserimentoSviluppatore
             If cIdBilancioN3 = cIdBilancioN1 Or cIdBilancioN3 = cIdBilancioN2 Or cIdBilancioN3 = cIdBilancioN4 Or cIdBilancioN3 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, Variabili.cApplicationName)
                 cIdBilancioN3 = 0
+                ButtonEdit4.Text = ""
                 Exit Sub
             End If
             ButtonEdit4.Text = cImportazioni.DESCRIZIONE
@@ -336,6 +338,7 @@ Partial Public Class frmVisInserimentoSviluppatore
             If cIdBilancioN4 = cIdBilancioN1 Or cIdBilancioN4 = cIdBilancioN2 Or cIdBilancioN4 = cIdBilancioN3 Or cIdBilancioN4 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, Variabili.cApplicationName)
                 cIdBilancioN4 = 0
+                ButtonEdit5.Text = ""
                 Exit Sub
             End If
 
@@ -351,6 +354,7 @@ Partial Public Class frmVisInserimentoSviluppatore
             If cIdUltimoCESP = cIdBilancioN1 Or cIdUltimoCESP = cIdBilancioN3 Or cIdUltimoCESP = cIdBilancioN4 Or cIdUltimoCESP = cIdBilancioN2 Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, Variabili.cApplicationName)
                 cIdUltimoCESP = 0
+                ButtonEdit8.Text = ""
                 Exit Sub
             End If
             ButtonEdit8.Text = cImportazioni.DESCRIZIONE
@@ -380,6 +384,7 @@ Partial Public Class frmVisInserimentoSviluppatore
             If cIdBilancioN2 = cIdBilancioN1 Or cIdBilancioN2 = cIdBilancioN3 Or cIdBilancioN2 = cIdBilancioN4 Or cIdBilancioN2 = cIdUltimoCESP Then
                 MsgBox("Attenzione, l'esportazione è già utilizzata", MsgBoxStyle.Critical, Variabili.cApplicationName)
                 cIdBilancioN2 = 0
+                ButtonEdit7.Text = ""
                 Exit Sub
             End If
             ButtonEdit7.Text = cImportazioni.DESCRIZIONE
@@ -403,105 +408,112 @@ Partial Public Class frmVisInserimentoSviluppatore
         Me.cSuffissoFoglio = "-" & Format(Me.cNumeroAzienda, "00")
         panelCalcolo.Visible = True
 
-        Call InserisciData(Me.dtData.DateTime)
+        SimpleButton27.Enabled = False
+        SimpleButton3.Enabled = False
+        Try
+            Call InserisciData(Me.dtData.DateTime)
 
-        If Me.chkInserisciPianoDeiConti.Checked = True Then
-            Call Me.InserisciPianoDeiConti()
-        End If
-
-
-        ' Each block needs both its box ticked and an export selected. A ticked box with no
-        ' selection is skipped without a message.
-        If Me.chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
-            Call Me.InserisciUltimoCESP(Me.chkRettifiche.Checked)
-            If chkReportCESP.Checked = True And chkRep0.Checked = True Then
-                Call ElaboraRiassuntivoCESP(cIdUltimoCESP, "S01")
+            If Me.chkInserisciPianoDeiConti.Checked = True Then
+                Call Me.InserisciPianoDeiConti()
             End If
 
-            ' Infra-annual situations are written only when cMesiResidui is positive, and only
-            ' inside the last-export block.
-            If cMesiResidui > 0 Then
-                Call Me.InserisciSituazioniInfraAnnuali(Me.chkRettifiche.Checked)
+
+            ' Each block needs both its box ticked and an export selected. A ticked box with no
+            ' selection is skipped without a message.
+            If Me.chkUltimoCESP.Checked = True And cIdUltimoCESP > 0 Then
+                Call Me.InserisciUltimoCESP(Me.chkRettifiche.Checked)
                 If chkReportCESP.Checked = True And chkRep0.Checked = True Then
-                    Call ElaboraRiassuntiviInfraAnnuali()
+                    Call ElaboraRiassuntivoCESP(cIdUltimoCESP, "S01")
+                End If
+
+                ' Infra-annual situations are written only when cMesiResidui is positive, and only
+                ' inside the last-export block.
+                If cMesiResidui > 0 Then
+                    Call Me.InserisciSituazioniInfraAnnuali(Me.chkRettifiche.Checked)
+                    If chkReportCESP.Checked = True And chkRep0.Checked = True Then
+                        Call ElaboraRiassuntiviInfraAnnuali()
+                    End If
+                End If
+
+            End If
+            If Me.chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
+                Call Me.InserisciBilancioN(Me.cIdBilancioN1, 9, "Bilancio Anno N-1", Me.chkRettifiche.Checked)
+                If Me.chkReportCESP.Checked = True And chkRep1.Checked = True Then
+                    Call ElaboraRiassuntivoCESP(Me.cIdBilancioN1, "AP1")
+                End If
+            End If
+            If Me.chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
+                Call Me.InserisciBilancioN(Me.cIdBilancioN2, 10, "Bilancio Anno N-2", Me.chkRettifiche.Checked)
+                If Me.chkReportCESP.Checked = True And chkRep2.Checked = True Then
+                    Call ElaboraRiassuntivoCESP(Me.cIdBilancioN2, "AP2")
+                End If
+            End If
+            If Me.chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
+                Call Me.InserisciBilancioN(Me.cIdBilancioN3, 11, "Bilancio Anno N-3", Me.chkRettifiche.Checked)
+                If Me.chkReportCESP.Checked = True And chkRep3.Checked = True Then
+                    Call ElaboraRiassuntivoCESP(Me.cIdBilancioN3, "AP3")
                 End If
             End If
 
-        End If
-        If Me.chkBilancioN1.Checked = True And cIdBilancioN1 > 0 Then
-            Call Me.InserisciBilancioN(Me.cIdBilancioN1, 9, "Bilancio Anno N-1", Me.chkRettifiche.Checked)
-            If Me.chkReportCESP.Checked = True And chkRep1.Checked = True Then
-                Call ElaboraRiassuntivoCESP(Me.cIdBilancioN1, "AP1")
+            If Me.chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
+                Call Me.InserisciBilancioN(Me.cIdBilancioN4, 12, "Bilancio Anno N-4", Me.chkRettifiche.Checked)
+                If Me.chkReportCESP.Checked = True And chkRep4.Checked = True Then
+                    Call ElaboraRiassuntivoCESP(Me.cIdBilancioN4, "AP4")
+                End If
             End If
-        End If
-        If Me.chkBilancioN2.Checked = True And cIdBilancioN2 > 0 Then
-            Call Me.InserisciBilancioN(Me.cIdBilancioN2, 10, "Bilancio Anno N-2", Me.chkRettifiche.Checked)
-            If Me.chkReportCESP.Checked = True And chkRep2.Checked = True Then
-                Call ElaboraRiassuntivoCESP(Me.cIdBilancioN2, "AP2")
+
+            If Me.CheckEdit1.Checked = True And Me.cIdBudget > 0 Then
+                Call Me.InserisciBudget(Me.cIdBudget, "Budget")
             End If
-        End If
-        If Me.chkBilancioN3.Checked = True And cIdBilancioN3 > 0 Then
-            Call Me.InserisciBilancioN(Me.cIdBilancioN3, 11, "Bilancio Anno N-3", Me.chkRettifiche.Checked)
-            If Me.chkReportCESP.Checked = True And chkRep3.Checked = True Then
-                Call ElaboraRiassuntivoCESP(Me.cIdBilancioN3, "AP3")
+
+            If chkReportCESP.Checked = True And (chkRep0.Checked = True Or chkRep1.Checked = True Or chkRep2.Checked = True Or chkRep3.Checked = True Or chkRep4.Checked = True) Then
+                Call Me.InserisciRiassuntivoCESP()
             End If
-        End If
 
-        If Me.chkBilancioN4.Checked = True And cIdBilancioN4 > 0 Then
-            Call Me.InserisciBilancioN(Me.cIdBilancioN4, 12, "Bilancio Anno N-4", Me.chkRettifiche.Checked)
-            If Me.chkReportCESP.Checked = True And chkRep4.Checked = True Then
-                Call ElaboraRiassuntivoCESP(Me.cIdBilancioN4, "AP4")
+            ' The forecast, new bank loan and tax debt sheets are written only when a last export is
+            ' selected. The column names are rebuilt from dtData whenever cFlagColonne is False.
+            If Me.chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    Call Me.CreaNomiColonna(Me.dtData.DateTime)
+                End If
+                Call Me.InserisciPrevisionaliEconomici()
             End If
-        End If
-
-        If Me.CheckEdit1.Checked = True And Me.cIdBudget > 0 Then
-            Call Me.InserisciBudget(Me.cIdBudget, "Budget")
-        End If
-
-        If chkReportCESP.Checked = True And (chkRep0.Checked = True Or chkRep1.Checked = True Or chkRep2.Checked = True Or chkRep3.Checked = True Or chkRep4.Checked = True) Then
-            Call Me.InserisciRiassuntivoCESP()
-        End If
-
-        ' The forecast, new bank loan and tax debt sheets are written only when a last export is
-        ' selected. The column names are rebuilt from dtData whenever cFlagColonne is False.
-        If Me.chkPrevisionaliEconomici.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                Call Me.CreaNomiColonna(Me.dtData.DateTime)
+            If Me.chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    Call Me.CreaNomiColonna(Me.dtData.DateTime)
+                End If
+                Call Me.InserisciFinanziamentiBancariQuotaCapitale()
+                Call Me.InserisciFinanziamentiBancariOneriFinanziari()
             End If
-            Call Me.InserisciPrevisionaliEconomici()
-        End If
-        If Me.chkNuoviFinanziamentiBancari.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                Call Me.CreaNomiColonna(Me.dtData.DateTime)
+            If Me.chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
+                If cFlagColonne = False Then
+                    Call Me.CreaNomiColonna(Me.dtData.DateTime)
+                End If
+                Call Me.InserisciDebitiTributariQuotaCapitale()
+                Call Me.InserisciDebitiTributariOneriFinanziari()
             End If
-            Call Me.InserisciFinanziamentiBancariQuotaCapitale()
-            Call Me.InserisciFinanziamentiBancariOneriFinanziari()
-        End If
-        If Me.chkDebitiTributari.Checked = True And cIdUltimoCESP > 0 Then
-            If cFlagColonne = False Then
-                Call Me.CreaNomiColonna(Me.dtData.DateTime)
-            End If
-            Call Me.InserisciDebitiTributariQuotaCapitale()
-            Call Me.InserisciDebitiTributariOneriFinanziari()
-        End If
 
-        ' A full recalculation runs before saving, so formulas that read the inserted values are
-        ' stored with current results.
-        xWorkBook.CalculateFullRebuild()
+            ' A full recalculation runs before saving, so formulas that read the inserted values are
+            ' stored with current results.
+            xWorkBook.CalculateFullRebuild()
 
-        Dim stream As MemoryStream = New MemoryStream()
-        xWorkBook.SaveDocument(stream, DocumentFormat.Xlsx)
-        stream.Position = 0
-        Call moduliExcel.SalvaWorkbook(cNomeFile)
-        ' The report rows for this form's ticket are deleted only after the workbook is saved.
-        ' cIdReport is taken once when the form is created, so every report in one run shares it.
-        Call EseguiSql("DELETE FROM dbo.REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" & cIdReport.ToString)
-        MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
+            Dim stream As MemoryStream = New MemoryStream()
+            xWorkBook.SaveDocument(stream, DocumentFormat.Xlsx)
+            stream.Position = 0
+            Call moduliExcel.SalvaWorkbook(cNomeFile)
+            ' The report rows for this form's ticket are deleted only after the workbook is saved.
+            ' cIdReport is taken once when the form is created, so every report in one run shares it.
+            Call EseguiSql("DELETE FROM dbo.REPORT_RICLASSIFICAZIONI WHERE ID_REPORT=" & cIdReport.ToString)
+            MsgBox("Inserimento su file completato", MsgBoxStyle.OkOnly, cApplicationName)
 
-        ' Tag is "C" after a completed insert and "A" after cancel, so the two outcomes can be
-        ' told apart once the form is hidden.
-        Me.Tag = "C"
-        Me.Hide()
+            ' Tag is "C" after a completed insert and "A" after cancel, so the two outcomes can be
+            ' told apart once the form is hidden.
+            Me.Tag = "C"
+            Me.Hide()
+        Finally
+            SimpleButton27.Enabled = True
+            SimpleButton3.Enabled = True
+        End Try
 
     End Sub
 
@@ -518,13 +530,12 @@ Partial Public Class frmVisInserimentoSviluppatore
         Call Variabili.xcl.VaiAFoglio("BCTool")
         cFoglioPdC = Variabili.xcl.LeggiTesto("F28")
         cRigaPdC = Variabili.xcl.LeggiNumero("H28")
-        ' An empty sheet name stops the method. For the second block, the first sheet has already
-        ' been rewritten by then.
-        If Len(Trim(cFoglioPdC)) = 0 Then
+        ' An empty or missing sheet name stops the method. For the second block, the first sheet
+        ' has already been rewritten by then.
+        If Len(Trim(cFoglioPdC)) = 0 OrElse Variabili.xcl.VaiAFoglio(cFoglioPdC) = False Then
             MsgBox("Il foglio non è stato trovato", MsgBoxStyle.Critical, cApplicationName)
             Exit Sub
         End If
-        Call Variabili.xcl.VaiAFoglio(cFoglioPdC)
         ' The same fixed range is cleared on both sheets before writing, so rows from a longer
         ' earlier chart do not remain. Rows written past row 1016 are not cleared by a later run.
         Dim cZona As String = "B3:D1016"
@@ -549,11 +560,10 @@ ORDER BY dbo.BPE_PC.ORDINE, dbo.BPE_PC.CONTO"
         Call Variabili.xcl.VaiAFoglio("BCTool")
         cFoglioPdC = Variabili.xcl.LeggiTesto("F29")
         cRigaPdC = Variabili.xcl.LeggiNumero("H29")
-        If Len(Trim(cFoglioPdC)) = 0 Then
+        If Len(Trim(cFoglioPdC)) = 0 OrElse Variabili.xcl.VaiAFoglio(cFoglioPdC) = False Then
             MsgBox("Il foglio non è stato trovato", MsgBoxStyle.Critical, cApplicationName)
             Exit Sub
         End If
-        Call Variabili.xcl.VaiAFoglio(cFoglioPdC)
         Call xWorkSheet.Clear(xWorkSheet(cZona))
         cQueryBase = "SELECT        TOP (100) PERCENT dbo.BPE_PC.CONTO, dbo.BPE_PC.DESCRIZIONE, dbo.BPE_CAT.CATEGORIA
 FROM            dbo.BPE_CAT RIGHT OUTER JOIN
