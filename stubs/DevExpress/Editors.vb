@@ -99,6 +99,13 @@ Namespace DevExpress.XtraEditors
             Next
         End Sub
 
+        ' An XtraForm shown as a dialog is followed as soon as it shows, since the next Idle may come
+        ' only after it is hidden.
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            If Visible AndAlso Modal AndAlso dialoghi.Add(Me) Then AddHandler VisibleChanged, AddressOf DialogoNascosto
+            MyBase.OnVisibleChanged(e)
+        End Sub
+
         Private Shared Sub DialogoNascosto(sender As Object, e As EventArgs)
             Dim f As Form = DirectCast(sender, Form)
             If f.Visible Then Return
