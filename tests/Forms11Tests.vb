@@ -78,6 +78,13 @@ Public Class Forms11Tests
         Assert.Equal(2025S, b.ANNO)
         Assert.Equal(3, Conta("SELECT ID FROM BUDGET_RIGHE WHERE ID_BUDGET=" & b.ID))
         Assert.Equal(1, Conta("SELECT ID FROM BUDGET_RIGHE WHERE ID_BUDGET=" & b.ID & " AND M01=100 AND M12=50 AND IMPORTO=150"))
+
+        ' A total spread evenly keeps every unit: December takes what the other months leave.
+        Using r As New frmEditRigaBudget
+            r.valImporto.Value = 1000
+            Clic(r.SimpleButton2)
+            Assert.Equal(1000D, r.IMPORTO)
+        End Using
     End Sub
 
     ''' <summary>Job 29: the budget exported into a copy of the budget model, one column per month.</summary>

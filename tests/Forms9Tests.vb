@@ -434,6 +434,16 @@ Public Class Forms9Tests
     End Sub
 
     <Fact>
+    Public Sub ReimportazioneAnnullataTieneIDati()
+        Dim idAz As Long = NuovaAzienda("Pi")
+        Dim id As Long = NuovaImportazione(idAz)
+        Dim e As frmEditImportazione = ApriImportazione(idAz, id)
+        ' No to the balance sheet, Yes to replacing the income statement, then the file dialog cancelled.
+        Dialoghi(Sub() Premi(e.SimpleButton39), Function(f) Fatto(Sub() Clic(f, If(f.GetType().Name = "DialogForm", "Cancel", If(TestoDialogo(f).Contains("Stato Patrimoniale ?"), "No", "Yes")))))
+        Assert.Equal({"1010", "4010", "6010"}, Righe(id, "").Rows.Cast(Of DataRow).Select(Function(x) CStr(x("CONTO"))))
+    End Sub
+
+    <Fact>
     Public Sub ElaboraSoloImportazioniConTutteLeRigheAbbinate()
         Dim idAz As Long = NuovaAzienda("Lambda")
         Dim id As Long = NuovaImportazione(idAz)
@@ -443,6 +453,7 @@ Public Class Forms9Tests
 
         RendiElaborabile(id)
         Elabora()
+        Assert.DoesNotContain(Messaggi, Function(m) m.Contains("Importo non zero"))
         Dim el As New clsELABORAZIONI
         Assert.True(el.Locate(id))
         Assert.Equal("Bilancio 2024", el.DESCRIZIONE)

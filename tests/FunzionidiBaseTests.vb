@@ -16,6 +16,9 @@ Public Class FunzionidiBaseTests
         Dim l As New clsTIPOLOGIA_MODELLI
         Assert.True(l.Locate(id))
         Assert.Equal("Bilancio", l.DESCRIZIONE)
+        ' An insert refused by the database (the ID is taken) leaves the object able to read.
+        ConDialoghi(Sub() Assert.Equal(0L, t.Inserisci(id)))
+        Assert.True(t.Locate(id))
         l.Elimina(id)
         Assert.False(New clsTIPOLOGIA_MODELLI().Locate(id))
     End Sub

@@ -316,6 +316,15 @@ Public Class ModelliTests
         f.intAnno.Value = 2024
         Elabora(f.SimpleButton27)
         Verifica(nome, "Dati!B2=2024|CE!B2=1000|CE!B3=-400|CE!C2=|CE!H2=800|CE!H3=-300|Budget!B2=100|Budget!M3=-50")
+
+        ' A month after May, alone, is enough to run.
+        nome = Modello("AQHWYR", "15=CE!H2")
+        f = New frmVisConsuntivoMensile With {.NOMEFILE = nome, .NOMEMODELLO = "", .ID_AZIENDA = cAzienda}
+        f.Show()
+        Scegli(cElab2, Sub() f.chkM07.Checked = True)
+        f.intAnno.Value = 2024
+        Elabora(f.SimpleButton27)
+        Verifica(nome, "CE!H2=800")
     End Sub
 
     ''' <summary>Job 42, Monitoraggio Aziendale (AFHTMWS): date, last CE/SP, N-1 and N-2 from the XBRL balance.</summary>
