@@ -1,4 +1,4 @@
-' Jobs of the chart of accounts, templates, report models and workbook viewer (issue 10), run
+' Jobs of the chart of accounts, templates, report models and workbook viewer, run
 ' through the program's classes and forms as the ribbon buttons join them.
 Imports System.IO
 
@@ -80,7 +80,7 @@ Public Class Forms10Tests
 
     ' --- jobs ----------------------------------------------------------------------------------
 
-    ''' <summary>Job 49: browse the accounts of a version (SP only) and edit one through frmEditPC.</summary>
+    ''' <summary>Browse the accounts of a version (SP only) and edit one through frmEditPC.</summary>
     <Fact>
     Public Sub PianoDeiConti_SfogliaEModificaConto()
         Dim idVer = NuovaVersione("PdC 49", False)
@@ -112,7 +112,7 @@ Public Class Forms10Tests
         Assert.Equal("Cassa contanti", pc.DESCRIZIONE)
     End Sub
 
-    ''' <summary>Job 50: a new version with a category and two accounts, then picked; one refused for its name leaves no row.</summary>
+    ''' <summary>A new version with a category and two accounts, then picked; one refused for its name leaves no row.</summary>
     <Fact>
     Public Sub GestionePianiDeiConti_NuovaVersioneConCategoriaEDueConti()
         NuovaVersione("PdC doppio", False)
@@ -168,7 +168,7 @@ Public Class Forms10Tests
         Assert.Equal(2, Conta("SELECT ID FROM BPE_PC WHERE ID_BPE_VER=" & ver.ID))
     End Sub
 
-    ''' <summary>Job 51: a standard version copied to another IDCODE (frmEsportaPC, picker in company mode).</summary>
+    ''' <summary>A standard version copied to another IDCODE (frmEsportaPC, picker in company mode).</summary>
     <Fact>
     Public Sub EsportaPianoDeiConti_CopiaSuAltroIdCode()
         Dim idVer = NuovaVersione("PdC standard", True)
@@ -202,7 +202,7 @@ Public Class Forms10Tests
         Assert.Equal(2, Conta("SELECT ID FROM BPE_PC WHERE ID_BPE_VER=" & dt.Rows(0)("ID").ToString))
     End Sub
 
-    ''' <summary>Job 24: import a template's rows into a new one, edit it and add the rows once more.</summary>
+    ''' <summary>Import a template's rows into a new one, edit it and add the rows once more.</summary>
     <Fact>
     Public Sub ElencoTemplate_ImportaEModifica()
         Dim idOrigine = NuovoTemplate("Origine", 2)
@@ -249,7 +249,7 @@ Public Class Forms10Tests
         Assert.Equal(4, Conta("SELECT ID FROM TEMPLATE_RIGHE WHERE ID_TEMPLATE=" & tpl.ID))
     End Sub
 
-    ''' <summary>Job 48: a model uploaded with its type (frmEdit_Modelli through frmSelezionaModelli).</summary>
+    ''' <summary>A model uploaded with its type (frmEdit_Modelli through frmSelezionaModelli).</summary>
     <Fact>
     Public Sub GestioneModelli_NuovoModelloConTipologiaEFile()
         Dim tipo As New clsTIPOLOGIA_MODELLI With {.DESCRIZIONE = "Modello Excel", .TIPOLOGIA = "EXCEL", .EXCEL = True, .ALIMENTABILI = True}
@@ -287,7 +287,7 @@ Public Class Forms10Tests
         Assert.Equal(1, Conta("SELECT ID FROM FILESTORAGE WHERE ID=N'TST48'"))
     End Sub
 
-    ''' <summary>Job 47: a licensed model saved from FILESTORAGE into the company's folder.</summary>
+    ''' <summary>A licensed model saved from FILESTORAGE into the company's folder.</summary>
     <Fact>
     Public Sub DownloadModelli_SalvaNellaCartellaAzienda()
         Dim cartella = Path.Combine(Path.GetTempPath(), "forms10_" & Catalogo)
@@ -323,7 +323,7 @@ Public Class Forms10Tests
         Assert.Equal(New Byte() {9, 8, 7}, IO.File.ReadAllBytes(d.NomeCompleto))
     End Sub
 
-    ''' <summary>Job 35: a report sheet of the workbook shown from frmVisualizzaReport.</summary>
+    ''' <summary>A report sheet of the workbook shown from frmVisualizzaReport.</summary>
     <Fact>
     Public Sub VisualizzaReport_MostraFoglio()
         xWorkBook = New DevExpress.Spreadsheet.Workbook()

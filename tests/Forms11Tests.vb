@@ -1,4 +1,4 @@
-' Budget and forecast jobs (issue 11), run through the program's classes and forms as the "Budget"
+' Budget and forecast jobs, run through the program's classes and forms as the "Budget"
 ' button and frmGestioneDati join them.
 Imports System.IO
 
@@ -47,7 +47,7 @@ Public Class Forms11Tests
         End Using
     End Sub
 
-    ''' <summary>Job 28: a budget made for the company, a monthly line changed, then regenerated.</summary>
+    ''' <summary>A budget made for the company, a monthly line changed, then regenerated.</summary>
     <Fact>
     Public Sub Budget_NuovoModificaRigaERigenera()
         Dim b As New clsBUDGET
@@ -87,7 +87,7 @@ Public Class Forms11Tests
         End Using
     End Sub
 
-    ''' <summary>Job 29: the budget exported into a copy of the budget model, one column per month.</summary>
+    ''' <summary>The budget exported into a copy of the budget model, one column per month.</summary>
     <Fact>
     Public Sub Budget_EsportaInExcel()
         Dim b As New clsBUDGET With {.ID_AZIENDA = idAzienda, .ANNO = 2026, .IDCODE = xAppIDCODE}
@@ -112,7 +112,7 @@ Public Class Forms11Tests
         xWorkBook.Dispose()
     End Sub
 
-    ''' <summary>Job 30: economic forecasts made for two years, then one row edited.</summary>
+    ''' <summary>Economic forecasts made for two years, then one row edited.</summary>
     <Fact>
     Public Sub Previsionali_DueAnniEUnaRigaModificata()
         Dim anni As Integer = 0
@@ -143,7 +143,7 @@ Public Class Forms11Tests
         Assert.Equal(1, Conta("SELECT ID FROM PREVISIONALI_ECONOMICI WHERE ID_AZIENDA=" & idAzienda & " AND ANNO=2025 AND PREVISIONALE_TOTALE=300"))
     End Sub
 
-    ''' <summary>Job 31: a bank loan with two yearly rows, the first year's instalments entered.</summary>
+    ''' <summary>A bank loan with two yearly rows, the first year's instalments entered.</summary>
     <Fact>
     Public Sub FinanziamentoBancario_ConRigheAnnuali()
         Dim anni As Integer = 0
@@ -173,7 +173,7 @@ Public Class Forms11Tests
         Assert.Equal(1, Conta("SELECT ID FROM PREVISIONALI_FIN_BANCA_DATI WHERE ID_AZIENDA=" & idAzienda & " AND DATA=202501 AND QUOTA_CAPITALE=1000"))
     End Sub
 
-    ''' <summary>Job 32: a tax instalment plan with two yearly rows, the first year's instalments entered.</summary>
+    ''' <summary>A tax instalment plan with two yearly rows, the first year's instalments entered.</summary>
     <Fact>
     Public Sub RateizzazioneTributaria_ConRigheAnnuali()
         Dim anni As Integer = 0

@@ -1,4 +1,4 @@
-' Licence, identity, archive, maintenance, update, package and preference jobs (issue 12), run behind
+' Licence, identity, archive, maintenance, update, package and preference jobs, run behind
 ' the refused licence through the program's classes and forms as the ribbon buttons join them.
 Imports System.IO
 Imports System.Net
@@ -105,7 +105,7 @@ Public Class Forms12Tests
         Assert.Contains(Messaggi, Function(m) m.Contains("database dell'azienda Studio 12"))
     End Sub
 
-    ''' <summary>Job 7: access for support operators allowed, then denied.</summary>
+    ''' <summary>Access for support operators allowed, then denied.</summary>
     <Fact>
     Public Sub AccessoOperatori_AutorizzatoENegato()
         Dim l As New clsLICENZE With {.IDCODE = xAppIDCODE, .UTENZA = "Utente 12", .SCADENZA = Today.AddYears(1)}
@@ -166,7 +166,7 @@ Public Class Forms12Tests
         Assert.Equal(1, Conta("SELECT ID FROM LICENZE WHERE IDCODE='DIALOGHI01'"))
     End Sub
 
-    ''' <summary>Job 8: a licence imported from a .dlc, edited, expired and cleaned away with its HWIDs.</summary>
+    ''' <summary>A licence imported from a .dlc, edited, expired and cleaned away with its HWIDs.</summary>
     <Fact>
     Public Sub Licenze_ImportaModificaScadePulisci()
         Dim dlc = Path.Combine(cartella, "cliente.dlc")
@@ -203,7 +203,7 @@ Public Class Forms12Tests
         Assert.Equal(0, Conta("SELECT ID FROM LICENZE_HWID WHERE IDCODE='DLCCODE012'"))
     End Sub
 
-    ''' <summary>Job 9: workstations imported from a .dhw, added, edited, deleted and emptied.</summary>
+    ''' <summary>Workstations imported from a .dhw, added, edited, deleted and emptied.</summary>
     <Fact>
     Public Sub Postazioni_ImportaAggiungiModificaEliminaSvuota()
         Dim dhw = Path.Combine(cartella, "postazioni.dhw")
@@ -283,7 +283,7 @@ Public Class Forms12Tests
         Assert.Contains(Messaggi, Function(m1) m1.Contains("Procedura completata"))
     End Sub
 
-    ''' <summary>Job 55: each repair button of frmManutenzione on data made for it.</summary>
+    ''' <summary>Each repair button of frmManutenzione on data made for it.</summary>
     <Fact>
     Public Sub Manutenzione_ScriptDiRiparazione()
         Dim b As New clsBILANCI_SEMP With {.ID_AZIENDA = 1, .ANNO = "2024", .IDCODE = xAppIDCODE}
@@ -372,7 +372,7 @@ Public Class Forms12Tests
         Assert.Equal(File.ReadAllBytes(exe), File.ReadAllBytes(destinazione))
     End Sub
 
-    ''' <summary>Job 64: the preference is saved in the registry and read back.</summary>
+    ''' <summary>The preference is saved in the registry and read back.</summary>
     <Fact>
     Public Sub Preferenze_SalvataERiletta()
         Dim i As New frmImpostazioni

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Companies, trial-balance imports, elaborations and XBRL imports (jobs 10-20, 22, 23, 26, 27),
+' Companies, trial-balance imports, elaborations and XBRL imports,
 ' run through the program's own classes and forms; dialogs are answered as a user would.
 Public Class Forms9Tests
     Implements IDisposable
@@ -64,7 +64,7 @@ Public Class Forms9Tests
 
     ' --- the program's jobs, used by several tests -----------------------------------------
 
-    ''' <summary>Job 10: Nuova Azienda on the test chart of accounts.</summary>
+    ''' <summary>Nuova Azienda on the test chart of accounts.</summary>
     Private Function NuovaAzienda(nome As String) As Long
         Dim cAZ As New clsAZIENDE
         Dim id As Long
@@ -93,7 +93,7 @@ Public Class Forms9Tests
                                       End Function)
     End Sub
 
-    ''' <summary>Job 14: the import model shipped with the program, filled with three accounts.</summary>
+    ''' <summary>The import model shipped with the program, filled with three accounts.</summary>
     Private Function ModelloCompilato() As String
         Dim nome As String = Path.Combine(cartella, "bilancio.xlsx")
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, xNomeFileModelloImportazione), nome)
@@ -111,7 +111,7 @@ Public Class Forms9Tests
     End Function
 
     ''' <summary>
-    ''' Job 15: Importa Dati for the company, CE with SP, from the filled model; the company's
+    ''' Importa Dati for the company, CE with SP, from the filled model; the company's
     ''' template already knows 4010 and 1010.
     ''' </summary>
     Private Function NuovaImportazione(idAzienda As Long) As Long
@@ -153,7 +153,7 @@ Public Class Forms9Tests
         Return New frmEditImportazione With {.ID_AZIENDA = idAzienda, .ID_IMPORTAZIONE = id, .CE = True, .SP = True}
     End Function
 
-    ''' <summary>Job 22: Elabora, from the elaborations of the current company.</summary>
+    ''' <summary>Elabora, from the elaborations of the current company.</summary>
     Private Shared Sub Elabora()
         Dim cE As New clsELABORAZIONI
         Dialoghi(Sub() cE.Seleziona(0), Function(f) TypeOf f Is frmSelezionaEsportazioni AndAlso Fatto(Sub()
@@ -172,7 +172,7 @@ Public Class Forms9Tests
         Dialoghi(Sub() Call New clsIMPORTAZIONI().Edit(id), Function(f) TypeOf f Is frmEditImportazione AndAlso Fatto(Sub() Clic(f, "Conferma")))
     End Sub
 
-    ''' <summary>Job 26: Importa XBRL of a converted CSV (year 2024, two data lines from line 21).</summary>
+    ''' <summary>Importa XBRL of a converted CSV (year 2024, two data lines from line 21).</summary>
     Private Function NuovoXBRL(idAzienda As Long) As Long
         Dim csv As String = Path.Combine(cartella, "xbrl.csv")
         File.WriteAllLines(csv, {"BILANCIO ABBREVIATO;;;;", "Esercizio;31/12/2024;;;"}.Concat(Enumerable.Repeat(";;;;", 18)).Concat({"Crediti verso soci;1000;900;;itcc-ci:CreditiVersoSoci", "Totale attivo;5000;4000;;itcc-ci:TotaleAttivo"}))

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports DevExpress.XtraGrid.Views.Grid
 
-' Report models, "Inserisci su xls" (jobs 33-46): each model's form, set up as frmSelezionaFileOutput
+' Report models, "Inserisci su xls": each model's form, set up as frmSelezionaFileOutput
 ' sets it, fills a workbook made here with its BCTool map from one company's data, recalculates and
 ' saves it; the pickers are answered as a user would. The models' catalog is their own, with the
 ' company's chart as version 1, mirrored in [BPC-FC09001] as the forecast blocks read it.
@@ -184,7 +184,7 @@ Public Class ModelliTests
 
     ' --- the model jobs ---------------------------------------------------------------------------
 
-    ''' <summary>Job 36, Contabilità Semplificata (AFGUUIY): year, last CE, CE N-1, budget; a formula on them is recalculated.</summary>
+    ''' <summary>Contabilità Semplificata (AFGUUIY): year, last CE, CE N-1, budget; a formula on them is recalculated.</summary>
     <Fact>
     Public Sub Semplificata_AFGUUIY()
         Dim nome As String = Modello("AFGUUIY", "3=Dati!B2|4=CE!B2|9=CE!C2|19=Budget!B2")
@@ -228,7 +228,7 @@ Public Class ModelliTests
     End Sub
 
     ''' <summary>
-    ''' Job 35, Check Up Aziendale Consuntivo (AFHZZGG): year, last CE/SP without adjustments, N-1,
+    ''' Check Up Aziendale Consuntivo (AFHZZGG): year, last CE/SP without adjustments, N-1,
     ''' budget; then frmSelezionaFileOutput lists the reports of BCTool E23:F52 for frmVisualizzaReport.
     ''' </summary>
     <Fact>
@@ -247,7 +247,7 @@ Public Class ModelliTests
         Verifica(nome, "Dati!B2=2024|CE!B2=950|CE!B3=-400|SP!B2=600|CE!C2=750|SP!C3=-500|Budget!B2=100|Budget!M2=1200|Budget!B3=-50")
     End Sub
 
-    ''' <summary>Job 37, Budget di Tesoreria (AB3RRTY): date, last SP, bank loan and tax instalments by month.</summary>
+    ''' <summary>Budget di Tesoreria (AB3RRTY): date, last SP, bank loan and tax instalments by month.</summary>
     <Fact>
     Public Sub BudgetTesoreria_AB3RRTY()
         Dim nome As String = Modello("AB3RRTY", "3=Dati!B2|14=SP!B2|23=FinQC!B2|24=FinOF!B2|25=TribQC!B2|26=TribSI!B2")
@@ -260,7 +260,7 @@ Public Class ModelliTests
         Verifica(nome, "Dati!B2=31/12/2023|SP!B2=600|SP!B3=-600|FinQC!A2=Mutuo|FinQC!B2=100|FinQC!C2=|FinOF!B2=10|TribQC!A2=Rateizzazione IVA|TribQC!B2=50|TribSI!B2=5")
     End Sub
 
-    ''' <summary>Job 38, Piano Industriale (ALMGHI): date, last CE/SP, N-1 and the 120 forecast months.</summary>
+    ''' <summary>Piano Industriale (ALMGHI): date, last CE/SP, N-1 and the 120 forecast months.</summary>
     <Fact>
     Public Sub PianoIndustriale_ALMGHI()
         Dim nome As String = Modello("ALMGHI", "3=Dati!B2|4=CE!B2|5=SP!B2|9=CE!C2|14=SP!C2|17=Prev!B2|23=FinQC!B2|24=FinOF!B2|25=TribQC!B2|26=TribSI!B2")
@@ -275,7 +275,7 @@ Public Class ModelliTests
         Verifica(nome, "Dati!B2=31/12/2023|CE!B2=1000|SP!B2=600|CE!C2=800|SP!C2=500|Prev!B2=500|Prev!C2=600|FinQC!A2=Mutuo|FinQC!B2=100|FinOF!B2=10|TribQC!B2=50|TribSI!B2=5")
     End Sub
 
-    ''' <summary>Job 39, Valutazione d'Azienda (ADRTWWD): date, last CE/SP and N-1.</summary>
+    ''' <summary>Valutazione d'Azienda (ADRTWWD): date, last CE/SP and N-1.</summary>
     <Fact>
     Public Sub ValutazioneAzienda_ADRTWWD()
         Dim nome As String = Modello("ADRTWWD", "3=Dati!B2|4=CE!B2|5=SP!B2|9=CE!C2|14=SP!C2")
@@ -287,7 +287,7 @@ Public Class ModelliTests
         Verifica(nome, "Dati!B2=31/12/2023|CE!B2=1000|CE!B3=-400|SP!B2=600|CE!C2=800|SP!C2=500")
     End Sub
 
-    ''' <summary>Job 40, Bilancio Abbreviato (AGGURIK): the XBRL balance, this year and the one before, on an Italian PC.</summary>
+    ''' <summary>Bilancio Abbreviato (AGGURIK): the XBRL balance, this year and the one before, on an Italian PC.</summary>
     <Fact>
     Public Sub BilancioAbbreviato_AGGURIK()
         Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
@@ -304,7 +304,7 @@ Public Class ModelliTests
         End Try
     End Sub
 
-    ''' <summary>Job 41, Check Up Economico Mensile (AQHWYR): year, January and July, budget.</summary>
+    ''' <summary>Check Up Economico Mensile (AQHWYR): year, January and July, budget.</summary>
     <Fact>
     Public Sub ConsuntivoMensile_AQHWYR()
         Dim nome As String = Modello("AQHWYR", "3=Dati!B2|9=CE!B2|10=CE!C2|15=CE!H2|22=Budget!B2")
@@ -327,7 +327,7 @@ Public Class ModelliTests
         Verifica(nome, "CE!H2=800")
     End Sub
 
-    ''' <summary>Job 42, Monitoraggio Aziendale (AFHTMWS): date, last CE/SP, N-1 and N-2 from the XBRL balance.</summary>
+    ''' <summary>Monitoraggio Aziendale (AFHTMWS): date, last CE/SP, N-1 and N-2 from the XBRL balance.</summary>
     <Fact>
     Public Sub MonitoraggioAziendale_AFHTMWS()
         Dim nome As String = Modello("AFHTMWS", "3=Dati!B2|4=CE!B2|5=SP!B2|9=CE!C2|14=SP!C2|10=CE!D2|20=Abbr!A1")
@@ -347,7 +347,7 @@ Public Class ModelliTests
         "24=FinOF!C2|25=TribQC!C2|26=TribSI!C2|28=PdCSP!B3|29=PdCCE!B3|L18=1|J16=1|L16=2"
 
     ''' <summary>
-    ''' Job 45, Modello Sviluppatore (DEVAJH1), the one model frmSelezionaFileOutput accepts without
+    ''' Modello Sviluppatore (DEVAJH1), the one model frmSelezionaFileOutput accepts without
     ''' a licence check: the workbook is opened and checked there, and Conferma opens
     ''' frmVisInserimentoSviluppatore, which writes the chart of accounts, the last CE/SP with an
     ''' interim situation (November) and the import report.
@@ -407,7 +407,7 @@ Public Class ModelliTests
                  "Prev-01!A2=Ricavi|Prev-01!B2=Economico|Prev-01!C2=500|Prev-01!D2=600|FinQC-01!A2=Mutuo|FinQC-01!C2=100|FinOF-01!C2=10|TribQC-01!C2=50|TribSI-01!C2=5|PdCCE!B3=R01|PdCCE!C3=Ricavi")
     End Sub
 
-    ''' <summary>Job 46, Modello Personalizzato (XDHTTR1): last CE/SP, N-1 and the budget.</summary>
+    ''' <summary>Modello Personalizzato (XDHTTR1): last CE/SP, N-1 and the budget.</summary>
     <Fact>
     Public Sub ModelloPersonalizzato_XDHTTR1()
         Dim nome As String = Modello("XDHTTR1", "4=CE!B2|5=SP!B2|9=CE!C2|14=SP!C2|19=Budget!B2")
