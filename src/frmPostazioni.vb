@@ -140,12 +140,10 @@ Public Class frmPostazioni
 
     Private Sub PuntaRecord(vid As Long)
         '-- punta il record nella posizione dove è stato creato
-        Dim Valore As Long
-        Valore = vid
         Dim BindDati As CurrencyManager = DirectCast(Me.BindingContext(GridPostazioni.DataSource, GridPostazioni.DataMember), CurrencyManager)
-        Dim Property23 As PropertyDescriptor = BindDati.GetItemProperties().Item("ID")
+        Dim PropertyID As PropertyDescriptor = BindDati.GetItemProperties().Item("ID")
         ' The position comes from the bound list, in data-source order.
-        Dim Posizione As Integer = DirectCast(BindDati.List, IBindingList).Find(Property23, Valore)
+        Dim Posizione As Integer = DirectCast(BindDati.List, IBindingList).Find(PropertyID, vid)
         GridViewPostazioni.FocusedRowHandle = GridViewPostazioni.GetRowHandle(Posizione)
     End Sub
 

@@ -56,11 +56,11 @@ Public Class frmSelezionaTRIBUTARIO
 
     Private Sub PuntaRecord(vid As Long)
 
-        Dim CurrencyManager1 As CurrencyManager
-        CurrencyManager1 = CType(Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember), CurrencyManager)
-        Dim prop As PropertyDescriptor = CurrencyManager1.GetItemProperties()("ID")
+        Dim cm As CurrencyManager
+        cm = CType(Me.BindingContext(GridControl1.DataSource, GridControl1.DataMember), CurrencyManager)
+        Dim prop As PropertyDescriptor = cm.GetItemProperties()("ID")
         ' Find returns -1 when no row in the bound list has that ID.
-        Dim Row As Integer = CType(CurrencyManager1.List, IBindingList).Find(prop, vid)
+        Dim Row As Integer = CType(cm.List, IBindingList).Find(prop, vid)
         GridView1.FocusedRowHandle = GridView1.GetRowHandle(Row)
 
 
