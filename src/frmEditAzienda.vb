@@ -140,6 +140,10 @@ Public Class frmEditAzienda
             MsgBox("Selezionare un template per l'azienda", vbCritical, cApplicationName)
             Return
         End If
+        If VerificaEsistenzaSQL(cSql) Then
+            MsgBox("Esiste già un'azienda con la stessa identificazione. Si prega di modificarne il nome", vbCritical, cApplicationName)
+            Return
+        End If
         ' "C" means confirm and "A" means cancel. Hide ends the modal loop but keeps the form
         ' alive, so the caller can still read Tag and the properties after ShowDialog returns.
         Me.Tag = "C"

@@ -269,10 +269,16 @@ Public Class Forms9Tests
     <Fact>
     Public Sub ModificaAziendaDalSelettore()
         Dim id As Long = NuovaAzienda("Gamma")
+        NuovaAzienda("Gamma due")
+        Dim rifiutato As Boolean = False
         Dim origine As Long = New clsTEMPLATE With {.DESCRIZIONE = "Template origine", .IDCODE = xAppIDCODE}.Inserisci(0)
         Call New clsTEMPLATE_RIGHE With {.ID_TEMPLATE = origine, .CONTO = "4010", .DESCRIZIONE = "Vendite", .ID_PC_BPEXCEL = cRicavi}.Inserisci(0)
         NelSelettoreAziende(id, Sub(s) Clic(s, "Modifica"), Function(f)
                                                                  If TypeOf f Is frmEditAzienda Then
+                                                                     ' Another company's name is refused and the form stays open.
+                                                                     CType(f, frmEditAzienda).AZIENDA = "Gamma due"
+                                                                     Clic(f, "Conferma")
+                                                                     rifiutato = f.Visible
                                                                      CType(f, frmEditAzienda).AZIENDA = "Gamma srl"
                                                                      Premi(CType(f, frmEditAzienda).SimpleButton21)
                                                                      Clic(f, "Conferma")
@@ -282,13 +288,14 @@ Public Class Forms9Tests
                                                                  ElseIf TypeOf f Is frmSelezionaTemplate Then
                                                                      Punta(CType(f, frmSelezionaTemplate).GridView1, origine)
                                                                      Clic(f, "Conferma")
-                                                                 ElseIf f.GetType().Name = "MessageBoxForm" Then
+                                                                 ElseIf f.GetType().Name = "MessageBoxForm" AndAlso Not TestoDialogo(f).Contains("Esiste già") Then
                                                                      Clic(f, "Yes")
                                                                  Else
                                                                      Return False
                                                                  End If
                                                                  Return True
                                                              End Function)
+        Assert.True(rifiutato)
         Dim cA As New clsAZIENDE
         cA.Locate(id)
         Assert.Equal("Gamma srl", cA.AZIENDA)
