@@ -342,8 +342,8 @@ Public Class clsBUDGET
     End Function
 
     ''' <summary>
-    ''' Only company, year and IDCODE are set. FLG01, FLG02, ID01 and ID02 keep whatever the last
-    ''' loaded row held. Line generation opens with the returned id even when the insert gave 0.
+    ''' Only company, year and IDCODE are set; FLG01, FLG02, ID01 and ID02 start cleared. Line
+    ''' generation opens with the returned id even when the insert gave 0.
     ''' </summary>
     Friend Function Nuovo(vIdAzienda As Long) As Long
         'utilizzato per aprire un nuovo budget
@@ -351,6 +351,7 @@ Public Class clsBUDGET
             myF.ID_AZIENDA = vIdAzienda
             myF.ShowDialog()
             If myF.Tag Is "C" Then
+                SvuotaCampi()
                 With myF
                     mvarID_AZIENDA = vIdAzienda
                     mvarANNO = .intANNO.Value
