@@ -195,9 +195,10 @@ Public Class frmEsportaSuCloud
                 templateRighe.INVERTI_SEGNO = dr.Item("INVERTI_SEGNO")
                 templateRighe.NOTE = dr.Item("NOTE")
 
-                ' Template rows get no (new, old) pair. Nothing in the remapping refers to a
-                ' template row's own ID, only to its ID_TEMPLATE.
+                ' Nothing in the remapping refers to a template row's own ID, only to its
+                ' ID_TEMPLATE; the pair is kept so a failed run can remove the row.
                 nIDNEW = templateRighe.Inserisci(0)
+                InserisciTemplateRighe(nIDNEW, dr.Item("ID"))
                 pbTemplateRighe.PerformStep()
                 Application.DoEvents()
 
@@ -341,9 +342,10 @@ Public Class frmEsportaSuCloud
                     importazioniRighe.SP = drImportazioniRighe.Item("SP")
                     importazioniRighe.VALORE = Replace(drImportazioniRighe.Item("VALORE"), ".", ",")
 
-                    ' Import rows get no (new, old) pair; only their ID_IMPORTAZIONE is rewritten
-                    ' later.
+                    ' Only their ID_IMPORTAZIONE is rewritten later; the pair is kept so a failed
+                    ' run can remove the row.
                     nIDNEW = importazioniRighe.Inserisci(0)
+                    InserisciImportazioniRighe(nIDNEW, drImportazioniRighe.Item("ID"))
 
                     pbImportazioniRighe.PerformStep()
                     Application.DoEvents()
@@ -481,8 +483,9 @@ Public Class frmEsportaSuCloud
             EseguiSql("UPDATE IMPORTAZIONI SET ID_TEMPLATE=-ID_TEMPLATE WHERE ID_TEMPLATE<0 AND ID>" & nticket.ToString)
 
         Catch ex As Exception
-            ' Any exception stops the remaining inserts and updates. Rows already inserted are not
-            ' removed here. The message gives no detail of which step failed.
+            ' Any exception stops the remaining inserts and updates, and the rows this run inserted
+            ' are removed. The message gives no detail of which step failed.
+            EliminaInseriti()
             MsgBox("Errore", vbCritical + vbOKOnly, cApplicationName)
             Exit Sub
         End Try
@@ -616,6 +619,7 @@ Public Class frmEsportaSuCloud
                 templateRighe.NOTE = dr.Item("NOTE")
 
                 nIDNEW = templateRighe.Inserisci(0)
+                InserisciTemplateRighe(nIDNEW, dr.Item("ID"))
                 pbTemplateRighe.PerformStep()
                 Application.DoEvents()
 
@@ -756,6 +760,7 @@ Public Class frmEsportaSuCloud
                     importazioniRighe.VALORE = Replace(drImportazioniRighe.Item("VALORE"), ".", ",")
 
                     nIDNEW = importazioniRighe.Inserisci(0)
+                    InserisciImportazioniRighe(nIDNEW, drImportazioniRighe.Item("ID"))
 
                     pbImportazioniRighe.PerformStep()
                     Application.DoEvents()
@@ -862,6 +867,7 @@ Public Class frmEsportaSuCloud
             Next
 
         Catch ex As Exception
+            EliminaInseriti()
             MsgBox("Errore", vbCritical + vbOKOnly, cApplicationName)
             Exit Sub
         End Try
@@ -971,6 +977,29 @@ Public Class frmEsportaSuCloud
         Finally
             SimpleButton35.Enabled = True
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Deletes every row recorded in the maps, by its new ID. An ELABORAZIONI row may already carry
+    ''' its importazione's new ID.
+    ''' </summary>
+    Private Sub EliminaInseriti()
+        EliminaMappa("AZIENDE", aAziende, aCntAziende)
+        EliminaMappa("TEMPLATE", aTemplate, aCntTemplate)
+        EliminaMappa("TEMPLATE_RIGHE", aTemplateRighe, aCntTemplateRighe)
+        EliminaMappa("BUDGET", aBudget, aCntBudget)
+        EliminaMappa("BUDGET_RIGHE", aBudgetRighe, aCntBudgetRighe)
+        EliminaMappa("IMPORTAZIONI", aImportazioni, aCntImportazioni)
+        EliminaMappa("IMPORTAZIONI_RIGHE", aImportazioniRighe, aCntImportazioniRighe)
+        EliminaMappa("ELABORAZIONI", aElaborazioni, aCntElaborazioni)
+        EliminaMappa("ELABORAZIONI", aImportazioni, aCntImportazioni)
+        EliminaMappa("ELABORAZIONI_RIGHE", aElaborazioniRighe, aCntElaborazioniRighe)
+    End Sub
+
+    Private Sub EliminaMappa(ByVal vTabella As String, ByVal aMappa(,) As Long, ByVal nCnt As Integer)
+        For k As Integer = 1 To nCnt
+            EliminaRecord(vTabella, aMappa(k, 1))
+        Next
     End Sub
 
     Private Sub AzzeraMappe()

@@ -235,7 +235,7 @@ Public Class Forms12Tests
         Assert.Equal({1, 2, 0}, conteggi)
     End Sub
 
-    ''' <summary>Jobs 52-54: an archive saved, loaded into another IDCODE, and that customer removed.</summary>
+    ''' <summary>An archive saved, loaded into another IDCODE (a broken copy leaves nothing behind), and that customer removed.</summary>
     <Fact>
     Public Sub Archivio_SalvatoCaricatoERimosso()
         xAppLicenzaDeveloper = True
@@ -249,12 +249,21 @@ Public Class Forms12Tests
         Dim bpc = Path.Combine(cartella, "archivio.bpc")
         Dialoghi(Sub() Avvio().EsportaDati(), Function(f) ScegliFile(f, bpc))
         Assert.True(File.Exists(bpc))
+        ' A copy whose budget lacks FLG01 stops the load after the company and template went in.
+        Dim rotto = Path.Combine(cartella, "rotto.bpc")
+        File.WriteAllText(rotto, Text.RegularExpressions.Regex.Replace(File.ReadAllText(bpc), "<FLG01>[^<]*</FLG01>", ""))
+        Dim scelto = rotto, codice = "CLOUDROTTO"
+        Dim rimaste As Integer = -1
 
         Dim caricate As Integer = -1
         Dim importo As New DataTable
         Dim m As New frmManutenzione
         Dialoghi(Sub() m.ShowDialog(), Function(f)
                                           If f Is m Then
+                                              Premi(m.SimpleButton1)
+                                              rimaste = Conta("SELECT ID FROM AZIENDE WHERE IDCODE='CLOUDROTTO'") + Conta("SELECT ID FROM TEMPLATE WHERE IDCODE='CLOUDROTTO'")
+                                              scelto = bpc
+                                              codice = "CLOUD00012"
                                               Premi(m.SimpleButton1)
                                               caricate = Conta("SELECT ID FROM AZIENDE WHERE IDCODE='CLOUD00012'")
                                               FunzionidiBase.RiempiDataTable(importo, "SELECT R.IMPORTO, R.M01 FROM BUDGET_RIGHE R INNER JOIN BUDGET B ON R.ID_BUDGET=B.ID WHERE B.IDCODE='CLOUD00012'")
@@ -263,7 +272,7 @@ Public Class Forms12Tests
                                           ElseIf TypeOf f Is frmEsportaSuCloud Then
                                               Dim c = DirectCast(f, frmEsportaSuCloud)
                                               Premi(c.btnFile.Controls.OfType(Of Button)().First())
-                                              c.txtIDCODE.Text = "CLOUD00012"
+                                              c.txtIDCODE.Text = codice
                                               Premi(c.SimpleButton35)
                                               Premi(c.SimpleButton3)
                                           ElseIf TypeOf f Is frmRimuoviDaCloud Then
@@ -271,11 +280,13 @@ Public Class Forms12Tests
                                               Premi(DirectCast(f, frmRimuoviDaCloud).SimpleButton35)
                                               Premi(DirectCast(f, frmRimuoviDaCloud).SimpleButton3)
                                           Else
-                                              Return ScegliFile(f, bpc)
+                                              Return ScegliFile(f, scelto)
                                           End If
                                           Return True
                                       End Function)
 
+        Assert.Equal(0, rimaste)
+        Assert.Contains(Messaggi, Function(m1) m1.EndsWith(": Errore"))
         Assert.Equal(1, caricate)
         Assert.Equal({1206D, 1206D}, {CDec(importo.Rows(0)("IMPORTO")), CDec(importo.Rows(0)("M01"))})
         Assert.Contains(Messaggi, Function(m1) m1.Contains("Esportazione completata"))
